@@ -146,7 +146,7 @@ Public Class frmFilter
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearFilters.Click
         ' sort is never assigned before the Sort call below, so it starts at Ascending, the enum's
         ' zero value.
-        Dim sort As ComponentModel.ListSortDirection
+        Dim sort As System.ComponentModel.ListSortDirection
         Dim OldColumn As DataGridViewColumn
         With frmSelectionPanel.tabImport
 
@@ -155,15 +155,15 @@ Public Class frmFilter
             OldColumn = CType(.SelectedTab.Controls(0), DataGridView).SortedColumn
             Try
                 CType(.SelectedTab.Controls(0), DataGridView).Sort(OldColumn, sort)
-                If sort = ComponentModel.ListSortDirection.Ascending Then
+                If sort = System.ComponentModel.ListSortDirection.Ascending Then
                     OldColumn.HeaderCell.SortGlyphDirection = System.Windows.Forms.SortOrder.None
                     OldColumn.SortMode = DataGridViewColumnSortMode.Automatic
-                    sort = ComponentModel.ListSortDirection.Descending
+                    sort = System.ComponentModel.ListSortDirection.Descending
                     setrownumber(CType(.SelectedTab.Controls(0), DataGridView))
-                ElseIf sort = ComponentModel.ListSortDirection.Descending Then
+                ElseIf sort = System.ComponentModel.ListSortDirection.Descending Then
                     OldColumn.HeaderCell.SortGlyphDirection = System.Windows.Forms.SortOrder.None
                     OldColumn.SortMode = DataGridViewColumnSortMode.Automatic
-                    sort = ComponentModel.ListSortDirection.Ascending
+                    sort = System.ComponentModel.ListSortDirection.Ascending
                     setrownumber(CType(.SelectedTab.Controls(0), DataGridView))
                 End If
             Catch ex As Exception

@@ -87,7 +87,7 @@ Public Class frmFloatTable
         Me.BackColor = My.Settings.Frm_Color
         txthidecnn.Visible = False
         txthidetable.Visible = False
-        txthidecnn.Text = My.Settings.Login_Main_Cnn
+        txthidecnn.Text = frmSelectionPanel.txthidecnn.Text
         txthidetable.Text = My.Settings.Login_Table_Cnn
         two_clicks()
     End Sub

@@ -26,7 +26,7 @@ Public Class frmImportData
     '--------------------------------------------------------------------------------------------------------
     'chargement de chaine de connexion
     Private Sub load_login_settings()
-        txthidecnn.Text = My.Settings.Login_Main_Cnn
+        txthidecnn.Text = frmSelectionPanel.txthidecnn.Text
         txthidedb.Text = My.Settings.NoLogin_Database
         txthidesv.Text = My.Settings.NoLogin_Server
     End Sub

@@ -490,9 +490,6 @@ Partial Public Class frmSelectionPanel
 
     Private Sub InFloatingTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InFloatingTabToolStripMenuItem.Click
 
-        ' Login_Main_Cnn now holds the plain string from txthidecnn, not the encrypted form saved
-        ' on database change. It is not saved here.
-        My.Settings.Login_Main_Cnn = txthidecnn.Text
         ' Throws when no node is selected in the open tree tab.
         My.Settings.Login_Table_Cnn = DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode.Text
         Dim frmFloating As New frmFloatTable
@@ -501,7 +498,6 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     Private Sub OpenInFloatingTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenInFloatingTabToolStripMenuItem.Click
-        My.Settings.Login_Main_Cnn = txthidecnn.Text
         My.Settings.Login_Table_Cnn = txthidetable.Text
         Dim frmFloating As New frmFloatTable
         frmFloating.Show()

@@ -541,8 +541,6 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     Private Sub btnFloatingTable_Click(sender As Object, e As EventArgs) Handles btnFloatingTable.Click
-        My.Settings.Login_Main_Cnn = txthidecnn.Text
-
         My.Settings.Login_Table_Cnn = txthidetable.Text
 
         Dim FM As New frmFloatTable

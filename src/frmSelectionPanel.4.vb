@@ -190,7 +190,7 @@ Partial Public Class frmSelectionPanel
     Private Sub load_login_settings()
         ' Only the main connection string is stored encrypted. The table, schema, server and
         ' database names are read as plain settings.
-        Dim LoadText As String = Decrypt(My.Settings.Login_Main_Cnn, "ENCRYPTION_KEY_PLACEHOLDER")
+        Dim LoadText As String = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
         txthidecnn.Text = LoadText
         txthidetable.Text = My.Settings.Login_Table_Cnn
         txthideSchema.Text = My.Settings.NoLogin_Schema

@@ -40,7 +40,7 @@ Public Class frmTableInfo
         txthidetable.Visible = False
         txthidecnn.Visible = False
         txthidetable.Text = My.Settings.str_tableName_ColInfo
-        Dim EncryptedString As String = Decrypt(My.Settings.str_TableName_Cnn, "ENCRYPTION_KEY_PLACEHOLDER")
+        Dim EncryptedString As String = Decrypt(My.Settings.str_TableName_Cnn, "YOUR_ENCRYPTION_KEY")
         txthidecnn.Text = EncryptedString
         Me.Text = "Columns of table '" & txthidetable.Text & "'"
         Try

@@ -108,17 +108,17 @@ Public Class frmUserSessions
                         Me.Cursor = Cursors.WaitCursor
 
                         Dim Un_cnn, Pw_cnn, main_cnnStringEncrypted, Pw_cnnEncrypted, User_cnnStringEncrypted As String
-                        Un_cnn = Decrypt(xe.GetAttribute("CnnString"), "<CNN_KEY>")
-                        Pw_cnn = Decrypt(xe.GetAttribute("Pw"), "<PW_KEY>")
+                        Un_cnn = Decrypt(xe.GetAttribute("CnnString"), "wcmx7432")
+                        Pw_cnn = Decrypt(xe.GetAttribute("Pw"), "ujmx6072")
 
                         My.Settings.Login_Main_Cnn = Un_cnn
                         My.Settings.Login_User_Cnn = "; UiD= " + xe.GetAttribute("UserName").ToString
                         My.Settings.Login_Password_Cnn = Pw_cnn
 
                         'encrypt cnnstrings
-                        main_cnnStringEncrypted = Encrypt(My.Settings.Login_Main_Cnn, "<CNN_KEY>")
-                        Pw_cnnEncrypted = Encrypt(My.Settings.Login_Password_Cnn, "<PW_KEY>")
-                        User_cnnStringEncrypted = Encrypt(My.Settings.Login_User_Cnn, "<USER_KEY>")
+                        main_cnnStringEncrypted = Encrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
+                        Pw_cnnEncrypted = Encrypt(My.Settings.Login_Password_Cnn, "ujmx6072")
+                        User_cnnStringEncrypted = Encrypt(My.Settings.Login_User_Cnn, "ntcpx8502")
 
                         My.Settings.Login_User_Cnn = User_cnnStringEncrypted
                         My.Settings.Login_Password_Cnn = Pw_cnnEncrypted

@@ -38,7 +38,7 @@ Public Class frm_adduser
     Private Sub load_login_settings()
         'Decrypting string to get connection string
         Dim str As String
-        str = Decrypt(My.Settings.Login_Main_Cnn, "YOUR_SETTINGS_KEY")
+        str = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
 
         'Writing string to my hidden label
         txthidecnn.Text = str

@@ -71,7 +71,7 @@ Public Class table_delete
   End Sub
 
   Private Sub load_login_settings()
-    Dim strconnect As String = Decrypt(My.Settings.Login_Main_Cnn, "ENCRYPTION_KEY_PLACEHOLDER")
+    Dim strconnect As String = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
     txtcnn.Text = strconnect
     txthidetable.Text = My.Settings.Login_Table_Cnn
     txthidedatabase.Text = My.Settings.NoLogin_Schema

@@ -25,7 +25,7 @@ Public Class table_update
         Return ASCIIEncoding.ASCII.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
     Private Sub load_login_settings()
-        Dim cnnString As String = Decrypt(My.Settings.Login_Main_Cnn, "ENCRYPTION_KEY_PLACEHOLDER")
+        Dim cnnString As String = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
         txtcnn.Text = cnnString
         txthidetable.Text = My.Settings.Login_Table_Cnn
         txthidedatabase.Text = My.Settings.NoLogin_Schema

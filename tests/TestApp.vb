@@ -1,0 +1,178 @@
+Imports System.Threading
+
+' What the tests share: the test database, the program's settings and its main window, a message
+' pump, and answers to the dialogs and message boxes that the program opens modally.
+Module TestApp
+    Public ReadOnly Cnn As String = If(Environment.GetEnvironmentVariable("NORVEDEX_TEST_CNN"),
+        "Server=127.0.0.1;Port=5432;Database=norvedex_test; UiD= norvedex; Pwd= norvedex")
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly handlers As New List(Of Func(Of Form, Boolean))
+    Private WithEvents poll As New System.Windows.Forms.Timer With {.Interval = 100}
+
+    Public ReadOnly Property Settings As NORVEDEX.My.MySettings
+        Get
+            Return NORVEDEX.My.MySettings.Default
+        End Get
+    End Property
+
+    Public ReadOnly Property Main As frmSelectionPanel
+        Get
+            Return NORVEDEX.My.MyProject.Forms.frmSelectionPanel
+        End Get
+    End Property
+
+    Public Sub Sql(text As String)
+        Using c As New NpgsqlConnection(Cnn)
+            c.Open()
+            Using cmd As New NpgsqlCommand(text, c)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Function Table(text As String) As DataTable
+        Dim dt As New DataTable
+        Using da As New NpgsqlDataAdapter(text, Cnn)
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    Public Function Scalar(text As String) As Object
+        Return Table(text).Rows(0)(0)
+    End Function
+
+    ' A table t_name (id serial key, name, qty, price) in public with the given rows ("name:qty").
+    Public Sub MakeTable(name As String, ParamArray rows As String())
+        Sql("DROP TABLE IF EXISTS public." & name & " CASCADE")
+        Sql("CREATE TABLE public." & name & " (id serial PRIMARY KEY, name varchar(50), qty integer, price numeric(10,2))")
+        For Each r In rows
+            Dim p = r.Split(":"c)
+            Sql("INSERT INTO public." & name & " (name, qty, price) VALUES ('" & p(0) & "', " & p(1) & ", " & p(1) & ".5)")
+        Next
+    End Sub
+
+    ' Stores the test database as the saved connection, in the form the program writes it.
+    Public Sub Login()
+        Dim b As New NpgsqlConnectionStringBuilder(Cnn)
+        Dim enc = New frmSelectionPanel()
+        Settings.Login_Server_Cnn = "Server=" & b.Host & ";Port=" & b.Port
+        Settings.Login_Database_Cnn = ";Database=" & b.Database
+        Settings.Login_User_Cnn = enc.Encrypt("; UiD= " & b.Username, "ntcpx8502")
+        Settings.Login_Password_Cnn = enc.Encrypt("; Pwd= " & b.Password, "ujmx6072")
+        Settings.Login_Main_Cnn = enc.Encrypt(Cnn, "wcmx7432")
+        Settings.NoLogin_Server = b.Host
+        Settings.NoLogin_Database = b.Database
+        Settings.NoLogin_Schema = "public"
+        Settings.Login_Table_Cnn = ""
+        Settings.Show_Welcome_Msg = True
+        Settings.Save()
+        enc.Dispose()
+    End Sub
+
+    ' The main window as the program starts it, connected to the test database.
+    Public Function StartMain() As frmSelectionPanel
+        Login()
+        Main.Show()
+        WaitFor(Function() Main.cboSelectdb.Items.Count > 0, 20000)
+        Pump(300)
+        Return Main
+    End Function
+
+    ' Opens a table of the current schema in the main window's current tab, as a double-click does.
+    Public Sub OpenTable(name As String)
+        Dim node = FindNode(Main.TCTreev, name)
+        Assert.IsNotNull(node, "tree node " & name)
+        node.TreeView.SelectedNode = node
+        Main.txttableshow.Text = name
+        Main.tmr2.Start()
+        WaitFor(Function() Main.txthidetable.Text = name AndAlso Grid() IsNot Nothing AndAlso Grid().Rows.Count > 0, 20000)
+        Pump(300)
+    End Sub
+
+    Public Function FindNode(c As Control, text As String) As TreeNode
+        For Each tv In AllControls(c).OfType(Of TreeView)()
+            Dim q As New Queue(Of TreeNode)(tv.Nodes.Cast(Of TreeNode)())
+            While q.Count > 0
+                Dim n = q.Dequeue()
+                If n.Text = text Then Return n
+                For Each ch As TreeNode In n.Nodes : q.Enqueue(ch) : Next
+            End While
+        Next
+        Return Nothing
+    End Function
+
+    Public Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each ch As Control In c.Controls
+            Yield ch
+            For Each d In AllControls(ch) : Yield d : Next
+        Next
+    End Function
+
+    ' The data grid of the table tab that is showing.
+    Public Function Grid() As DataGridView
+        Return Main.FndRep
+    End Function
+
+    Public Sub Pump(ms As Integer)
+        Dim w = Stopwatch.StartNew()
+        While w.ElapsedMilliseconds < ms
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    Public Sub WaitFor(cond As Func(Of Boolean), ms As Integer)
+        Dim w = Stopwatch.StartNew()
+        While Not cond()
+            If w.ElapsedMilliseconds > ms Then Throw New TimeoutException("condition not met in " & ms & " ms")
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    ' Runs act on the next shown form of type T (a modal dialog the code opens), once.
+    Public Sub OnDialog(Of T As Form)(act As Action(Of T))
+        handlers.Add(Function(f)
+                         If TypeOf f Is T AndAlso f.Visible Then act(DirectCast(f, T)) : Return True
+                         Return False
+                     End Function)
+        poll.Start()
+    End Sub
+
+    ' Answers every message box from now on with the given button, keeping its text in Messages.
+    Public Sub AnswerMessageBoxes(Optional answer As DialogResult = DialogResult.OK)
+        answerWith = answer
+        poll.Start()
+    End Sub
+    Private answerWith As DialogResult = DialogResult.None
+
+    Private Sub poll_Tick(sender As Object, e As EventArgs) Handles poll.Tick
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso answerWith <> DialogResult.None Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = answerWith
+                f.Close()
+                Continue For
+            End If
+            For Each h In handlers.ToList()
+                If h(f) Then handlers.Remove(h) : Exit For
+            Next
+        Next
+    End Sub
+
+    ' Between tests: every window goes, the main window's default instance with it.
+    Public Sub CloseAll()
+        handlers.Clear()
+        answerWith = DialogResult.None
+        Messages.Clear()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            Try
+                f.Dispose()
+            Catch
+            End Try
+        Next
+        NORVEDEX.My.MyProject.Forms.frmSelectionPanel = Nothing
+        Pump(50)
+    End Sub
+End Module
