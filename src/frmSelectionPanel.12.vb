@@ -229,6 +229,8 @@ Partial Public Class frmSelectionPanel
         scMainChart.Panel1Collapsed = True
         scMainTabControl.Panel2Collapsed = True
         scWelcomeBottom.Panel1Collapsed = True
+        ' .NET shows the other panel itself when one is collapsed; Mono's SplitContainer does not.
+        scWelcomeBottom.Panel2Collapsed = False
 
         ' Each call attaches tab_selected_treeview to TCTreev.Selected.
         AddHandler TCTreev.Selected, AddressOf tab_selected_treeview
