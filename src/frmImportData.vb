@@ -433,7 +433,7 @@ Public Class frmImportData
 #End Region
 
 #Region "Function of import data "
-    Public Function import_data(filename As String, header As Boolean, delimiter As String, rowmber As Integer) As DataTable
+    Public Shared Function import_data(filename As String, header As Boolean, delimiter As String, rowmber As Integer) As DataTable
         Dim res As DataTable = New DataTable()
         Dim cnt As Integer
         Dim reader As StreamReader = New StreamReader(filename)
@@ -483,22 +483,28 @@ Public Class frmImportData
         Return res
     End Function
 
-    Private Sub cbCommaImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbCommaImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelComma.CheckedChanged
         If cbDelComma.Checked = True Then
             cbDelPoint.Checked = False
+            cbDelTab.Checked = False
+            cbDelSpace.Checked = False
+            cbDelOther.Checked = False
         End If
     End Sub
 
-    Private Sub cbPointImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbPointImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelPoint.CheckedChanged
 
         If cbDelPoint.Checked = True Then
             cbDelComma.Checked = False
+            cbDelTab.Checked = False
+            cbDelSpace.Checked = False
+            cbDelOther.Checked = False
         End If
     End Sub
 #End Region
 
 #Region "Set row number visible"
-    Private Sub setrownumber(ByVal dgv As DataGridView)
+    Friend Shared Sub setrownumber(ByVal dgv As DataGridView)
         Dim gridViewCellStyle As DataGridViewCellStyle = New DataGridViewCellStyle()
         gridViewCellStyle.BackColor = Color.Gainsboro
         gridViewCellStyle.Font = New Font("Verdana", 9, FontStyle.Bold)

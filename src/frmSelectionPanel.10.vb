@@ -460,6 +460,7 @@ Partial Public Class frmSelectionPanel
 
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
                 AddHandler brw.DocumentCompleted, AddressOf Done
+                AddHandler brw.ProgressChanged, AddressOf Loading
 
                 ' Each call adds another SelectedIndexChanged subscription, so tab_selected1 runs
                 ' once per browser tab opened.

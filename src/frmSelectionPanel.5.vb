@@ -72,20 +72,20 @@ Partial Public Class frmSelectionPanel
     ''' Escape reuses btnClearSearch's click handler, so clearing from the keyboard behaves the same
     ''' as pressing the button.
     ''' </summary>
-    Private Sub esc_txtsearchtree(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub esc_txtsearchtree(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchTree.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             btnClearSearch.PerformClick()
         End If
     End Sub
-    Private Sub esc_txtsearch(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub esc_txtsearch(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchWord.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             txtSearchWord.Clear()
         End If
     End Sub
 
-    Private Sub Search_keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Search_keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchWord.KeyDown
         ' btnWebWord is clicked on every Enter, whether or not a browser tab is selected.
         If e.KeyCode = Keys.Enter Then
             ' The browser tab is recognised only by its exact caption "Browser".
@@ -562,6 +562,7 @@ Partial Public Class frmSelectionPanel
                 wb.Navigate("http://www.productsite.example/p/index.html")
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
                 AddHandler wb.DocumentCompleted, AddressOf Done
+                AddHandler wb.ProgressChanged, AddressOf Loading
                 ' Each call attaches one more handler, so after three browser tabs have been
                 ' added, tab_selected1 runs three times on every tab change.
                 AddHandler tcTables.SelectedIndexChanged, AddressOf tab_selected1

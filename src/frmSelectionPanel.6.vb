@@ -40,9 +40,11 @@ Partial Public Class frmSelectionPanel
 
     ''' <summary>
     ''' Maximum is set before Value so that a new Value is never above the old Maximum, which would
-    ''' throw.
+    ''' throw. CurrentProgress is -1 once the download is complete.
     ''' </summary>
     Private Sub Loading(sender As Object, e As WebBrowserProgressChangedEventArgs)
+        ToolStripProgressBar1.Visible = e.CurrentProgress >= 0
+        If e.CurrentProgress < 0 Then Exit Sub
         ToolStripProgressBar1.Maximum = CInt(e.MaximumProgress)
         ToolStripProgressBar1.Value = CInt(e.CurrentProgress)
     End Sub

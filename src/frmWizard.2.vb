@@ -4,6 +4,8 @@ Imports System.Data
 Imports System.IO
 Imports System.Threading
 Imports System.Math
+' import_data and setrownumber are frmImportData's Shared members (frmImportData.vb).
+Imports NORVEDEX.frmImportData
 
 
 Partial Public Class frmWizard
@@ -159,7 +161,7 @@ Partial Public Class frmWizard
     Private Sub btnBack1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack1.Click
         tcMain.SelectedIndex = 0
     End Sub
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click, btnBack.Click
         Me.Close()
     End Sub
     Private Sub rb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb2.CheckedChanged
@@ -501,7 +503,7 @@ Partial Public Class frmWizard
     ''' once on the way to 300. Here the table is created at 110 and filled at 260. Thread.Sleep
     ''' blocks the UI thread for half a second at each labelled step.
     ''' </summary>
-    Private Sub tmr1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmr1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr1.Tick
         pbCreateTable.Increment(1)
         ' The range is set after Increment, so the first tick counts against the designer's range.
         ' From then on the bar runs to 300.
@@ -548,9 +550,10 @@ Partial Public Class frmWizard
     End Sub
 
     ''' <summary>
-    ''' Same steps as tmr1_Tick, but the table is created at 80 and filled at 140.
+    ''' Same steps as tmr1_Tick, but the table is created at 80 and filled at 140. tmr3 (new table
+    ''' without a key) runs the same steps: create_table_schema_Timer2 adds the key only for rbKey1.
     ''' </summary>
-    Private Sub tmr2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmr2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr2.Tick, tmr3.Tick
         pbCreateTable.Increment(1)
         pbCreateTable.Minimum = 0
         pbCreateTable.Maximum = 300
@@ -581,10 +584,268 @@ Partial Public Class frmWizard
                 Threading.Thread.Sleep(500)
             Case 300
                 tmr2.Stop()
+                tmr3.Stop()
                 pbCreateTable.Visible = False
                 pbCreateTable.Value = 0
                 lblPbCreateTable.Visible = False
                 pbLoad.Visible = False
+                lblCongratulation.Visible = True
+        End Select
+        enable_button()
+        finish_import()
+    End Sub
+#End Region
+
+#Region "Tab 1: form, source file, delimiter and preview"
+    Private Sub frmWizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.BackColor = My.Settings.Frm_Color
+        ' The code only ever shows these when needed; mtxt1 holds the CREATE statement.
+        For Each c As Control In New Control() {lblMandatoryDelimiter, lblMandatorySourceData, lblMandatoryValidate, lblMandatoryCurrentTables, lblMandatoryable, lblCongratulation, lblPbCreateTable, pbCreateTable, pbLoad, mtxt1}
+            c.Visible = False
+        Next
+        cboCurrentTables.Enabled = False
+        txtCBOther.Enabled = False
+        btnNew.Enabled = False
+        rb1.Checked = True
+        cbLet.Checked = True
+        rbKey1.Checked = True
+        cbColumnHeader.Checked = True
+        ' Nud2 is a 1-based column number.
+        Nud2.Minimum = 1
+        With lv1
+            .View = View.Details
+            .SmallImageList = imgList
+            .Columns.Add("Item", 110)
+            .Columns.Add("Value", 200)
+        End With
+        tcMain.SelectedIndex = 0
+    End Sub
+
+    Private Sub frmWizard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' Once started, the import cannot be cancelled.
+        If e.KeyCode = Keys.Escape AndAlso Not (tmr1.Enabled Or tmr2.Enabled Or tmr3.Enabled Or tmr4.Enabled) Then
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub frmWizard_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        hp1.HelpNamespace = Application.StartupPath & "\dochelp.chm"
+        Help.ShowHelp(Me, hp1.HelpNamespace)
+    End Sub
+
+    ' The format buttons only choose the file; Generate Preview reads it.
+    Private Sub btnImportFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportCSV.Click, btnImportText.Click, btnXML.Click
+        Dim format As String = If(sender Is btnXML, "XML", If(sender Is btnImportText, "TXT", "CSV"))
+        Dim ofd As New OpenFileDialog
+        ofd.Filter = format & " files (*." & format.ToLower & ")|*." & format.ToLower
+        ofd.RestoreDirectory = True
+        If ofd.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        txtInputFile.Text = ofd.FileName
+        My.Settings.Wizard_Import_Format = format
+        gbDelimiter.Enabled = format <> "XML"
+        gbStartRow.Enabled = format <> "XML"
+        lblMandatorySourceData.Visible = False
+        clear_preview()
+    End Sub
+
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+        If txtInputFile.Text = "" Then
+            lblMandatorySourceData.Visible = True
+            Exit Sub
+        End If
+        If gbDelimiter.Enabled AndAlso Not (cbDelComma.Checked Or cbDelPoint.Checked Or cbDelTab.Checked Or cbDelSpace.Checked Or (cbDelOther.Checked And txtCBOther.Text <> "")) Then
+            lblMandatoryDelimiter.Visible = True
+            Exit Sub
+        End If
+        lblMandatorySourceData.Visible = False
+        lblMandatoryDelimiter.Visible = False
+        tcMain.SelectedIndex = 1
+    End Sub
+
+    ' Exactly one delimiter stays checked.
+    Private Sub cbDel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelComma.CheckedChanged, cbDelPoint.CheckedChanged, cbDelTab.CheckedChanged, cbDelSpace.CheckedChanged, cbDelOther.CheckedChanged
+        If sender.Checked Then
+            For Each cb As CheckBox In New CheckBox() {cbDelComma, cbDelPoint, cbDelTab, cbDelSpace, cbDelOther}
+                If cb IsNot sender Then cb.Checked = False
+            Next
+            lblMandatoryDelimiter.Visible = False
+        End If
+        txtCBOther.Enabled = cbDelOther.Checked
+        clear_preview()
+    End Sub
+
+    ' import_data starts reading at line nud1 either way, so with a header the data starts at 1.
+    Private Sub cbColumnHeader_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbColumnHeader.CheckedChanged
+        nud1.Minimum = If(cbColumnHeader.Checked, 1, 0)
+        nud1.Value = nud1.Minimum
+        clear_preview()
+    End Sub
+
+    Private Sub clear_preview()
+        dgv1Import.DataSource = Nothing
+        bn1.BindingSource = Nothing
+    End Sub
+
+    Private Sub btnGeneratePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGeneratePreview.Click
+        clear_preview()
+        If gbDelimiter.Enabled AndAlso Not cbDelTab.Checked Then
+            If cbDelComma.Checked Then import_txt_comma_header()
+            If cbDelPoint.Checked Then import_txt_Header_point()
+            If cbDelSpace.Checked Then import_txt_space_header()
+            If cbDelOther.Checked Then import_txt_other_header()
+        Else
+            ' XML, and Tab, which has no loader of its own above.
+            Try
+                Dim dt As DataTable
+                If gbDelimiter.Enabled Then
+                    dt = import_data(txtInputFile.Text, cbColumnHeader.Checked, vbTab, System.Convert.ToInt32(nud1.Value))
+                Else
+                    Dim ds As New DataSet
+                    Dim xmlSettings As New System.Xml.XmlReaderSettings()
+                    xmlSettings.DtdProcessing = System.Xml.DtdProcessing.Ignore
+                    xmlSettings.XmlResolver = Nothing
+                    Using xmlRead As System.Xml.XmlReader = System.Xml.XmlReader.Create(txtInputFile.Text, xmlSettings)
+                        ds.ReadXml(xmlRead)
+                    End Using
+                    dt = ds.Tables(0)
+                End If
+                Dim bs1 As New BindingSource
+                bs1.DataSource = dt
+                bn1.BindingSource = bs1
+                dgv1Import.DataSource = bs1
+                setrownumber(dgv1Import)
+            Catch ex As Exception
+                MsgBox("The file cannot be imported" & vbNewLine & "Cause : " & ex.Message)
+            End Try
+        End If
+        lblMandatoryValidate.Visible = False
+        Nud2.Maximum = Max(1, dgv1Import.ColumnCount)
+    End Sub
+
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
+        txtInputFile.Text = ""
+        txtTableName.Text = ""
+        lv1.Items.Clear()
+        clear_preview()
+        lblCongratulation.Visible = False
+        btnBack5.Enabled = True
+        btnNew.Enabled = False
+        tcMain.SelectedIndex = 0
+    End Sub
+#End Region
+
+#Region "Import without a key column, with a generated key, or into an existing table"
+    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.3.vb).
+    Private Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
+        Return frmSelectionPanel.Decrypt(EncryptedString, Keys)
+    End Function
+
+    ' New table for tmr2 and tmr3: the grid's columns, and for rbKey1 first a generated key column
+    ' whose name clashes with none of them.
+    Private Sub create_table_schema_Timer2()
+        Try
+            Dim key As String = "id"
+            While dgv1Import.Columns.Cast(Of DataGridViewColumn).Any(Function(c) c.HeaderText.ToLowerInvariant = key)
+                key &= "_"
+            End While
+            Dim cols As New List(Of String)
+            If rbKey1.Checked Then cols.Add(quote_identifier(key) & " bigserial Primary key")
+            For Each c As DataGridViewColumn In dgv1Import.Columns
+                cols.Add(quote_identifier(c.HeaderText) & " varchar(250)")
+            Next
+            mtxt1.Text = "Create table " & quote_table_name(txtTableName.Text) & " (" & String.Join(", ", cols) & ")"
+            Using cnn As New NpgsqlConnection(Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432"))
+                cnn.Open()
+                cmd = New NpgsqlCommand(mtxt1.Text, cnn)
+                cmd.ExecuteNonQuery()
+            End Using
+        Catch ex As Exception
+            stop_import()
+            MsgBox("Error creating table, please check this error:" & vbNewLine & ex.Message.ToString, MsgBoxStyle.Critical, "Data import")
+        End Try
+    End Sub
+
+    Private Sub fill_table_schema_Timer2()
+        Try
+            insert_preview(txtTableName.Text)
+        Catch ex As Exception
+            stop_import()
+            MsgBox("Error updating table" & vbNewLine & "Cause: " & ex.Message.ToString, MsgBoxStyle.Critical, "Data import")
+            ' This run created the table, so dropping it leaves nothing behind.
+            Using cnn As New NpgsqlConnection(Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432"))
+                cnn.Open()
+                cmd = New NpgsqlCommand("Drop table " & quote_table_name(txtTableName.Text), cnn)
+                cmd.ExecuteNonQuery()
+                MsgBox("All changes were rolled back", MsgBoxStyle.Critical, "Data import")
+            End Using
+        End Try
+    End Sub
+
+    ' Inserts the preview rows (all but the grid's new row) into the grid's columns of table, so a
+    ' generated key or any other column of the table is left to its default. The rows take the
+    ' table's column types, so text from the file fills typed columns of an existing table.
+    Private Sub insert_preview(ByVal table As String)
+        Dim cols As New List(Of String)
+        For Each c As DataGridViewColumn In dgv1Import.Columns
+            cols.Add(quote_identifier(c.HeaderText))
+        Next
+        Using cnn As New NpgsqlConnection(Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432"))
+            adap = New NpgsqlDataAdapter("SELECT " & String.Join(", ", cols) & " FROM " & quote_table_name(table) & " WHERE false", cnn)
+            cmdb = New NpgsqlCommandBuilder(adap)
+            Dim dtData As New DataTable
+            adap.Fill(dtData)
+            For i As Integer = 0 To dgv1Import.RowCount - 2
+                Dim dr As DataRow = dtData.NewRow
+                For j As Integer = 0 To cols.Count - 1
+                    dr(j) = dgv1Import.Rows(i).Cells(j).Value
+                Next
+                dtData.Rows.Add(dr)
+            Next
+            adap.InsertCommand = cmdb.GetInsertCommand
+            adap.Update(dtData)
+        End Using
+    End Sub
+
+    Private Sub stop_import()
+        tmr2.Stop()
+        tmr3.Stop()
+        tmr4.Stop()
+        pbCreateTable.Visible = False
+        pbCreateTable.Value = 0
+        lblPbCreateTable.Visible = False
+        pbLoad.Visible = False
+        enable_button()
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as tmr2_Tick for appending to the table chosen in cboCurrentTables: nothing is
+    ''' created, and on failure nothing is dropped.
+    ''' </summary>
+    Private Sub tmr4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr4.Tick
+        pbCreateTable.Increment(1)
+        pbCreateTable.Minimum = 0
+        pbCreateTable.Maximum = 300
+        pbCreateTable.Visible = True
+        lblPbCreateTable.Visible = True
+        pbLoad.Visible = True
+        suspend_button()
+        Select Case pbCreateTable.Value
+            Case 10
+                lblPbCreateTable.Text = "Getting data from preview ... "
+                Threading.Thread.Sleep(500)
+            Case 140
+                lblPbCreateTable.Text = "Updating content of table ... "
+                Threading.Thread.Sleep(500)
+                Try
+                    insert_preview(cboCurrentTables.SelectedItem.ToString)
+                Catch ex As Exception
+                    stop_import()
+                    MsgBox("Error updating table" & vbNewLine & "Cause: " & ex.Message.ToString, MsgBoxStyle.Critical, "Data import")
+                End Try
+            Case 260
+                lblPbCreateTable.Text = "Finishing import ... "
+            Case 300
+                stop_import()
                 lblCongratulation.Visible = True
         End Select
         enable_button()
