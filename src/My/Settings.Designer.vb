@@ -863,6 +863,30 @@ Namespace My
                 Me("RowHeight") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1:2121/")>  _
+        Public Property Licence_Server_FTP() As String
+            Get
+                Return CType(Me("Licence_Server_FTP"),String)
+            End Get
+            Set
+                Me("Licence_Server_FTP") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8086/version")>  _
+        Public Property Update_Server_Url() As String
+            Get
+                Return CType(Me("Update_Server_Url"),String)
+            End Get
+            Set
+                Me("Update_Server_Url") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
