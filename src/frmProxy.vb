@@ -7,10 +7,11 @@ Public Class frmProxy
     End Sub
 
     ' The licence server is reached through this proxy ("host:port") while "Use a proxy" is checked.
+    ' Proxy_FTP stays unset: a WebProxy cannot be saved through the settings (Save throws), so
+    ' Validation builds the proxy from ServerPort_Proxy.
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         My.Settings.Proxy_Bool_FTP = chkUseProxy.Checked
         My.Settings.ServerPort_Proxy = txtServerPort.Text
-        My.Settings.Proxy_FTP = If(chkUseProxy.Checked, New Net.WebProxy(txtServerPort.Text), Nothing)
         My.Settings.Save()
         Me.Close()
     End Sub

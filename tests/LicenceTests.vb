@@ -1,0 +1,88 @@
+Imports System.Net
+Imports System.Reflection
+
+' Issue 8 / job 57: the trial and activation against the refusing licence-server stand-in; job 52: frmProxy.
+Public Class LicenceTests
+
+    ' Settings of a PC whose trial is not activated, talking to a freshly started refusing server.
+    Private Sub Fresh(Optional day As Integer = 0, Optional month As Integer = 0, Optional year As Integer = 0)
+        Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
+        Settings.Update_Server_Url = "http://127.0.0.1:1/"
+        Settings.Copy_Activated_Validation = False
+        Settings.Product_Key_Validation = ""
+        Settings.Proxy_Bool_FTP = False
+        Settings.Day_Validation = day
+        Settings.Month_Validation = month
+        Settings.Year_Validation = year
+        Settings.Save()
+    End Sub
+
+    <Test>
+    Public Sub FirstStartKeepsTrialAndTryGoesOnToMainWindow()
+        Fresh()
+        StartMain()
+        ' At a first start tmr3 only records the day; it opens no frmvalidate.
+        WaitFor(Function() Settings.Day_Validation = Date.Now.Day, 10000)
+        Assert.IsFalse(Application.OpenForms.OfType(Of frmvalidate)().Any())
+        TestApp.Main.tsmiTrial.PerformClick()
+        Dim v = Application.OpenForms.OfType(Of frmvalidate)().Single()
+        Assert.AreEqual("Remaining day(s) of trial : 30", v.lblRemainingDays.Text)
+        v.btnTrial.PerformClick()
+        Pump(200)
+        Assert.IsTrue(v.IsDisposed OrElse Not v.Visible)
+        Assert.IsTrue(TestApp.Main.Visible)
+    End Sub
+
+    <Test>
+    Public Sub ActivatingThroughRefusingServerShowsErrorAndStaysInactive()
+        Fresh(Date.Now.Day, Date.Now.Month, Date.Now.Year)
+        Try
+            Dim v As New frmvalidate
+            v.Show()
+            v.txtProductKey.Text = CType(GetType(frmvalidate).GetField("keys", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(v), String())(0)
+            AnswerMessageBoxes()
+            v.btnActive.PerformClick()
+            Assert.Contains("Server cannot be reached. Try to use Proxy Settings", Messages)
+            Assert.IsFalse(Settings.Copy_Activated_Validation)
+            Assert.IsTrue(v.btnActive.Enabled)
+        Finally
+            Settings.Product_Key_Validation = ""
+            Settings.Save()
+        End Try
+    End Sub
+
+    ' The dialog's FormClosing calls Application.ExitThread while Try is disabled (under Mono that
+    ' does not end the application framework's loop: see the report).
+    <Test>
+    Public Sub RunOutTrialDisablesTry()
+        ' Day 1 of a 31-day month before this one: the code counts the 30 days as gone.
+        Fresh(1, If(Date.Now.Month = 1, 3, 1), Date.Now.Year - 1)
+        Dim v As New frmvalidate
+        v.Show()
+        Assert.IsFalse(v.btnTrial.Enabled)
+        Assert.AreEqual("Please provide a product key.", v.lblRemainingDays.Text)
+        v.Close()
+        Assert.IsTrue(v.IsDisposed)
+    End Sub
+
+    <Test>
+    Public Sub ProxySettingsReachLicenceRequests()
+        Fresh(Date.Now.Day, Date.Now.Month, Date.Now.Year)
+        Try
+            Dim p As New frmProxy
+            p.Show()
+            p.chkUseProxy.Checked = True
+            p.txtServerPort.Text = "127.0.0.1:3128"
+            p.btnOK.PerformClick()
+            Dim req = CType(GetType(Validation).GetMethod("Ftp", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, New Object() {"PERIODGRACE.CSV", "RETR"}), FtpWebRequest)
+            Assert.AreEqual("http://127.0.0.1:3128/", req.Proxy.GetProxy(req.RequestUri).ToString())
+            Settings.Reload()
+            Assert.IsTrue(Settings.Proxy_Bool_FTP)
+            Assert.AreEqual("127.0.0.1:3128", Settings.ServerPort_Proxy)
+        Finally
+            Settings.Proxy_Bool_FTP = False
+            Settings.ServerPort_Proxy = ""
+            Settings.Save()
+        End Try
+    End Sub
+End Class
