@@ -579,19 +579,18 @@ Public Class frmSettings
             If cb1.Checked = True Then
                 'Current User check
                 Dim regkey1 As Microsoft.Win32.RegistryKey
-                ' With True the key opens writable. If the key is missing, OpenSubKey returns
-                ' Nothing and the resulting exception shows the error box.
-                regkey1 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                ' CreateSubKey opens the key writable, creating it where it is missing (Mono's registry).
+                regkey1 = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
                 regkey1.SetValue(exe_name, exe_path)
                 regkey1.Close()
             ElseIf cb2.Checked = True Then
                 Dim regkey2 As Microsoft.Win32.RegistryKey
-                regkey2 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                regkey2 = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
                 regkey2.SetValue(exe_name, exe_path)
                 regkey2.Close()
             Else
                 Dim regkey3 As Microsoft.Win32.RegistryKey
-                regkey3 = Registry.CurrentUser.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                regkey3 = Registry.CurrentUser.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
                 regkey3.DeleteValue(exe_name, False)
                 regkey3.Close()
             End If
