@@ -144,8 +144,8 @@ Partial Public Class frmSelectionPanel
 
         tt1.SetToolTip(btnSave1, "Save function (CTRL+S)" & vbCrLf & "Saves your changes made on the current table." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnReload, "Reload function (F5)" & vbCrLf & "Loads latest changes made on the current table." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
-        tt1.SetToolTip(btnAddUser, "Change Server (ATL+S)" & vbCrLf & "Changes the current server to another different server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
-        tt1.SetToolTip(btnDeleteUser, "Change Database" & vbCrLf & "Changes the current database to another different  database." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please please press F1")
+        tt1.SetToolTip(btnAddUser, "Add user function" & vbCrLf & "Creates a new user on the current server and changes its password or privileges." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
+        tt1.SetToolTip(btnDeleteUser, "Delete user function" & vbCrLf & "Deletes a user on the current server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnAddDb, "Add Database function" & vbCrLf & "Adds new database to the current server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnDeleteDb, "Delete Database function" & vbCrLf & "Deletes database on the current server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnSearchWord, "Search function" & vbCrLf & "Searches whole word for each cell on current table." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
