@@ -203,7 +203,7 @@ Public Class table_update
                     txtpreview.Text &= " " & "(" & txtlength.Text & ")"
                 End If
                 If cbNotNull.Checked = True Then
-                    txtpreview.Text &= " " & "SET NOT NULL"
+                    txtpreview.Text &= " " & "NOT NULL"
                 End If
                 If cbPK.Checked = True Then
                     txtpreview.Text = txtcolumn.Text
@@ -220,7 +220,7 @@ Public Class table_update
                     txtpreview.Text &= " " & "(" & txtlength.Text & ")"
                 End If
                 If cbNotNull.Checked = True Then
-                    txtpreview.Text &= " SET NOT NULL"
+                    txtpreview.Text &= ", ALTER COLUMN " & txtcolumn.Text & " SET NOT NULL"
                 End If
                 If cbPK.Checked = True Then
                     txtpreview.Text = txtcolumn.Text

@@ -1,0 +1,117 @@
+' Jobs 15, 17, 47, 48 and 49: rows added through "Advanced Add Row" and saved, a primary key added
+' when saving fails without one, and the Management "Tables" dialogs (create, delete, update).
+Public Class TableDdlTests
+
+    ' Job 15: frmAddRow adds the rows asked for; the main Save (job 17) writes them.
+    <Test>
+    Public Sub AdvancedAddRowAddsRowsThatSaveWrites()
+        MakeTable("h5_addrow", "a:1", "b:2")
+        Dim m = StartMain()
+        OpenTable("h5_addrow")
+        AnswerMessageBoxes(DialogResult.Yes)
+        OnDialog(Of frmAddRow)(Sub(f)
+                                   f.rbAddN.Checked = True
+                                   f.nudCount.Value = 3
+                                   f.btnApply.PerformClick()
+                               End Sub)
+        m.AdvancedToolStripMenuItem.PerformClick()
+        Assert.AreEqual(5, Grid().Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        For i = 2 To 4
+            Grid().Rows(i).Cells("name").Value = "n" & i
+        Next
+        m.btnSave1.PerformClick()
+        WaitFor(Function() CLng(Scalar("SELECT count(*) FROM public.h5_addrow")) = 5, 15000)
+        Assert.AreEqual(3L, Scalar("SELECT count(*) FROM public.h5_addrow WHERE name LIKE 'n%'"))
+    End Sub
+
+    ' Job 17: saving edits to a table without a key offers frmPrimaryKey; after it added the key
+    ' and the table was reloaded, the next save writes the edit.
+    <Test>
+    Public Sub SaveWithoutKeyAddsPrimaryKeyThenSaves()
+        Sql("DROP TABLE IF EXISTS public.h5_nokey")
+        Sql("CREATE TABLE public.h5_nokey (name varchar(50), qty integer)")
+        Sql("INSERT INTO public.h5_nokey VALUES ('a', 1), ('b', 2)")
+        Dim m = StartMain()
+        OpenTable("h5_nokey")
+        AnswerMessageBoxes(DialogResult.Yes)
+        OnDialog(Of frmPrimaryKey)(Sub(f)
+                                       f.rbNewColumn.Checked = True
+                                       f.txtColumnName.Text = "id"
+                                       f.btnApply.PerformClick()
+                                   End Sub)
+        Grid().Rows(0).Cells("qty").Value = 10
+        m.btnSave1.PerformClick()
+        WaitFor(Function() Grid() IsNot Nothing AndAlso Grid().Columns.Contains("id"), 20000)
+        Assert.AreEqual("id", Scalar("SELECT a.attname FROM pg_index i JOIN pg_attribute a ON a.attrelid = i.indrelid AND a.attnum = i.indkey[0] WHERE i.indrelid = 'public.h5_nokey'::regclass AND i.indisprimary"))
+        Pump(500)
+        Dim row = Grid().Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("name").Value) = "b")
+        row.Cells("qty").Value = 20
+        m.btnSave1.PerformClick()
+        WaitFor(Function() CInt(Scalar("SELECT qty FROM public.h5_nokey WHERE name = 'b'")) = 20, 15000)
+    End Sub
+
+    ' Job 47: table_new builds CREATE TABLE in the current schema from the column grid and runs it.
+    <Test>
+    Public Sub CreateTableThroughTableNew()
+        Sql("DROP TABLE IF EXISTS public.h5_made")
+        Login()
+        AnswerMessageBoxes()
+        Dim preview = ""
+        OnDialog(Of table_new)(Sub(f) f.BeginInvoke(Sub()
+                                                        f.txtTableName.Text = "h5_made"
+                                                        f.nudColumns.Value = 2
+                                                        f.dgvColumns.Rows(0).SetValues("code", "integer", "", True, True)
+                                                        f.dgvColumns.Rows(1).SetValues("label", "character varying", "30", False, False)
+                                                        f.btnCreate.PerformClick()
+                                                        preview = f.txtpreview.Text
+                                                        f.Close()
+                                                    End Sub))
+        TestApp.Main.CreateToolStripMenuItem.PerformClick()
+        StringAssert.StartsWith("CREATE TABLE ""public"".""h5_made""", preview)
+        Dim cols = Table("SELECT column_name, data_type, character_maximum_length, is_nullable FROM information_schema.columns WHERE table_schema = 'public' AND table_name = 'h5_made' ORDER BY ordinal_position")
+        Assert.AreEqual(2, cols.Rows.Count)
+        Assert.AreEqual("integer|NO", cols.Rows(0)("data_type") & "|" & cols.Rows(0)("is_nullable"))
+        Assert.AreEqual("character varying|30", cols.Rows(1)("data_type") & "|" & cols.Rows(1)("character_maximum_length"))
+        Assert.AreEqual(1L, Scalar("SELECT count(*) FROM information_schema.table_constraints WHERE table_name = 'h5_made' AND constraint_type = 'PRIMARY KEY'"))
+    End Sub
+
+    ' Job 48: table_delete drops the table chosen in its tree.
+    <Test>
+    Public Sub DeleteTableThroughTableDelete()
+        MakeTable("h5_drop", "a:1")
+        Login()
+        AnswerMessageBoxes(DialogResult.Yes)
+        OnDialog(Of table_delete)(Sub(f) f.BeginInvoke(Sub()
+                                                           f.TreeView1.SelectedNode = FindNode(f, "h5_drop")
+                                                           f.btnAdd.PerformClick()
+                                                           f.Close()
+                                                       End Sub))
+        TestApp.Main.DeleteToolStripMenuItem.PerformClick()
+        Assert.AreEqual(0L, Scalar("SELECT count(*) FROM information_schema.tables WHERE table_name = 'h5_drop'"))
+    End Sub
+
+    ' Job 49: table_update adds a NOT NULL column with a length to the current table.
+    <Test>
+    Public Sub AddColumnThroughTableUpdate()
+        MakeTable("h5_upd")
+        Login()
+        Settings.Login_Table_Cnn = "h5_upd"
+        AnswerMessageBoxes()
+        OnDialog(Of table_update)(Sub(f) f.BeginInvoke(Sub()
+                                                           f.rbAdd.Checked = True
+                                                           f.btnSelect.PerformClick()
+                                                           f.txtcolumn.Text = "note"
+                                                           f.cboDataType.SelectedItem = "character varying"
+                                                           f.txtlength.Text = "20"
+                                                           f.cbNotNull.Checked = True
+                                                           f.btnAdd.PerformClick()
+                                                           f.btnAdd1.PerformClick()
+                                                           f.btnExecute.PerformClick()
+                                                           f.Close()
+                                                       End Sub))
+        TestApp.Main.UpdateToolStripMenuItem.PerformClick()
+        Dim col = Table("SELECT data_type, character_maximum_length, is_nullable FROM information_schema.columns WHERE table_name = 'h5_upd' AND column_name = 'note'")
+        Assert.AreEqual(1, col.Rows.Count, "column added")
+        Assert.AreEqual("character varying|20|NO", col.Rows(0)(0) & "|" & col.Rows(0)(1) & "|" & col.Rows(0)(2))
+    End Sub
+End Class
