@@ -2,20 +2,37 @@
 ' when saving fails without one, and the Management "Tables" dialogs (create, delete, update).
 Public Class TableDdlTests
 
+    ' Opens a table of public in the main window. open_after_first draws the schema chart before it
+    ' fills the trees, and Mono's chart library fails there (job 5), so the table tree is filled here
+    ' when it stays empty.
+    Private Function OpenInMain(name As String) As frmSelectionPanel
+        Dim m = StartMain()
+        m.cboSelectdb.SelectedItem = "public"
+        Try
+            WaitFor(Function() Not m.TmrAfterFirst.Enabled, 20000)
+        Catch ex As MissingMethodException
+        End Try
+        If FindNode(m.TCTreev, name) Is Nothing Then
+            m.GetType().GetMethod("tree_tables", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, Nothing)
+        End If
+        Settings.Str_Rows_Show = "1000"
+        OpenTable(name)
+        Return m
+    End Function
+
     ' Job 15: frmAddRow adds the rows asked for; the main Save (job 17) writes them.
     <Test>
     Public Sub AdvancedAddRowAddsRowsThatSaveWrites()
         MakeTable("h5_addrow", "a:1", "b:2")
-        Dim m = StartMain()
-        OpenTable("h5_addrow")
+        Dim m = OpenInMain("h5_addrow")
         AnswerMessageBoxes(DialogResult.Yes)
-        OnDialog(Of frmAddRow)(Sub(f)
-                                   f.rbAddN.Checked = True
-                                   f.nudCount.Value = 3
-                                   f.btnApply.PerformClick()
-                               End Sub)
+        OnDialog(Of frmAddRow)(Sub(f) f.BeginInvoke(Sub()
+                                                       f.rbAddN.Checked = True
+                                                       f.nudCount.Value = 3
+                                                       f.btnApply.PerformClick()
+                                                   End Sub))
         m.AdvancedToolStripMenuItem.PerformClick()
-        Assert.AreEqual(5, Grid().Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        Assert.AreEqual(5, CType(Settings.DataSourceBindingSource.List, DataView).Table.Rows.Count)
         For i = 2 To 4
             Grid().Rows(i).Cells("name").Value = "n" & i
         Next
@@ -31,14 +48,13 @@ Public Class TableDdlTests
         Sql("DROP TABLE IF EXISTS public.h5_nokey")
         Sql("CREATE TABLE public.h5_nokey (name varchar(50), qty integer)")
         Sql("INSERT INTO public.h5_nokey VALUES ('a', 1), ('b', 2)")
-        Dim m = StartMain()
-        OpenTable("h5_nokey")
+        Dim m = OpenInMain("h5_nokey")
         AnswerMessageBoxes(DialogResult.Yes)
-        OnDialog(Of frmPrimaryKey)(Sub(f)
-                                       f.rbNewColumn.Checked = True
-                                       f.txtColumnName.Text = "id"
-                                       f.btnApply.PerformClick()
-                                   End Sub)
+        OnDialog(Of frmPrimaryKey)(Sub(f) f.BeginInvoke(Sub()
+                                                           f.rbNewColumn.Checked = True
+                                                           f.txtColumnName.Text = "id"
+                                                           f.btnApply.PerformClick()
+                                                       End Sub))
         Grid().Rows(0).Cells("qty").Value = 10
         m.btnSave1.PerformClick()
         WaitFor(Function() Grid() IsNot Nothing AndAlso Grid().Columns.Contains("id"), 20000)
