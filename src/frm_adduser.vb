@@ -133,13 +133,13 @@ Public Class frm_adduser
             Dim clases As String
             clases = ""
             If cbCreateDB1.Checked = True And cbCreateUser1.Checked = True Then
-                clases += "CREATEDB CREATEUSER"
+                clases += "CREATEDB CREATEROLE"
             ElseIf cbCreateDB1.Checked = True Then
                 clases += "CREATEDB"
             ElseIf cbCreateUser1.Checked = True Then
-                clases += "CREATEUSER"
+                clases += "CREATEROLE"
             Else
-                clases += "NOCREATEUSER NOCREATEDB"
+                clases += "NOCREATEROLE NOCREATEDB"
             End If
 
             Dim validity_A_add As String
@@ -166,13 +166,13 @@ Public Class frm_adduser
             Dim clases As String
             clases = ""
             If cbCreateDB1.Checked = True And cbCreateUser1.Checked = True Then
-                clases += "CREATEDB CREATEUSER"
+                clases += "CREATEDB CREATEROLE"
             ElseIf cbCreateDB1.Checked = True Then
                 clases += "CREATEDB"
             ElseIf cbCreateUser1.Checked = True Then
-                clases += "CREATEUSER"
+                clases += "CREATEROLE"
             Else
-                clases += "NOCREATEUSER NOCREATEDB"
+                clases += "NOCREATEROLE NOCREATEDB"
             End If
 
             Dim validity_Val_add As String
@@ -223,13 +223,13 @@ Public Class frm_adduser
             Dim clases As String
             clases = ""
             If cbCreateDB.Checked = True And cbCreateUser.Checked = True Then
-                clases += "CREATEDB CREATEUSER"
+                clases += "CREATEDB CREATEROLE"
             ElseIf cbCreateDB.Checked = True Then
                 clases += "CREATEDB"
             ElseIf cbCreateUser.Checked = True Then
-                clases += "CREATEUSER"
+                clases += "CREATEROLE"
             Else
-                clases += "NOCREATEUSER NOCREATEDB"
+                clases += "NOCREATEROLE NOCREATEDB"
             End If
 
             Dim str As String
