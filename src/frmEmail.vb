@@ -24,12 +24,12 @@ Public Class frmEmail
 
                 Cursor = Cursors.WaitCursor
 
-                Dim sendMail As New SmtpClient("smtp.gmail.com", 587)
+                Dim sendMail As New SmtpClient(My.Settings.Smtp_Server, My.Settings.Smtp_Port)
                 Dim mail As New MailMessage()
 
                 sendMail.DeliveryMethod = SmtpDeliveryMethod.Network
                 sendMail.Credentials = New NetworkCredential("helpdesk@mail.example", "<SMTP_PASSWORD>")
-                sendMail.EnableSsl = True
+                sendMail.EnableSsl = My.Settings.Smtp_Ssl
 
                 mail.From = New MailAddress("helpdesk@mail.example")
                 mail.To.Add("helpdesk@mail.example")

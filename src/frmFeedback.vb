@@ -46,12 +46,12 @@ Public Class frmFeedback
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' Port 587 with EnableSsl upgrades the connection through STARTTLS.
-            smtp = New SmtpClient("smtp.gmail.com", 587)
+            smtp = New SmtpClient(My.Settings.Smtp_Server, My.Settings.Smtp_Port)
             mail = New MailMessage
 
             smtp.DeliveryMethod = SmtpDeliveryMethod.Network
             smtp.Credentials = New NetworkCredential("sender@mailbox.example", "YOUR_SMTP_PASSWORD")
-            smtp.EnableSsl = True
+            smtp.EnableSsl = My.Settings.Smtp_Ssl
             mail.From = New MailAddress("sender@mailbox.example")
             mail.To.Add("sender@mailbox.example")
 

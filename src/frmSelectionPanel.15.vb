@@ -35,10 +35,7 @@ Partial Public Class frmSelectionPanel
                 dst.Tables(0).Rows.Add(drw)
             Next
 
-            ' CreateInstance throws if this COM class is not registered, which ends up in the
-            ' Catch and shows the error message.
-            Dim ID As Type = Type.GetTypeFromCLSID(New Guid("00024500-0000-0000-C000-000000000046"))
-            Dim ep As Excel.Application = Activator.CreateInstance(ID)
+            Dim ep As New Excel.Application
 
             Dim WB As Excel.Workbook = ep.Workbooks.Add
             Dim WS As Excel.Worksheet = WB.ActiveSheet

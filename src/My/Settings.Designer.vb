@@ -863,6 +863,42 @@ Namespace My
                 Me("RowHeight") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("smtp.gmail.com")>  _
+        Public Property Smtp_Server() As String
+            Get
+                Return CType(Me("Smtp_Server"),String)
+            End Get
+            Set
+                Me("Smtp_Server") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("587")>  _
+        Public Property Smtp_Port() As Integer
+            Get
+                Return CType(Me("Smtp_Port"),Integer)
+            End Get
+            Set
+                Me("Smtp_Port") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+        Public Property Smtp_Ssl() As Boolean
+            Get
+                Return CType(Me("Smtp_Ssl"),Boolean)
+            End Get
+            Set
+                Me("Smtp_Ssl") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
