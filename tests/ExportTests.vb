@@ -1,0 +1,52 @@
+Imports ClosedXML.Excel
+
+' Jobs 34 and 35 (issue 9): exports to .xlsx through the Excel stand-in, read back with ClosedXML.
+Public Class ExportTests
+    <Test>
+    Public Sub ExportsWholeTableToXlsxFromExportOption()
+        TestApp.MakeTable("h9_exp", "apple:3", "pear:5")
+        Open("h9_exp")
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_exp.xlsx")
+        IO.File.Delete(file)
+        AnswerFileDialog(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.OnDialog(Of frmExportOption)(Sub(f)
+                                                 f.lv1.Items(0).Focused = True
+                                                 f.rb2.Checked = True
+                                                 f.BeginInvoke(Sub()
+                                                                   f.btnApply.PerformClick()
+                                                                   f.Close()
+                                                               End Sub)
+                                             End Sub)
+        TestApp.Main.cmsExcel.PerformClick()
+        Dim ws = New XLWorkbook(file).Worksheet(1)
+        Assert.AreEqual("name", ws.Cell(2, 2).GetString())
+        Assert.AreEqual("pear", ws.Cell(4, 2).GetString())
+        Assert.AreEqual(5, ws.Cell(4, 3).GetDouble())
+    End Sub
+
+    ' The main window on the public schema with the table open in the current tab.
+    ' Mono's first settings Save writes settings never read as empty, so rows per page is set
+    ' again here as the Rows combo sets it.
+    Friend Shared Sub Open(table As String)
+        TestApp.Settings.Str_Rows_Show = "1000"
+        TestApp.StartMain()
+        TestApp.Main.cboSelectdb.SelectedItem = "public"
+        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, table) IsNot Nothing, 20000)
+        TestApp.OpenTable(table)
+    End Sub
+
+    ' Answers the next Mono file dialog (save or open) with the given file.
+    Friend Shared Sub AnswerFileDialog(file As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Dim all = TestApp.AllControls(f).ToList()
+                               all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*")).Text = file
+                               all.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+End Class
