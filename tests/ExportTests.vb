@@ -25,11 +25,59 @@ Public Class ExportTests
         Assert.AreEqual(5, ws.Cell(4, 3).GetDouble())
     End Sub
 
+    <Test>
+    Public Sub ExportsColumnsGridFromItsMenu()
+        TestApp.MakeTable("h9_meta", "apple:3")
+        Open("h9_meta")
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_meta.xlsx")
+        IO.File.Delete(file)
+        AnswerFileDialog(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.Main.tcTabInsideTables.SelectedIndex = 1
+        TestApp.Main.ExportGridToolStripMenuItem.PerformClick()
+        Dim ws = New XLWorkbook(file).Worksheet(1)
+        Assert.IsTrue(ws.CellsUsed().Any(Function(c) c.GetString() = "qty"), "column qty listed")
+    End Sub
+
+    <Test>
+    Public Sub ExportsAdvancedSearchResult()
+        TestApp.MakeTable("h9_adv", "apple:3", "pear:5")
+        Open("h9_adv")
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_adv.xlsx")
+        IO.File.Delete(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.OnDialog(Of frmAdvancedSearch)(Sub(f)
+                                                   f.BeginInvoke(Sub()
+                                                                     f.cbo1.SelectedItem = "name"
+                                                                     f.cboFilter1.SelectedItem = "like"
+                                                                     f.txtValue1.Text = "pear"
+                                                                     f.btnAvSearch.PerformClick()
+                                                                     f.btnExport.PerformClick()
+                                                                     f.Close()
+                                                                 End Sub)
+                                               End Sub)
+        TestApp.OnDialog(Of frmAdSearchExport)(Sub(f)
+                                                   AnswerFileDialog(file)
+                                                   f.BeginInvoke(Sub()
+                                                                     f.lv1.Items(1).Focused = True
+                                                                     f.btnSearch.PerformClick()
+                                                                     f.Close()
+                                                                 End Sub)
+                                               End Sub)
+        TestApp.Main.btnOpenAdSearch.PerformClick()
+        Dim ws = New XLWorkbook(file).Worksheet(1)
+        Assert.AreEqual("name", ws.Cell(2, 2).GetString())
+        Assert.AreEqual("pear", ws.Cell(3, 2).GetString())
+        Assert.IsTrue(ws.Cell(4, 2).IsEmpty(), "only the found row")
+    End Sub
+
     ' The main window on the public schema with the table open in the current tab.
     ' Mono's first settings Save writes settings never read as empty, so rows per page is set
-    ' again here as the Rows combo sets it.
+    ' again here as the Rows combo sets it; the grid's BindingSource left in the settings by an
+    ' earlier test cannot be saved.
     Friend Shared Sub Open(table As String)
         TestApp.Settings.Str_Rows_Show = "1000"
+        TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
         TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, table) IsNot Nothing, 20000)
