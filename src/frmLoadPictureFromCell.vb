@@ -5,7 +5,7 @@ Imports Microsoft.Office.Interop
 
 Public Class frmLoadPictureFromCell
     Dim pathName As String = String.Empty
-    Dim fileName As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\picTemp.png"
+    Dim fileName As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "picTemp.png")
 
     Private Sub frmLoadPictureFromCell_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 

@@ -383,6 +383,10 @@ Partial Public Class frmSelectionPanel
         bn1.BindingSource = bs
         DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).DataSource = bs
         filter()
+        ' Mono's grid makes no column for array types: bytea columns get their image column here.
+        For Each c As DataColumn In dt.Columns
+            If c.DataType Is GetType(Byte()) Then DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Columns.Insert(c.Ordinal, New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName})
+        Next
 
         setrownumber(DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView))
         btnSave1.BackColor = Color.White

@@ -35,6 +35,53 @@ Public Class MailTests
         StringAssert.Contains("Nice tool", Decoded(mail))
     End Sub
 
+    <Test>
+    Public Sub PictureEmailWritesMessageWithImage()
+        Dim png = MailTests.MakePicture("h9_pic", Color.Red)
+        ExportTests.Open("h9_pic")
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook")
+        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir).Length, 0)
+        TestApp.OnDialog(Of frmLoadPictureFromCell)(Sub(f) f.BeginInvoke(Sub() f.ToolsToolStripMenuItemEmail.PerformClick()))
+        MailTests.DoubleClickPicture()
+        Dim files = Directory.GetFiles(dir).OrderBy(Function(x) File.GetLastWriteTime(x)).ToArray()
+        Assert.AreEqual(before + 1, files.Length, "message written")
+        Dim mail = File.ReadAllText(files.Last())
+        StringAssert.Contains("filename=""picTemp.png""", mail)
+        Dim b64 = mail.Split(New String() {"base64" & vbCrLf & vbCrLf}, StringSplitOptions.None)(1).Split("-"c)(0)
+        Using bm As New Bitmap(New MemoryStream(Convert.FromBase64String(b64)))
+            Assert.AreEqual(Color.Red.ToArgb(), bm.GetPixel(1, 1).ToArgb())
+        End Using
+    End Sub
+
+    ' A table name (id, pic bytea) whose one row holds a 4x3 PNG of the given colour; returns its bytes.
+    Friend Shared Function MakePicture(name As String, c As Color) As Byte()
+        Dim ms As New MemoryStream
+        Using bm As New Bitmap(4, 3)
+            Using g = Graphics.FromImage(bm)
+                g.Clear(c)
+            End Using
+            bm.Save(ms, Imaging.ImageFormat.Png)
+        End Using
+        TestApp.Sql("DROP TABLE IF EXISTS public." & name)
+        TestApp.Sql("CREATE TABLE public." & name & " (id serial PRIMARY KEY, pic bytea)")
+        Using cn As New NpgsqlConnection(TestApp.Cnn)
+            cn.Open()
+            Using cmd As New NpgsqlCommand("INSERT INTO public." & name & " (pic) VALUES (@p)", cn)
+                cmd.Parameters.AddWithValue("p", ms.ToArray())
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Return ms.ToArray()
+    End Function
+
+    ' Double-clicks the picture cell (row 0, column 1) of the table grid, as the user does.
+    Friend Shared Sub DoubleClickPicture()
+        Dim g = TestApp.Grid()
+        g.CurrentCell = g.Rows(0).Cells(1)
+        g.Rows(0).Cells(1).Selected = True
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, 0)})
+    End Sub
+
     Private Function StartServer() As SmtpServer
         Dim s As New SmtpServer(0, Path.Combine(Path.GetTempPath(), "h9_mail_" & Guid.NewGuid().ToString("N")))
         TestApp.Settings.Smtp_Server = "127.0.0.1"
