@@ -204,7 +204,7 @@ Partial Public Class frmSelectionPanel
         Return DS_Flipped
     End Function
 
-    Private Sub InFloatingTabToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InFloatingTabToolStripMenuItem.Click
+    Private Sub InFloatingTabToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         My.Settings.ds_Row_in_Windows = ds
         Dim vr As New frmVerticalRow
         vr.Show(Me)

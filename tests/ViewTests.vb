@@ -1,0 +1,104 @@
+' Jobs 22 and 29-33: the picture form, zoom, temporary styling, vertical rows, quick statistics and
+' window control, on a table opened in the main window.
+Public Class ViewTests
+    <Test>
+    Public Sub ReplacesPictureInBlobCell()
+        MailTests.MakePicture("h9_img", Color.Red)
+        ExportTests.Open("h9_img")
+        Dim png = Path.Combine(Path.GetTempPath(), "h9_blue.png")
+        Using bm As New Bitmap(2, 2)
+            bm.Save(png, Imaging.ImageFormat.Png)
+        End Using
+        TestApp.OnDialog(Of frmLoadPictureFromCell)(Sub(f)
+                                                        ExportTests.AnswerFileDialog(png)
+                                                        f.BeginInvoke(Sub()
+                                                                          f.btnLoad.PerformClick()
+                                                                          f.btnDownload.PerformClick()
+                                                                      End Sub)
+                                                    End Sub)
+        MailTests.DoubleClickPicture()
+        CollectionAssert.AreEqual(File.ReadAllBytes(png), TestApp.Grid().Rows(0).Cells(1).Value)
+    End Sub
+
+    <Test>
+    Public Sub ZoomsGridFontFromTrackbarAndMenu()
+        TestApp.MakeTable("h9_zoom", "a:1")
+        ExportTests.Open("h9_zoom")
+        ' The grid's BindingSource that opening put in the settings makes Save throw (see report).
+        TestApp.Settings.DataSourceBindingSource = Nothing
+        TestApp.Main.tbZoom.Value = 15
+        Raise(TestApp.Main.tbZoom, "OnScroll", EventArgs.Empty)
+        Assert.AreEqual(15, TestApp.Grid().DefaultCellStyle.Font.Size)
+        Assert.AreEqual("50 %", TestApp.Main.lblPercentZoom.Text)
+        Assert.AreEqual(15, CInt(TestApp.Settings.Str_Value_Zoom))
+        TestApp.Main.ZoomToolStripMenuItem1.PerformClick()
+        Assert.AreEqual(16, TestApp.Grid().DefaultCellStyle.Font.Size)
+    End Sub
+
+    <Test>
+    Public Sub ColoursSelectedCellBack()
+        TestApp.MakeTable("h9_col", "a:1", "b:2")
+        ExportTests.Open("h9_col")
+        Dim g = TestApp.Grid()
+        g.CurrentCell = g.Rows(1).Cells(1)
+        TestApp.Main.ColorDialog1.Color = Color.Red
+        AnswerDialogOk()
+        TestApp.Main.BackcolorCellToolStripMenuItem.PerformClick()
+        Assert.AreEqual(Color.Red.ToArgb(), g.Rows(1).Cells(1).Style.BackColor.ToArgb())
+        Assert.IsTrue(g.Rows(0).Cells(1).Style.BackColor.IsEmpty, "other cells keep theirs")
+    End Sub
+
+    <Test>
+    Public Sub ShowsRowsVerticallyInPanelAndFloatingWindow()
+        TestApp.MakeTable("h9_vert", "a:1", "b:2")
+        ExportTests.Open("h9_vert")
+        TestApp.Main.InConfrontedTabToolStripMenuItem.PerformClick()
+        Dim v = TestApp.Main.dgv1
+        Assert.AreEqual("name", v.Rows(1).Cells("Column Name").Value)
+        Assert.AreEqual("b", v.Rows(1).Cells("Record 2").Value)
+        TestApp.Main.ToolStripMenuItem9.PerformClick()
+        Dim f = Application.OpenForms.OfType(Of frmVerticalRow)().Single()
+        Assert.AreEqual("b", f.dgv1.Rows(1).Cells("Record 2").Value)
+    End Sub
+
+    <Test>
+    Public Sub SumsSelectedCellsInStatusLabel()
+        TestApp.MakeTable("h9_sum", "a:2", "b:4")
+        ExportTests.Open("h9_sum")
+        Dim g = TestApp.Grid()
+        g.ClearSelection()
+        g.CurrentCell = g.Rows(0).Cells(2)
+        g.Rows(1).Cells(2).Selected = True
+        Raise(g, "OnSelectionChanged", EventArgs.Empty)
+        StringAssert.Contains("Sum: 6", TestApp.Main.lblSumAvg.Text)
+        StringAssert.Contains("Avg: 3", TestApp.Main.lblSumAvg.Text)
+        StringAssert.Contains("Count: 2", TestApp.Main.lblSumAvg.Text)
+    End Sub
+
+    <Test>
+    Public Sub HidesAndShowsRibbon()
+        TestApp.Settings.DataSourceBindingSource = Nothing
+        TestApp.StartMain()
+        Dim m = TestApp.Main
+        m.btnhideMenu.PerformClick()
+        Assert.IsFalse(m.tbcMenu.Visible, "ribbon hidden")
+        m.btnShowMenu.PerformClick()
+        Assert.IsTrue(m.tbcMenu.Visible, "ribbon shown")
+    End Sub
+
+    Private Sub Raise(c As Object, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ' Clicks OK on the next Mono common dialog (colour, font).
+    Private Sub AnswerDialogOk()
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               TestApp.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+End Class
