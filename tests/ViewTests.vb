@@ -24,8 +24,6 @@ Public Class ViewTests
     Public Sub ZoomsGridFontFromTrackbarAndMenu()
         TestApp.MakeTable("h9_zoom", "a:1")
         ExportTests.Open("h9_zoom")
-        ' The grid's BindingSource that opening put in the settings makes Save throw (see report).
-        TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.Main.tbZoom.Value = 15
         Raise(TestApp.Main.tbZoom, "OnScroll", EventArgs.Empty)
         Assert.AreEqual(15, TestApp.Grid().DefaultCellStyle.Font.Size)
@@ -77,7 +75,6 @@ Public Class ViewTests
 
     <Test>
     Public Sub HidesAndShowsRibbon()
-        TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.StartMain()
         Dim m = TestApp.Main
         m.btnhideMenu.PerformClick()
