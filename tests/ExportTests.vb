@@ -72,18 +72,9 @@ Public Class ExportTests
     End Sub
 
     ' The main window on the public schema with the table open in the current tab.
-    ' The main window on the public schema with the table open in the current tab. Mono's first
-    ' settings Save writes settings never read as empty, so rows per page is set again as the Rows
-    ' combo sets it; the grid's BindingSource that opening puts in the settings cannot be saved
-    ' (every later Save throws), so it is cleared before and after.
     Friend Shared Sub Open(table As String)
-        TestApp.Settings.Str_Rows_Show = "1000"
-        TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, table) IsNot Nothing, 20000)
         TestApp.OpenTable(table)
-        TestApp.Settings.DataSourceBindingSource = Nothing
     End Sub
 
     ' Answers the next Mono file dialog (save or open) with the given file.

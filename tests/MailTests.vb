@@ -87,7 +87,6 @@ Public Class MailTests
         TestApp.Settings.Smtp_Server = "127.0.0.1"
         TestApp.Settings.Smtp_Port = s.Port
         TestApp.Settings.Smtp_Ssl = False
-        TestApp.Settings.DataSourceBindingSource = Nothing
         Return s
     End Function
 

@@ -2,22 +2,11 @@
 ' when saving fails without one, and the Management "Tables" dialogs (create, delete, update).
 Public Class TableDdlTests
 
-    ' Opens a table of public in the main window. open_after_first draws the schema chart before it
-    ' fills the trees, and Mono's chart library fails there (job 5), so the table tree is filled here
-    ' when it stays empty.
+    ' Opens a table of public in the main window.
     Private Function OpenInMain(name As String) As frmSelectionPanel
-        Dim m = StartMain()
-        m.cboSelectdb.SelectedItem = "public"
-        Try
-            WaitFor(Function() Not m.TmrAfterFirst.Enabled, 20000)
-        Catch ex As MissingMethodException
-        End Try
-        If FindNode(m.TCTreev, name) Is Nothing Then
-            m.GetType().GetMethod("tree_tables", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m, Nothing)
-        End If
-        Settings.Str_Rows_Show = "1000"
+        StartMain()
         OpenTable(name)
-        Return m
+        Return Main
     End Function
 
     ' Job 15: frmAddRow adds the rows asked for; the main Save (job 17) writes them.

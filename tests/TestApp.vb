@@ -79,10 +79,11 @@ Module TestApp
         Return Main
     End Function
 
-    ' Opens a table of the current schema in the main window's current tab, as a double-click does.
+    ' Opens a table of the public schema in the main window's current tab, as a double-click does.
     Public Sub OpenTable(name As String)
+        If Main.cboSelectdb.Text <> "public" Then Main.cboSelectdb.SelectedItem = "public"
+        WaitFor(Function() FindNode(Main.TCTreev, name) IsNot Nothing, 20000)
         Dim node = FindNode(Main.TCTreev, name)
-        Assert.IsNotNull(node, "tree node " & name)
         node.TreeView.SelectedNode = node
         Main.txttableshow.Text = name
         Main.tmr2.Start()
