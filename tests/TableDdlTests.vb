@@ -6,7 +6,7 @@ Public Class TableDdlTests
     Private Function OpenInMain(name As String) As frmSelectionPanel
         StartMain()
         OpenTable(name)
-        Return Main
+        Return TestApp.Main
     End Function
 
     ' Job 15: frmAddRow adds the rows asked for; the main Save (job 17) writes them.
