@@ -228,6 +228,11 @@ Partial Public Class frmSelectionPanel
         frmtsql.ShowDialog(Me)
     End Sub
 
+    Private Sub TSQLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TSQLToolStripMenuItem.Click
+        Dim nT As New frmTSQL
+        nT.ShowDialog(Me)
+    End Sub
+
     Private Sub open_panel_left()
         Try
             If CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Visible = True Then
