@@ -339,6 +339,8 @@ Partial Public Class frmSelectionPanel
     Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs)
         Try
             Dim ds0 As New DataSet
+            ' The loaders dispose adap's connection, and Npgsql does not reopen a disposed one.
+            adap.SelectCommand.Connection = New NpgsqlConnection(txthidecnn.Text)
             adap.Fill(ds0)
 
             ' Nud1 and cboRowPage are disabled while the page loads so a second change cannot
@@ -386,7 +388,9 @@ Partial Public Class frmSelectionPanel
             ' Fill with a start record still reads the whole result from the server and drops the
             ' first index rows, keeping at most rows rows in the table named "CustomTable".
             adap.Fill(ds, index, rows, "CustomTable")
-            DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource = ds.Tables(0)
+            ' Grid and navigator share one BindingSource, as after Load_data_tab.
+            bn1.BindingSource = New BindingSource(ds.Tables(0), Nothing)
+            DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource = bn1.BindingSource
 
             Call setrownumber(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView))
             con.Close()

@@ -2,6 +2,8 @@
 Public Class PagingTests
     Private Sub Open25()
         Settings.Str_Rows_Show = "1000"
+        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot serialise.
+        Settings.DataSourceBindingSource = Nothing
         Dim rows = Enumerable.Range(1, 25).Select(Function(i) "r" & i & ":" & i).ToArray()
         MakeTable("h10_page", rows)
         StartMain()
@@ -34,5 +36,43 @@ Public Class PagingTests
         TestApp.Main.cmsFirstRow.PerformClick()
         Pump(200)
         Assert.AreEqual("r21", CStr(Grid().CurrentRow.Cells("name").Value))
+    End Sub
+
+    ' Job 10: Main "Reload" reads the table again from the database.
+    <Test>
+    Public Sub ReloadShowsRowsAddedInDatabase()
+        Open25()
+        Sql("INSERT INTO public.h10_page (name, qty) VALUES ('late', 99)")
+        TestApp.Main.btnReload.PerformClick()
+        WaitFor(Function() TestApp.Main.lblAllCount.Text = "1-26 of 26 rows fetched", 20000)
+        Assert.AreEqual("late", CStr(Grid().Rows(25).Cells("name").Value))
+    End Sub
+
+    ' Job 11: tree menu "Preview Table" lists the table's columns in frmTableInfo.
+    <Test>
+    Public Sub PreviewListsColumns()
+        Open25()
+        TestApp.Main.TableInfoToolStripMenuItem.PerformClick()
+        Dim f As frmTableInfo = Nothing
+        WaitFor(Function()
+                    f = Application.OpenForms.OfType(Of frmTableInfo)().FirstOrDefault()
+                    Return f IsNot Nothing AndAlso f.dgv1.Rows.Count >= 4
+                End Function, 10000)
+        Dim names = f.dgv1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
+        CollectionAssert.AreEquivalent({"id", "name", "qty", "price"}, names)
+    End Sub
+
+    ' Job 12: tree menu "Open > In floating tab" shows the table's rows and columns in frmFloatTable.
+    <Test>
+    Public Sub FloatingWindowShowsTable()
+        Open25()
+        TestApp.Main.InFloatingTabToolStripMenuItem.PerformClick()
+        Dim f As frmFloatTable = Nothing
+        WaitFor(Function()
+                    f = Application.OpenForms.OfType(Of frmFloatTable)().FirstOrDefault()
+                    Return f IsNot Nothing AndAlso f.dgv1.Rows.Count >= 25
+                End Function, 10000)
+        Assert.AreEqual("r1", CStr(f.dgv1.Rows(0).Cells("name").Value))
+        Assert.AreEqual(4, f.dgv2.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
     End Sub
 End Class
