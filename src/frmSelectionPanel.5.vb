@@ -514,12 +514,11 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     ''' <summary>
-    ''' This adds a new row through the binding navigator, then renumbers the headers so the new
-    ''' placeholder is labelled.
+    ''' This removes the current row through the binding navigator, then renumbers the headers.
     ''' </summary>
     Private Sub RemoveRowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveRowsToolStripMenuItem.Click
         Try
-            BindingNavigatorAddNewItem.PerformClick()
+            BindingNavigatorDeleteItem.PerformClick()
             ' This only works where the selected tab's first control is the grid itself. Otherwise
             ' the cast fails and the exception is swallowed.
             setrownumber(CType(tcTables.SelectedTab.Controls(0), DataGridView))

@@ -1,0 +1,111 @@
+' Jobs 13, 14 and 16: editing cells, copy / paste / clear, removing rows.
+Public Class EditTests
+    Private Shared Sub OpenItems(Optional extra As String = Nothing)
+        Settings.Str_Rows_Show = "1000"
+        Settings.DataSourceBindingSource = Nothing
+        MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4")
+        If extra IsNot Nothing Then Sql("ALTER TABLE public.h10_edit ADD COLUMN " & extra)
+        StartMain()
+        TestApp.Main.cboSelectdb.SelectedItem = "public"
+        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_edit") IsNot Nothing, 20000)
+        OpenTable("h10_edit")
+    End Sub
+
+    Private Shared Sub Press(c As Control, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+        Pump(100)
+    End Sub
+
+    Private Shared Function State(i As Integer) As DataRowState
+        Return DirectCast(Grid().Rows(i).DataBoundItem, DataRowView).Row.RowState
+    End Function
+
+    ' The rows left in the grid's view (Mono's grid may still paint a removed row).
+    Private Shared Function Names() As String()
+        Return DirectCast(DirectCast(Grid().DataSource, BindingSource).List, DataView).Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray()
+    End Function
+
+    ' Job 13: typing in the input box writes the current cell; Enter moves to the next row.
+    <Test>
+    Public Sub InputBoxEditsCurrentCellAndEnterMovesDown()
+        OpenItems()
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Pump(100)
+        TestApp.Main.txtCellContent.Text = "edited"
+        Press(TestApp.Main.txtCellContent, Keys.Enter)
+        Assert.AreEqual(1, Grid().CurrentCell.RowIndex)
+        CollectionAssert.AreEqual({"edited", "b", "c", "d"}, Names())
+    End Sub
+
+    ' Job 13: the calendar of a date cell writes the picked date; a number cell given text shows an error.
+    <Test>
+    Public Sub CalendarFillsDateCellAndBadNumberIsRefused()
+        OpenItems("due date")
+        Dim g = Grid()
+        g.CurrentCell = g.Rows(0).Cells("due")
+        g.BeginEdit(True)
+        g.GetType().GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0)})
+        Dim mc = g.Controls.OfType(Of MonthCalendar)().Single()
+        mc.GetType().GetMethod("OnDateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mc, {New DateRangeEventArgs(#3/4/2021#, #3/4/2021#)})
+        Assert.AreEqual(#3/4/2021#, g.Rows(0).Cells("due").Value)
+        g.CancelEdit()
+
+        g.CurrentCell = g.Rows(1).Cells("qty")
+        g.BeginEdit(True)
+        g.EditingControl.Text = "abc"
+        g.EndEdit()
+        Pump(100)
+        Assert.AreEqual(2, g.Rows(1).Cells("qty").Value)
+        StringAssert.StartsWith("Update error", g.Rows(1).Cells("qty").ErrorText)
+    End Sub
+
+    ' Job 14: Ctrl+C / Ctrl+V copy a cell, Ctrl+D empties it, Del gives it the new-row default.
+    <Test>
+    Public Sub CopyPasteAndClearCells()
+        OpenItems()
+        Dim g = Grid()
+        g.CurrentCell = g.Rows(0).Cells("name")
+        Press(TestApp.Main, Keys.Control Or Keys.C)
+        g.CurrentCell = g.Rows(2).Cells("name")
+        Press(TestApp.Main, Keys.Control Or Keys.V)
+        Assert.AreEqual("a", CStr(g.Rows(2).Cells("name").Value))
+        g.CurrentCell = g.Rows(1).Cells("name")
+        Press(TestApp.Main, Keys.Control Or Keys.D)
+        Assert.AreEqual("", CStr(g.Rows(1).Cells("name").Value))
+        g.CurrentCell = g.Rows(3).Cells("name")
+        Press(TestApp.Main, Keys.Delete)
+        Assert.AreEqual(DBNull.Value, g.Rows(3).Cells("name").Value)
+    End Sub
+
+    ' Job 16: Main "Remove only selected row" removes the current row (it used to add one), as the
+    ' row menu's "Delete only selected row" does; the row stays in the DataSet as deleted until saved.
+    <Test>
+    Public Sub RemoveOnlySelectedRowDeletesCurrentRow()
+        OpenItems()
+        Dim g = Grid()
+        g.CurrentCell = g.Rows(1).Cells("name")
+        TestApp.Main.RemoveRowsToolStripMenuItem.PerformClick()
+        Pump(100)
+        CollectionAssert.AreEqual({"a", "c", "d"}, Names())
+        g.CurrentCell = g.Rows(0).Cells("name")
+        TestApp.Main.DeleteOnlySelectedRowToolStripMenuItem.PerformClick()
+        Pump(100)
+        CollectionAssert.AreEqual({"c", "d"}, Names())
+        Dim t = DirectCast(DirectCast(g.DataSource, BindingSource).List, DataView).Table
+        Assert.AreEqual(2, t.GetChanges(DataRowState.Deleted).Rows.Count)
+    End Sub
+
+    ' Job 16: "Advanced Remove Row" removes between two 1-based positions.
+    <Test>
+    Public Sub AdvancedRemoveBetweenPositions()
+        OpenItems()
+        OnDialog(Of frmRemoveRow)(Sub(f)
+                                      f.rbBetween.Checked = True
+                                      f.nudFrom.Value = 2
+                                      f.nudTo.Value = 3
+                                      f.btnApply.PerformClick()
+                                  End Sub)
+        TestApp.Main.AdvancedToolStripMenuItem1.PerformClick()
+        CollectionAssert.AreEqual({"a", "d"}, Names())
+    End Sub
+End Class
