@@ -1,12 +1,13 @@
 ' Jobs 17-20: saving, autosave, discarding and the overview of pending changes.
 Public Class SaveTests
-    Private Shared Sub OpenItems()
+    Private Shared Sub OpenItems(Optional beforeOpen As Action = Nothing)
         Settings.Str_Rows_Show = "1000"
         Settings.DataSourceBindingSource = Nothing
         MakeTable("h10_save", "a:1", "b:2", "c:3")
         StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
         WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_save") IsNot Nothing, 20000)
+        If beforeOpen IsNot Nothing Then beforeOpen()
         OpenTable("h10_save")
     End Sub
 
@@ -57,5 +58,67 @@ Public Class SaveTests
         OpenTable("h10_save")
         WaitFor(Function() DbNames()(0) = "good", 20000)
         StringAssert.Contains("Do you want to save them?", Messages(2))
+    End Sub
+
+    ' Job 18: "Auto-Save" set to 2 minutes arms the timer; its tick saves the pending edit.
+    <Test>
+    Public Sub AutosaveTimerSavesEdit()
+        Settings.AutoSave_Time = 300000
+        Settings.AutoSave_Enabled = False
+        AnswerMessageBoxes()
+        ' Before a table is open: frmTimerSave's Settings.Save cannot store the grid's BindingSource.
+        OpenItems(Sub()
+                      OnDialog(Of frmTimerSave)(Sub(f)
+                                                    f.rb2m.Checked = True
+                                                    f.cbEnabled.Checked = True
+                                                    ' Clicked after the poll's tick, so its message box can be answered.
+                                                    f.BeginInvoke(New Action(AddressOf f.btnOK.PerformClick))
+                                                End Sub)
+                      Dim page As Control = TestApp.Main.btnAutoSaving
+                      While Not TypeOf page Is TabPage : page = page.Parent : End While
+                      TestApp.Main.tbcMenu.SelectedTab = DirectCast(page, TabPage)
+                      TestApp.Main.btnAutoSaving.PerformClick()
+                  End Sub)
+        Assert.AreEqual(120000, Settings.AutoSave_Time)
+        Assert.IsTrue(TestApp.Main.Timersave.Enabled)
+        Assert.AreEqual(120000, TestApp.Main.Timersave.Interval)
+        SetName(2, "auto")
+        TestApp.Main.Timersave.Interval = 200
+        WaitFor(Function() DbNames()(2) = "auto", 20000)
+    End Sub
+
+    ' Job 19: "Revert all changes" rejects every edit; "Revert partially > modified" reverts the ticked row.
+    <Test>
+    Public Sub DiscardRevertsEdits()
+        OpenItems()
+        SetName(0, "x")
+        TestApp.Main.tsmiDiscardAll.PerformClick()
+        Assert.AreEqual("a", View()(0)("name"))
+        SetName(1, "y")
+        SetName(2, "z")
+        OnDialog(Of frmDiscardOnly)(Sub(f)
+                                        f.lv1.Items(0).Checked = True
+                                        f.btnApply.PerformClick()
+                                        f.Close()
+                                    End Sub)
+        TestApp.Main.tsmiRevertModified.PerformClick()
+        Assert.AreEqual({"a", "b", "z"}, View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray())
+    End Sub
+
+    ' Job 20: "Overview" counts the deleted and modified rows.
+    <Test>
+    Public Sub OverviewCountsPendingChanges()
+        OpenItems()
+        SetName(0, "x")
+        View()(2).Delete()
+        Dim deleted = "", modified = ""
+        OnDialog(Of frmComparisonChanges)(Sub(f)
+                                              deleted = f.lblDeletedRows.Text
+                                              modified = f.lblModifiedRows.Text
+                                              f.Close()
+                                          End Sub)
+        TestApp.Main.btnTableOfChanges.PerformClick()
+        StringAssert.EndsWith("(1 row(s) deleted)", deleted)
+        StringAssert.EndsWith("(1 row(s) modified)", modified)
     End Sub
 End Class
