@@ -1,0 +1,62 @@
+' Job 21: one row in its own window: apply writes it back to the main grid, print goes to the preview.
+Public Class RowDialogTests
+    Private Shared Function OpenRowWindow() As frmRownInWindow
+        Settings.Str_Rows_Show = "1000"
+        Settings.DataSourceBindingSource = Nothing
+        MakeTable("h10_row", "a:1", "b:2", "c:3")
+        StartMain()
+        TestApp.Main.cboSelectdb.SelectedItem = "public"
+        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_row") IsNot Nothing, 20000)
+        OpenTable("h10_row")
+        Grid().CurrentCell = Grid().Rows(1).Cells("name")
+        Dim page As Control = TestApp.Main.btnRowInWindow
+        While Not TypeOf page Is TabPage : page = page.Parent : End While
+        TestApp.Main.tbcMenu.SelectedTab = DirectCast(page, TabPage)
+        TestApp.Main.btnRowInWindow.PerformClick()
+        Dim f As frmRownInWindow = Nothing
+        WaitFor(Function()
+                    f = Application.OpenForms.OfType(Of frmRownInWindow)().FirstOrDefault()
+                    Return f IsNot Nothing AndAlso f.dgv1.Rows.Count > 0
+                End Function, 10000)
+        Return f
+    End Function
+
+    <Test>
+    Public Sub ApplyWritesRowBackToMainGrid()
+        Dim f = OpenRowWindow()
+        Assert.AreEqual("b", f.dgv1.Rows(0).Cells("name").Value)
+        f.dgv1.Rows(0).Cells("name").Value = "win"
+        f.dgv1.Rows(0).Cells("qty").Value = 42
+        AnswerMessageBoxes()
+        f.btnApply.PerformClick()
+        Assert.AreEqual("win", Grid().Rows(1).Cells("name").Value)
+        Assert.AreEqual(42, Grid().Rows(1).Cells("qty").Value)
+        Assert.AreEqual("a", Grid().Rows(0).Cells("name").Value)
+    End Sub
+
+    ' With no printer here, Mono's preview says "No printers are installed."; its page is drawn
+    ' below through the document's own PrintPage handler.
+    <Test>
+    Public Sub PrintOpensPreviewOfTheRow()
+        Dim f = OpenRowWindow()
+        Dim doc As Printing.PrintDocument = Nothing
+        AnswerMessageBoxes()
+        OnDialog(Of PrintPreviewDialog)(Sub(p)
+                                            doc = p.Document
+                                            Dim t As New Timer With {.Interval = 1000}
+                                            AddHandler t.Tick, Sub()
+                                                                   t.Stop()
+                                                                   p.Close()
+                                                               End Sub
+                                            t.Start()
+                                        End Sub)
+        f.btnPrint.PerformClick()
+        Assert.AreEqual("Edit Row in Window", doc.DocumentName)
+        Using bmp As New Bitmap(f.dgv1.Width, f.dgv1.Height), g = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            Dim r As New Rectangle(0, 0, bmp.Width, bmp.Height)
+            doc.GetType().GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(doc, {New Printing.PrintPageEventArgs(g, r, r, Nothing)})
+            Assert.AreEqual(f.dgv1.BackgroundColor.ToArgb(), bmp.GetPixel(bmp.Width - 2, bmp.Height - 2).ToArgb())
+        End Using
+    End Sub
+End Class
