@@ -7,6 +7,8 @@ Public Class EditTests
         If extra IsNot Nothing Then Sql("ALTER TABLE public.h10_edit ADD COLUMN " & extra)
         StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
+        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
+        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
         WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_edit") IsNot Nothing, 20000)
         OpenTable("h10_edit")
     End Sub

@@ -2,12 +2,13 @@
 Public Class PagingTests
     Private Sub Open25()
         Settings.Str_Rows_Show = "1000"
-        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot serialise.
         Settings.DataSourceBindingSource = Nothing
         Dim rows = Enumerable.Range(1, 25).Select(Function(i) "r" & i & ":" & i).ToArray()
         MakeTable("h10_page", rows)
         StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
+        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
+        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
         Try
         WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_page") IsNot Nothing, 20000)
         Catch
@@ -30,6 +31,7 @@ Public Class PagingTests
         TestApp.Main.Nud1.Value = 3
         WaitFor(Function() TestApp.Main.cboRowPage.Enabled AndAlso CStr(Grid().Rows(0).Cells("name").Value) = "r21", 20000)
         Assert.AreEqual("21-25 of 25 rows fetched", TestApp.Main.lblAllCount.Text)
+        Assert.AreEqual(3D, TestApp.Main.Nud1.Maximum)
         TestApp.Main.cmsLastRow.PerformClick()
         Pump(200)
         Assert.AreEqual("r25", CStr(Grid().CurrentRow.Cells("name").Value))

@@ -6,6 +6,8 @@ Public Class SaveTests
         MakeTable("h10_save", "a:1", "b:2", "c:3")
         StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
+        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
+        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
         WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_save") IsNot Nothing, 20000)
         If beforeOpen IsNot Nothing Then beforeOpen()
         OpenTable("h10_save")
