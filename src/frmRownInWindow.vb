@@ -268,6 +268,10 @@ Public Class frmRownInWindow
                 End If
             Next
 
+            ' Mono keeps a removed binding joined to the text box, so it is made inert first.
+            For Each b As Binding In txtCellContent.DataBindings
+                b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            Next
             txtCellContent.DataBindings.Clear()
             ' Typing in the box writes to the cell on each change because of OnPropertyChanged.
             txtCellContent.DataBindings.Add("Text", dgv1.CurrentCell, "Value", True, DataSourceUpdateMode.OnPropertyChanged)

@@ -1,4 +1,5 @@
-' Job 21: one row in its own window: apply writes it back to the main grid, print goes to the preview.
+' Job 21: one row in its own window, edited in its input box: apply writes it back to the main
+' grid; print goes to the preview.
 Public Class RowDialogTests
     Private Shared Function OpenRowWindow() As frmRownInWindow
         Settings.Str_Rows_Show = "1000"
@@ -27,8 +28,11 @@ Public Class RowDialogTests
     Public Sub ApplyWritesRowBackToMainGrid()
         Dim f = OpenRowWindow()
         Assert.AreEqual("b", f.dgv1.Rows(0).Cells("name").Value)
-        f.dgv1.Rows(0).Cells("name").Value = "win"
-        f.dgv1.Rows(0).Cells("qty").Value = 42
+        f.dgv1.CurrentCell = f.dgv1.Rows(0).Cells("name")
+        f.txtCellContent.Text = "win"
+        f.dgv1.CurrentCell = f.dgv1.Rows(0).Cells("qty")
+        f.txtCellContent.Text = "42"
+        f.dgv1.EndEdit()
         AnswerMessageBoxes()
         f.btnApply.PerformClick()
         Assert.AreEqual("win", Grid().Rows(1).Cells("name").Value)
