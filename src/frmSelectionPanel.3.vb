@@ -245,7 +245,8 @@ Partial Public Class frmSelectionPanel
             Dim series As New DataVisualization.Charting.Series
             series.Name = "NORVEDEX"
 
-            ' Mono's chart collections throw NotImplementedException (and lack Titles.Add(String)); the trees below must still load.
+            ' Mono's chart collections throw NotImplementedException (and lack Titles.Add(String));
+            ' the trees below must still load.
             Try
             linechart.Series.Add(series)
             linechart.ChartAreas.Add("CArea")

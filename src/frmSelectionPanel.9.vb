@@ -432,14 +432,14 @@ Partial Public Class frmSelectionPanel
             Dim cellname As String = (String.Format("C{0}R{1}", CDbl(c.ToString()) + 1, CDbl(r.ToString()) + 1))
             txtColRow.Text = cellname.ToString
             Dim iscells As Double
-            ' A control property can carry only one binding, so the old binding must be cleared
-            ' before the current cell is bound. Adding a second binding to "Text" throws
-            ' ArgumentException.
             ' Mono keeps a removed binding joined to the text box, so it is made inert first, or the
             ' next cell's text would be written back into this one.
             For Each b As Binding In txtCellContent.DataBindings
                 b.DataSourceUpdateMode = DataSourceUpdateMode.Never
             Next
+            ' A control property can carry only one binding, so the old binding must be cleared
+            ' before the current cell is bound. Adding a second binding to "Text" throws
+            ' ArgumentException.
             txtCellContent.DataBindings.Clear()
             ' OnPropertyChanged writes each edit in the text box straight back to the cell's
             ' Value.
