@@ -72,20 +72,20 @@ Partial Public Class frmSelectionPanel
     ''' Escape reuses btnClearSearch's click handler, so clearing from the keyboard behaves the same
     ''' as pressing the button.
     ''' </summary>
-    Private Sub esc_txtsearchtree(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub esc_txtsearchtree(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchTree.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             btnClearSearch.PerformClick()
         End If
     End Sub
-    Private Sub esc_txtsearch(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub esc_txtsearch(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchWord.KeyDown
 
         If e.KeyCode = Keys.Escape Then
             txtSearchWord.Clear()
         End If
     End Sub
 
-    Private Sub Search_keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Search_keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearchWord.KeyDown
         ' btnWebWord is clicked on every Enter, whether or not a browser tab is selected.
         If e.KeyCode = Keys.Enter Then
             ' The browser tab is recognised only by its exact caption "Browser".
@@ -144,8 +144,8 @@ Partial Public Class frmSelectionPanel
 
         tt1.SetToolTip(btnSave1, "Save function (CTRL+S)" & vbCrLf & "Saves your changes made on the current table." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnReload, "Reload function (F5)" & vbCrLf & "Loads latest changes made on the current table." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
-        tt1.SetToolTip(btnAddUser, "Change Server (ATL+S)" & vbCrLf & "Changes the current server to another different server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
-        tt1.SetToolTip(btnDeleteUser, "Change Database" & vbCrLf & "Changes the current database to another different  database." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please please press F1")
+        tt1.SetToolTip(btnAddUser, "Add user function" & vbCrLf & "Creates a new user on the current server and changes its password or privileges." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
+        tt1.SetToolTip(btnDeleteUser, "Delete user function" & vbCrLf & "Deletes a user on the current server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnAddDb, "Add Database function" & vbCrLf & "Adds new database to the current server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnDeleteDb, "Delete Database function" & vbCrLf & "Deletes database on the current server." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
         tt1.SetToolTip(btnSearchWord, "Search function" & vbCrLf & "Searches whole word for each cell on current table." & vbCrLf & "____________________________________________" & vbCrLf & "For more help, please press F1")
@@ -514,12 +514,11 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     ''' <summary>
-    ''' This adds a new row through the binding navigator, then renumbers the headers so the new
-    ''' placeholder is labelled.
+    ''' This removes the current row through the binding navigator, then renumbers the headers.
     ''' </summary>
     Private Sub RemoveRowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveRowsToolStripMenuItem.Click
         Try
-            BindingNavigatorAddNewItem.PerformClick()
+            BindingNavigatorDeleteItem.PerformClick()
             ' This only works where the selected tab's first control is the grid itself. Otherwise
             ' the cast fails and the exception is swallowed.
             setrownumber(CType(tcTables.SelectedTab.Controls(0), DataGridView))
@@ -562,6 +561,7 @@ Partial Public Class frmSelectionPanel
                 wb.Navigate("http://www.productsite.example/p/index.html")
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
                 AddHandler wb.DocumentCompleted, AddressOf Done
+                AddHandler wb.ProgressChanged, AddressOf Loading
                 ' Each call attaches one more handler, so after three browser tabs have been
                 ' added, tab_selected1 runs three times on every tab change.
                 AddHandler tcTables.SelectedIndexChanged, AddressOf tab_selected1

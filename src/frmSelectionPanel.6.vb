@@ -40,9 +40,11 @@ Partial Public Class frmSelectionPanel
 
     ''' <summary>
     ''' Maximum is set before Value so that a new Value is never above the old Maximum, which would
-    ''' throw.
+    ''' throw. CurrentProgress is -1 once the download is complete.
     ''' </summary>
     Private Sub Loading(sender As Object, e As WebBrowserProgressChangedEventArgs)
+        ToolStripProgressBar1.Visible = e.CurrentProgress >= 0
+        If e.CurrentProgress < 0 Then Exit Sub
         ToolStripProgressBar1.Maximum = CInt(e.MaximumProgress)
         ToolStripProgressBar1.Value = CInt(e.CurrentProgress)
     End Sub
@@ -383,6 +385,10 @@ Partial Public Class frmSelectionPanel
         bn1.BindingSource = bs
         DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).DataSource = bs
         filter()
+        ' Mono's grid makes no column for array types: bytea columns get their image column here.
+        For Each c As DataColumn In dt.Columns
+            If c.DataType Is GetType(Byte()) Then DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Columns.Insert(c.Ordinal, New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName})
+        Next
 
         setrownumber(DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView))
         btnSave1.BackColor = Color.White

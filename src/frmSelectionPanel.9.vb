@@ -339,6 +339,8 @@ Partial Public Class frmSelectionPanel
     Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs)
         Try
             Dim ds0 As New DataSet
+            ' The loaders dispose adap's connection, and Npgsql does not reopen a disposed one.
+            adap.SelectCommand.Connection = New NpgsqlConnection(txthidecnn.Text)
             adap.Fill(ds0)
 
             ' Nud1 and cboRowPage are disabled while the page loads so a second change cannot
@@ -386,7 +388,9 @@ Partial Public Class frmSelectionPanel
             ' Fill with a start record still reads the whole result from the server and drops the
             ' first index rows, keeping at most rows rows in the table named "CustomTable".
             adap.Fill(ds, index, rows, "CustomTable")
-            DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource = ds.Tables(0)
+            ' Grid and navigator share one BindingSource, as after Load_data_tab.
+            bn1.BindingSource = New BindingSource(ds.Tables(0), Nothing)
+            DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource = bn1.BindingSource
 
             Call setrownumber(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView))
             con.Close()
@@ -428,6 +432,11 @@ Partial Public Class frmSelectionPanel
             Dim cellname As String = (String.Format("C{0}R{1}", CDbl(c.ToString()) + 1, CDbl(r.ToString()) + 1))
             txtColRow.Text = cellname.ToString
             Dim iscells As Double
+            ' Mono keeps a removed binding joined to the text box, so it is made inert first, or the
+            ' next cell's text would be written back into this one.
+            For Each b As Binding In txtCellContent.DataBindings
+                b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+            Next
             ' A control property can carry only one binding, so the old binding must be cleared
             ' before the current cell is bound. Adding a second binding to "Text" throws
             ' ArgumentException.

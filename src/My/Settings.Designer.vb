@@ -863,6 +863,66 @@ Namespace My
                 Me("RowHeight") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1:2121/")>  _
+        Public Property Licence_Server_FTP() As String
+            Get
+                Return CType(Me("Licence_Server_FTP"),String)
+            End Get
+            Set
+                Me("Licence_Server_FTP") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("smtp.gmail.com")>  _
+        Public Property Smtp_Server() As String
+            Get
+                Return CType(Me("Smtp_Server"),String)
+            End Get
+            Set
+                Me("Smtp_Server") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8086/version")>  _
+        Public Property Update_Server_Url() As String
+            Get
+                Return CType(Me("Update_Server_Url"),String)
+            End Get
+            Set
+                Me("Update_Server_Url") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("587")>  _
+        Public Property Smtp_Port() As Integer
+            Get
+                Return CType(Me("Smtp_Port"),Integer)
+            End Get
+            Set
+                Me("Smtp_Port") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
+        Public Property Smtp_Ssl() As Boolean
+            Get
+                Return CType(Me("Smtp_Ssl"),Boolean)
+            End Get
+            Set
+                Me("Smtp_Ssl") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

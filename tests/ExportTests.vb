@@ -1,0 +1,93 @@
+Imports ClosedXML.Excel
+
+' Jobs 34 and 35 (issue 9): exports to .xlsx through the Excel stand-in, read back with ClosedXML.
+Public Class ExportTests
+    <Test>
+    Public Sub ExportsWholeTableToXlsxFromExportOption()
+        TestApp.MakeTable("h9_exp", "apple:3", "pear:5")
+        Open("h9_exp")
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_exp.xlsx")
+        IO.File.Delete(file)
+        AnswerFileDialog(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.OnDialog(Of frmExportOption)(Sub(f)
+                                                 f.lv1.Items(0).Focused = True
+                                                 f.rb2.Checked = True
+                                                 f.BeginInvoke(Sub()
+                                                                   f.btnApply.PerformClick()
+                                                                   f.Close()
+                                                               End Sub)
+                                             End Sub)
+        TestApp.Main.cmsExcel.PerformClick()
+        Dim ws = New XLWorkbook(file).Worksheet(1)
+        Assert.AreEqual("name", ws.Cell(2, 2).GetString())
+        Assert.AreEqual("pear", ws.Cell(4, 2).GetString())
+        Assert.AreEqual(5, ws.Cell(4, 3).GetDouble())
+    End Sub
+
+    <Test>
+    Public Sub ExportsColumnsGridFromItsMenu()
+        TestApp.MakeTable("h9_meta", "apple:3")
+        Open("h9_meta")
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_meta.xlsx")
+        IO.File.Delete(file)
+        AnswerFileDialog(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.Main.tcTabInsideTables.SelectedIndex = 1
+        TestApp.Main.ExportGridToolStripMenuItem.PerformClick()
+        Dim ws = New XLWorkbook(file).Worksheet(1)
+        Assert.IsTrue(ws.CellsUsed().Any(Function(c) c.GetString() = "qty"), "column qty listed")
+    End Sub
+
+    <Test>
+    Public Sub ExportsAdvancedSearchResult()
+        TestApp.MakeTable("h9_adv", "apple:3", "pear:5")
+        Open("h9_adv")
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_adv.xlsx")
+        IO.File.Delete(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.OnDialog(Of frmAdvancedSearch)(Sub(f)
+                                                   f.BeginInvoke(Sub()
+                                                                     f.cbo1.SelectedItem = "name"
+                                                                     f.cboFilter1.SelectedItem = "like"
+                                                                     f.txtValue1.Text = "pear"
+                                                                     f.btnAvSearch.PerformClick()
+                                                                     f.btnExport.PerformClick()
+                                                                     f.Close()
+                                                                 End Sub)
+                                               End Sub)
+        TestApp.OnDialog(Of frmAdSearchExport)(Sub(f)
+                                                   AnswerFileDialog(file)
+                                                   f.BeginInvoke(Sub()
+                                                                     f.lv1.Items(1).Focused = True
+                                                                     f.btnSearch.PerformClick()
+                                                                     f.Close()
+                                                                 End Sub)
+                                               End Sub)
+        TestApp.Main.btnOpenAdSearch.PerformClick()
+        Dim ws = New XLWorkbook(file).Worksheet(1)
+        Assert.AreEqual("name", ws.Cell(2, 2).GetString())
+        Assert.AreEqual("pear", ws.Cell(3, 2).GetString())
+        Assert.IsTrue(ws.Cell(4, 2).IsEmpty(), "only the found row")
+    End Sub
+
+    ' The main window on the public schema with the table open in the current tab.
+    Friend Shared Sub Open(table As String)
+        TestApp.StartMain()
+        TestApp.OpenTable(table)
+    End Sub
+
+    ' Answers the next Mono file dialog (save or open) with the given file.
+    Friend Shared Sub AnswerFileDialog(file As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Dim all = TestApp.AllControls(f).ToList()
+                               all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*")).Text = file
+                               all.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+End Class
