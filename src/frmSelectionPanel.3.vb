@@ -245,8 +245,6 @@ Partial Public Class frmSelectionPanel
             Dim series As New DataVisualization.Charting.Series
             series.Name = "NORVEDEX"
 
-            ' Mono's chart collections throw NotImplementedException (and lack Titles.Add(String)); the trees below must still load.
-            Try
             linechart.Series.Add(series)
             linechart.ChartAreas.Add("CArea")
             linechart.ChartAreas("CArea").BackColor = Color.Azure
@@ -271,9 +269,7 @@ Partial Public Class frmSelectionPanel
             linechart.ChartAreas(0).AxisY.StripLines(0).Interval = 5000
             linechart.ChartAreas(0).AxisY.StripLines(0).IntervalOffset = 50
             ' Add Chart title
-            Dim chartTitle As New DataVisualization.Charting.Title("Columns per table")
-            linechart.Titles.Add(chartTitle)
-            With chartTitle
+            With linechart.Titles.Add("Columns per table")
                 .ForeColor = Color.RoyalBlue
                 .BackColor = Color.Gainsboro
                 .Font = New Font("Times New Roman", 12, FontStyle.Bold)
@@ -299,8 +295,6 @@ Partial Public Class frmSelectionPanel
             linechart.Series(series.Name).LabelForeColor = Color.DarkBlue
             linechart.Series(series.Name).XValueMember = "Tab"
             linechart.Series(series.Name).YValueMembers = "Ro"
-            Catch ex As NotImplementedException
-            End Try
 
             If lblshowuser.Text = "" Then
                 llSignInOut.Text = "Sign in"
