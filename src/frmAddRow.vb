@@ -27,16 +27,14 @@ Public Class frmAddRow
 
     Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
         Try
+            Dim t As DataTable = CType(s.List, DataView).Table
             If rbAddEnd.Checked Then
-                s.AddNew()
-                s.EndEdit()
+                t.Rows.Add(t.NewRow())
             ElseIf rbAddN.Checked Then
                 For i As Integer = 1 To CInt(nudCount.Value)
-                    s.AddNew()
-                    s.EndEdit()
+                    t.Rows.Add(t.NewRow())
                 Next
             ElseIf rbInsertAt.Checked Then
-                Dim t As DataTable = CType(s.List, DataView).Table
                 t.Rows.InsertAt(t.NewRow(), CInt(nudPos.Value) - 1)
             End If
             For i As Integer = 0 To val.Rows.Count - 1
