@@ -159,7 +159,7 @@ Partial Public Class frmSelectionPanel
 
     Private Sub cboRowPage_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboRowPage.SelectedIndexChanged
         ' The row count is stored as the combo's text before any paging is touched.
-        My.Settings.Str_Rows_Show = cboRowPage.Text
+        My.Settings.Str_Rows_Show = cboRowPage.SelectedItem.ToString
 
         Me.Cursor = Cursors.WaitCursor
         Nud1.Enabled = False

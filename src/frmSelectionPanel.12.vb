@@ -400,6 +400,8 @@ Partial Public Class frmSelectionPanel
             DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).AutoResizeColumns()
 
             AddHandler DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataBindingComplete, AddressOf dataGridView1_DataBindingComplete
+            ' Mono raises DataBindingComplete only when the source is set, not when a filter resets the list.
+            AddHandler bs.ListChanged, Sub(s, ev) If ev.ListChangedType = System.ComponentModel.ListChangedType.Reset Then dataGridView1_DataBindingComplete(s, Nothing)
 
             AddHandler DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).KeyDown, AddressOf dataGridView1_KeyDown
 

@@ -239,6 +239,8 @@ Partial Public Class frmSelectionPanel
             tcTabInsideTables.TabPages(0).ImageIndex = 12
             tcTabInsideTables.Appearance = TabAppearance.FlatButtons
 
+            ' The overview chart in its own Try: where charts fail (Mono), the trees below still fill.
+            Try
             Dim linechart As New System.Windows.Forms.DataVisualization.Charting.Chart()
             tabPage2.Controls.Add(linechart)
             linechart.Dock = DockStyle.Fill
@@ -269,7 +271,8 @@ Partial Public Class frmSelectionPanel
             linechart.ChartAreas(0).AxisY.StripLines(0).Interval = 5000
             linechart.ChartAreas(0).AxisY.StripLines(0).IntervalOffset = 50
             ' Add Chart title
-            With linechart.Titles.Add("Columns per table")
+            linechart.Titles.Add(New DataVisualization.Charting.Title("Columns per table"))
+            With linechart.Titles(linechart.Titles.Count - 1)
                 .ForeColor = Color.RoyalBlue
                 .BackColor = Color.Gainsboro
                 .Font = New Font("Times New Roman", 12, FontStyle.Bold)
@@ -295,6 +298,8 @@ Partial Public Class frmSelectionPanel
             linechart.Series(series.Name).LabelForeColor = Color.DarkBlue
             linechart.Series(series.Name).XValueMember = "Tab"
             linechart.Series(series.Name).YValueMembers = "Ro"
+            Catch
+            End Try
 
             If lblshowuser.Text = "" Then
                 llSignInOut.Text = "Sign in"

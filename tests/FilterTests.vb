@@ -1,0 +1,37 @@
+' Job 25 and issue 6: the per-column auto-filter header cells of the main grid.
+Public Class FilterTests
+    <Test>
+    Public Sub HeaderDropDownFiltersRowsAndColumnsClearShowsAll()
+        MakeTable("h6_fruit", "apple:1", "pear:2", "apple:3")
+        AnswerMessageBoxes()
+        Open("h6_fruit")
+        Dim g = Grid()
+        DirectCast(g.Columns("name").HeaderCell, DataGridViewAutoFilterColumnHeaderCell).ShowDropDownList()
+        Dim list = g.Controls.OfType(Of ListBox)().Single()
+        list.SelectedItem = "apple"
+        Press(list, Keys.Enter)
+        Pump(200)
+        Assert.AreEqual({"apple", "apple"}, Shown(g))
+        Assert.AreEqual("2 of 3 records found", DataGridViewAutoFilterColumnHeaderCell.GetFilterStatus(g))
+        Assert.AreEqual("2 of 3 records found", TestApp.Main.lblAllcount2.Text)
+        TestApp.Main.btnFilterMain.PerformClick()
+        Pump(200)
+        Assert.AreEqual(3, Shown(g).Length)
+        Assert.AreEqual("", DataGridViewAutoFilterColumnHeaderCell.GetFilterStatus(g))
+    End Sub
+
+    Private Sub Open(table As String)
+        StartMain()
+        TestApp.Main.cboSelectdb.SelectedItem = "public"
+        WaitFor(Function() FindNode(TestApp.Main.TCTreev, table) IsNot Nothing, 20000)
+        OpenTable(table)
+    End Sub
+
+    Private Function Shown(g As DataGridView) As String()
+        Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
+    End Function
+
+    Private Sub Press(c As Control, k As Keys)
+        c.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
+    End Sub
+End Class
