@@ -17,7 +17,7 @@ Public Class frmImageProperties
         End If
         lblProperties.Text = "Size : " & picture.Width & " x " & picture.Height & " pixels" & vbCrLf &
             "Pixel format : " & picture.PixelFormat.ToString & vbCrLf &
-            "File format : " & picture.RawFormat.ToString & vbCrLf &
+            "File format : " & New ImageFormatConverter().ConvertToString(picture.RawFormat) & vbCrLf &
             "Resolution : " & picture.HorizontalResolution & " x " & picture.VerticalResolution & " dpi"
     End Sub
 
