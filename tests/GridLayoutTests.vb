@@ -1,0 +1,67 @@
+' Jobs 24, 26, 27 and 28: search a word, sort, show/hide columns and the row height of the main grid.
+Public Class GridLayoutTests
+    <Test>
+    Public Sub SearchWordSelectsMatchingCells()
+        Open()
+        TestApp.Main.txtSearchWord.Text = "PEAR"
+        TestApp.Main.btnSearchWord.PerformClick()
+        Dim hits = Grid().SelectedCells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()).ToArray()
+        Assert.AreEqual({"pear"}, hits)
+    End Sub
+
+    <Test>
+    Public Sub SortPanelSortsCheckedColumnDescending()
+        Open()
+        TestApp.Main.SortColumnToolStripMenuItem.PerformClick()
+        Dim clb = TestApp.Main.clb2
+        clb.SetItemChecked(clb.Items.IndexOf("qty"), True)
+        TestApp.Main.rb1.Checked = True
+        TestApp.Main.btnApplySort.PerformClick()
+        Assert.AreEqual({"fig", "pear", "apple"}, Names())
+    End Sub
+
+    <Test>
+    Public Sub ShowHidePanelHidesUncheckedColumn()
+        Open()
+        Reveal(TestApp.Main.btnShowColumn)
+        TestApp.Main.btnShowColumn.PerformClick()
+        Dim clb = TestApp.Main.clb1
+        clb.SetItemChecked(clb.Items.IndexOf("price"), False)
+        TestApp.Main.btnApply.PerformClick()
+        Assert.IsFalse(Grid().Columns("price").Visible)
+        Assert.IsTrue(Grid().Columns("name").Visible)
+    End Sub
+
+    <Test>
+    Public Sub RowHeightSetsRowsAndIsSaved()
+        Open()
+        OnDialog(Of frmRowHeight)(Sub(d)
+                                      d.txtHeight.Text = "40"
+                                      d.btnOK.PerformClick()
+                                      d.Close()
+                                  End Sub)
+        TestApp.Main.RowHeightToolStripMenuItem.PerformClick()
+        Assert.AreEqual(40, Grid().Rows(0).Height)
+        Assert.AreEqual(40, CInt(Settings.RowHeight))
+    End Sub
+
+    Private Sub Open()
+        MakeTable("h6_layout", "apple:1", "pear:5", "fig:9")
+        StartMain()
+        TestApp.Main.cboSelectdb.SelectedItem = "public"
+        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h6_layout") IsNot Nothing, 20000)
+        OpenTable("h6_layout")
+    End Sub
+
+    ' Selects the ribbon tab that holds the control, as the user does before clicking it.
+    Private Sub Reveal(c As Control)
+        For Each page In TestApp.AllControls(TestApp.Main).OfType(Of TabPage)().Where(Function(t) t.Contains(c))
+            DirectCast(page.Parent, TabControl).SelectedTab = page
+        Next
+        Pump(100)
+    End Sub
+
+    Private Function Names() As String()
+        Return Grid().Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
+    End Function
+End Class
