@@ -425,12 +425,12 @@ Partial Public Class frmSelectionPanel
     Private Sub SwapFirstColumnWithLastToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SwapFirstColumnWithLastToolStripMenuItem.Click
         Dim columns As DataGridViewColumnCollection = DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Columns
 
+        ' Read from Visible and DisplayIndex: Mono's GetFirstColumn/GetLastColumn return Nothing.
         Dim firstVisibleColumn As DataGridViewColumn =
-            columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).First()
 
         Dim lastVisibleColumn As DataGridViewColumn =
-            columns.GetLastColumn(DataGridViewElementStates.Visible,
-                                  DataGridViewElementStates.None)
+            columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Last()
 
         Dim newFirstColumnIndex As Integer = 0
 

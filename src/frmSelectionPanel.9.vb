@@ -431,6 +431,8 @@ Partial Public Class frmSelectionPanel
             ' A control property can carry only one binding, so the old binding must be cleared
             ' before the current cell is bound. Adding a second binding to "Text" throws
             ' ArgumentException.
+            ' Under Mono a cleared binding still writes the box's next text into its old cell.
+            For Each b As Binding In txtCellContent.DataBindings : b.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
             txtCellContent.DataBindings.Clear()
             ' OnPropertyChanged writes each edit in the text box straight back to the cell's
             ' Value.

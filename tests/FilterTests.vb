@@ -3,10 +3,10 @@ Public Class FilterTests
     <Test>
     Public Sub HeaderDropDownFiltersRowsAndColumnsClearShowsAll()
         MakeTable("h6_fruit", "apple:1", "pear:2", "apple:3")
-        AnswerMessageBoxes()
         Open("h6_fruit")
         Dim g = Grid()
-        DirectCast(g.Columns("name").HeaderCell, DataGridViewAutoFilterColumnHeaderCell).ShowDropDownList()
+        g.CurrentCell = g.Rows(0).Cells("name")
+        Press(g, Keys.Alt Or Keys.Down)
         Dim list = g.Controls.OfType(Of ListBox)().Single()
         list.SelectedItem = "apple"
         Press(list, Keys.Enter)
