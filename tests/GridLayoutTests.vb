@@ -42,6 +42,7 @@ Public Class GridLayoutTests
                                   End Sub)
         TestApp.Main.RowHeightToolStripMenuItem.PerformClick()
         Assert.AreEqual(40, Grid().Rows(0).Height)
+        Settings.Reload()
         Assert.AreEqual(40, CInt(Settings.RowHeight))
     End Sub
 
