@@ -228,6 +228,8 @@ Partial Public Class frmSelectionPanel
         tsTablesClose.PerformClick()
         scMainChart.Panel1Collapsed = True
         scMainTabControl.Panel2Collapsed = True
+        ' Mono does not open the other panel when one collapses, so the table panel is opened here.
+        scWelcomeBottom.Panel2Collapsed = False
         scWelcomeBottom.Panel1Collapsed = True
 
         ' Each call attaches tab_selected_treeview to TCTreev.Selected.

@@ -782,7 +782,8 @@ Partial Public Class frmSelectionPanel
     Private Sub sortCol()
         If scMainTabControl.Panel2Collapsed = True Then
             scMainTabControl.Panel2Collapsed = False
-
+            ' Mono does not open Panel2 when Panel1 collapses; the show/hide panel may have collapsed it.
+            scSideRigth.Panel2Collapsed = False
             scSideRigth.Panel1Collapsed = True
         Else
             ' Closing the panel exits before the rebuild, so the list is refilled only when the

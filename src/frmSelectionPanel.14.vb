@@ -13,6 +13,8 @@ Partial Public Class frmSelectionPanel
         ' when the panel opens.
         If scMainTabControl.Panel2Collapsed Then
             scMainTabControl.Panel2Collapsed = False
+            ' Mono does not open Panel1 when Panel2 collapses; the sort panel may have collapsed it.
+            scSideRigth.Panel1Collapsed = False
             scSideRigth.Panel2Collapsed = True
         Else
             scMainTabControl.Panel2Collapsed = True

@@ -5,6 +5,7 @@ Public Class FilterTests
         MakeTable("h6_fruit", "apple:1", "pear:2", "apple:3")
         Open("h6_fruit")
         Dim g = Grid()
+        Assert.IsTrue(g.Visible, "table grid shown")
         g.CurrentCell = g.Rows(0).Cells("name")
         Press(g, Keys.Alt Or Keys.Down)
         Dim list = g.Controls.OfType(Of ListBox)().Single()
