@@ -31,13 +31,15 @@ Public Class DataGridViewAutoFilterColumnHeaderCell
         ControlPaint.DrawComboButton(graphics, ButtonBounds(cellBounds), ButtonState.Normal)
     End Sub
 
-    Protected Overrides Sub OnMouseDown(e As DataGridViewCellMouseEventArgs)
+    ' The grid's header click, not the cell's own mouse events, which Mono does not pass to header cells.
+    Protected Overrides Sub OnDataGridViewChanged()
+        If DataGridView IsNot Nothing Then AddHandler DataGridView.ColumnHeaderMouseClick, AddressOf HeaderClick
+    End Sub
+
+    Private Sub HeaderClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+        If e.ColumnIndex <> ColumnIndex Then Return
         Dim cell As Rectangle = DataGridView.GetCellDisplayRectangle(ColumnIndex, -1, False)
-        If ButtonBounds(New Rectangle(0, 0, cell.Width, cell.Height)).Contains(e.X, e.Y) Then
-            ShowDropDownList()
-        Else
-            MyBase.OnMouseDown(e)
-        End If
+        If ButtonBounds(New Rectangle(0, 0, cell.Width, cell.Height)).Contains(e.X, e.Y) Then ShowDropDownList()
     End Sub
 
     ''' <summary>
