@@ -158,7 +158,7 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     Private Sub cboRowPage_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboRowPage.SelectedIndexChanged
-        ' The row count is stored as the combo's text before any paging is touched.
+        ' The row count is stored as the chosen item: under Mono the Text is still empty while a bound combo selects.
         My.Settings.Str_Rows_Show = cboRowPage.SelectedItem.ToString
 
         Me.Cursor = Cursors.WaitCursor
