@@ -269,7 +269,9 @@ Partial Public Class frmSelectionPanel
             linechart.ChartAreas(0).AxisY.StripLines(0).Interval = 5000
             linechart.ChartAreas(0).AxisY.StripLines(0).IntervalOffset = 50
             ' Add Chart title
-            With linechart.Titles.Add("Columns per table")
+            ' Titles.Add(String) is missing from Mono's charting library; Add(Title) is in both.
+            linechart.Titles.Add(New DataVisualization.Charting.Title("Columns per table"))
+            With linechart.Titles(0)
                 .ForeColor = Color.RoyalBlue
                 .BackColor = Color.Gainsboro
                 .Font = New Font("Times New Roman", 12, FontStyle.Bold)

@@ -466,7 +466,10 @@ Partial Public Class frmSelectionPanel
                                   ProgressBarColor.Red)
             Me.ChangeProgBarColor(Me.pbSaving,
                                   ProgressBarColor.Yellow)
-            load_login_settings()
+            ' Cancel leaves no stored login: the window stays empty until the user logs in.
+            If My.Settings.Login_Main_Cnn <> "" Then
+                load_login_settings()
+            End If
             open_first()
 
             tmr3.Interval = 2000

@@ -128,6 +128,8 @@ Public Class frmUserSessions
                         Threading.Thread.Sleep(500)
                         'Redemarer automatiquement la nouvelle connection
 
+                        ' Mono disables the owner of a modal dialog, and PerformClick skips a disabled button.
+                        frmSelectionPanel.Enabled = True
                         frmSelectionPanel.btnReconnection.Visible = True
                         frmSelectionPanel.btnReconnection.PerformClick()
                         frmSelectionPanel.btnReconnection.Visible = False
