@@ -158,8 +158,9 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     Private Sub cboRowPage_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboRowPage.SelectedIndexChanged
-        ' The row count is stored as the combo's text before any paging is touched.
-        My.Settings.Str_Rows_Show = cboRowPage.Text
+        ' The row count is stored as the selected item before any paging is touched (Mono raises
+        ' this event before it updates Text, so Text would store "").
+        My.Settings.Str_Rows_Show = CStr(cboRowPage.SelectedItem)
 
         Me.Cursor = Cursors.WaitCursor
         Nud1.Enabled = False

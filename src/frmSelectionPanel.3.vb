@@ -239,6 +239,9 @@ Partial Public Class frmSelectionPanel
             tcTabInsideTables.TabPages(0).ImageIndex = 12
             tcTabInsideTables.Appearance = TabAppearance.FlatButtons
 
+            ' Mono's charting library throws NotImplementedException on Series.Add and the like: the
+            ' chart goes in its own Try so that the trees below are still filled.
+            Try
             Dim linechart As New System.Windows.Forms.DataVisualization.Charting.Chart()
             tabPage2.Controls.Add(linechart)
             linechart.Dock = DockStyle.Fill
@@ -297,6 +300,8 @@ Partial Public Class frmSelectionPanel
             linechart.Series(series.Name).LabelForeColor = Color.DarkBlue
             linechart.Series(series.Name).XValueMember = "Tab"
             linechart.Series(series.Name).YValueMembers = "Ro"
+            Catch ex As Exception
+            End Try
 
             If lblshowuser.Text = "" Then
                 llSignInOut.Text = "Sign in"

@@ -1,0 +1,66 @@
+' Jobs 6-8: the object tree and its search box, opening a table in the current tab and in a new tab, the tab menu.
+Public Class TreeTests
+    ' The main window on the public schema, its Tables tree filled.
+    Private Sub StartOnPublic()
+        TestApp.MakeTable("h3_items", "apple:1", "pear:2")
+        TestApp.MakeTable("h3_other", "x:3")
+        ' Mono's settings Save writes every setting not yet read as "": the rows per page is set here.
+        TestApp.Settings.Str_Rows_Show = "1000"
+        ' filter() keeps the grid's BindingSource in a setting, which Save cannot serialize.
+        TestApp.Settings.DataSourceBindingSource = Nothing
+        TestApp.StartMain()
+        TestApp.Main.cboSelectdb.SelectedItem = "public"
+        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, "h3_other") IsNot Nothing, 20000)
+        TestApp.Pump(300)
+    End Sub
+
+    Private Sub OpenWith(item As ToolStripMenuItem, table As String)
+        TestApp.Main.Tree1.SelectedNode = TestApp.FindNode(TestApp.Main.TCTreev, table)
+        item.PerformClick()
+        TestApp.WaitFor(Function() TestApp.Main.txthidetable.Text = table AndAlso TestApp.Grid() IsNot Nothing AndAlso TestApp.Grid().Rows.Count > 0, 20000)
+        TestApp.Pump(300)
+    End Sub
+
+    <Test>
+    Public Sub SearchBoxMarksMatchingTablesAndClearResets()
+        StartOnPublic()
+        TestApp.Main.txtSearchTree.Text = "h3_o"
+        Dim other = TestApp.FindNode(TestApp.Main.TCTreev, "h3_other")
+        Assert.AreSame(other, TestApp.Main.Tree1.SelectedNode)
+        Assert.AreEqual(Color.Orange, other.BackColor)
+        Assert.AreEqual(Color.White, TestApp.FindNode(TestApp.Main.TCTreev, "h3_items").BackColor)
+        TestApp.Main.btnClearSearch.PerformClick()
+        Assert.AreEqual(Color.White, other.BackColor)
+        Assert.AreEqual("", TestApp.Main.txtSearchTree.Text)
+    End Sub
+
+    <Test>
+    Public Sub OpenInCurrentTabFillsDataAndMetadataTabs()
+        StartOnPublic()
+        OpenWith(TestApp.Main.InCurrentTabToolStripMenuItem, "h3_items")
+        Assert.AreEqual(1, TestApp.Main.tcTables.TabPages.Count)
+        Assert.AreEqual("h3_items", TestApp.Main.tcTables.SelectedTab.Text)
+        Assert.AreEqual({"Data", "Columns", "Constraints", "Privileges"}, TestApp.Main.tcTabInsideTables.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text).ToArray())
+        Assert.AreEqual("pear", TestApp.Grid().Rows(1).Cells("name").Value)
+        Dim cols = DirectCast(TestApp.Main.tcTabInsideTables.TabPages(1).Controls(0), DataGridView)
+        Assert.AreEqual(4, cols.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+    End Sub
+
+    <Test>
+    Public Sub OpenInNewTabMarksOldTabReadOnlyAndTabMenuAddsRenamesRemoves()
+        StartOnPublic()
+        OpenWith(TestApp.Main.InCurrentTabToolStripMenuItem, "h3_items")
+        OpenWith(TestApp.Main.InANewTabToolStripMenuItem, "h3_other")
+        Dim tabs = Function() TestApp.Main.tcTables.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text).ToArray()
+        Assert.AreEqual({"h3_items (RO)", "h3_other"}, tabs())
+        Assert.AreEqual(1, TestApp.Main.tcTables.SelectedIndex)
+        Assert.AreEqual("x", TestApp.Grid().Rows(0).Cells("name").Value)
+        TestApp.Main.tsmAdd.PerformClick()
+        Assert.AreEqual(2, TestApp.Main.tcTables.SelectedIndex)
+        TestApp.Main.txtTabRename.Text = "Mine"
+        Assert.AreEqual({"h3_items (RO)", "h3_other", "Mine"}, tabs())
+        TestApp.Main.tsmRemove.PerformClick()
+        Assert.AreEqual({"h3_items (RO)", "h3_other"}, tabs())
+        Assert.AreEqual(1, TestApp.Main.tcTables.SelectedIndex)
+    End Sub
+End Class
