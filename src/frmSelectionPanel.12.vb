@@ -228,6 +228,8 @@ Partial Public Class frmSelectionPanel
         tsTablesClose.PerformClick()
         scMainChart.Panel1Collapsed = True
         scMainTabControl.Panel2Collapsed = True
+        ' Mono does not open the other panel when one collapses, so the table panel is opened here.
+        scWelcomeBottom.Panel2Collapsed = False
         scWelcomeBottom.Panel1Collapsed = True
         ' .NET shows the other panel itself when one is collapsed; Mono's SplitContainer does not.
         scWelcomeBottom.Panel2Collapsed = False
@@ -402,6 +404,8 @@ Partial Public Class frmSelectionPanel
             DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).AutoResizeColumns()
 
             AddHandler DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataBindingComplete, AddressOf dataGridView1_DataBindingComplete
+            ' Mono raises DataBindingComplete only when the source is set, not when a filter resets the list.
+            AddHandler bs.ListChanged, Sub(s, ev) If ev.ListChangedType = System.ComponentModel.ListChangedType.Reset Then dataGridView1_DataBindingComplete(s, Nothing)
 
             AddHandler DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).KeyDown, AddressOf dataGridView1_KeyDown
 
@@ -425,12 +429,12 @@ Partial Public Class frmSelectionPanel
     Private Sub SwapFirstColumnWithLastToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SwapFirstColumnWithLastToolStripMenuItem.Click
         Dim columns As DataGridViewColumnCollection = DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Columns
 
+        ' Read from Visible and DisplayIndex: Mono's GetFirstColumn/GetLastColumn return Nothing.
         Dim firstVisibleColumn As DataGridViewColumn =
-            columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).First()
 
         Dim lastVisibleColumn As DataGridViewColumn =
-            columns.GetLastColumn(DataGridViewElementStates.Visible,
-                                  DataGridViewElementStates.None)
+            columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Last()
 
         Dim newFirstColumnIndex As Integer = 0
 
