@@ -231,8 +231,6 @@ Partial Public Class frmSelectionPanel
         ' Mono does not open the other panel when one collapses, so the table panel is opened here.
         scWelcomeBottom.Panel2Collapsed = False
         scWelcomeBottom.Panel1Collapsed = True
-        ' .NET shows the other panel itself when one is collapsed; Mono's SplitContainer does not.
-        scWelcomeBottom.Panel2Collapsed = False
 
         ' Each call attaches tab_selected_treeview to TCTreev.Selected.
         AddHandler TCTreev.Selected, AddressOf tab_selected_treeview
