@@ -314,7 +314,8 @@ Public Class frmInsertData
 
             Me.Cursor = Cursors.AppStarting
             'Import data from file to a temporary datatable
-            content_to_dt = import_data(txtInputFile.Text, False, " ", CStr(0))
+            ' Tab shares this importer with Space, so it splits on the box that is checked.
+            content_to_dt = import_data(txtInputFile.Text, False, If(cbDelTab.Checked, vbTab, " "), CStr(0))
 
             column_length = dgvInsert.Rows.Count - 1
 
@@ -534,7 +535,8 @@ Public Class frmInsertData
             isHeader = False
             Me.Cursor = Cursors.WaitCursor
             'Import data from file to a temporary datatable
-            content_to_dt = import_data(txtInputFile.Text, False, " ", CStr(0))
+            ' Tab shares this importer with Space, so it splits on the box that is checked.
+            content_to_dt = import_data(txtInputFile.Text, False, If(cbDelTab.Checked, vbTab, " "), CStr(0))
 
             column_length = dgvInsert.Rows.Count - 1
 
@@ -654,9 +656,9 @@ Public Class frmInsertData
         row = tmpReadFile.ReadToEnd()
         tmpReadFile.Close()
         ' Lines are split only on Environment.NewLine, so a file whose lines end in a different
-        ' sequence comes back as one record. A trailing line break yields a last record "", which
-        ' becomes a row with one empty field.
-        record = row.Split(New String() {Environment.NewLine}, StringSplitOptions.None)
+        ' sequence comes back as one record. A trailing line break is dropped first, so it adds no
+        ' empty row.
+        record = row.TrimEnd(ControlChars.Cr, ControlChars.Lf).Split(New String() {Environment.NewLine}, StringSplitOptions.None)
 
         'Count length of the entire file
         If record.Count = -1 Then

@@ -54,7 +54,7 @@ Public Class ImportTests
         Assert.AreEqual(0L, TestApp.Scalar("SELECT count(*) FROM information_schema.tables WHERE table_name = 'h7_wrong'"))
     End Sub
 
-    Private Shared Function WriteCsv(ParamArray lines As String()) As String
+    Friend Shared Function WriteCsv(ParamArray lines As String()) As String
         Dim p = Path.Combine(Path.GetTempPath(), "h7_" & Guid.NewGuid().ToString("N") & ".csv")
         File.WriteAllText(p, String.Join(Environment.NewLine, lines) & Environment.NewLine)
         Return p
@@ -83,7 +83,7 @@ Public Class ImportTests
     End Sub
 
     ' Answers the next file dialog (Mono's) with the given path.
-    Private Shared Sub ChooseFile(file As String)
+    Friend Shared Sub ChooseFile(file As String)
         Dim bf = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
