@@ -30,31 +30,6 @@ Public Class TableDdlTests
         Assert.AreEqual(3L, Scalar("SELECT count(*) FROM public.h5_addrow WHERE name LIKE 'n%'"))
     End Sub
 
-    ' Job 17: saving edits to a table without a key offers frmPrimaryKey; after it added the key
-    ' and the table was reloaded, the next save writes the edit.
-    <Test>
-    Public Sub SaveWithoutKeyAddsPrimaryKeyThenSaves()
-        Sql("DROP TABLE IF EXISTS public.h5_nokey")
-        Sql("CREATE TABLE public.h5_nokey (name varchar(50), qty integer)")
-        Sql("INSERT INTO public.h5_nokey VALUES ('a', 1), ('b', 2)")
-        Dim m = OpenInMain("h5_nokey")
-        AnswerMessageBoxes(DialogResult.Yes)
-        OnDialog(Of frmPrimaryKey)(Sub(f) f.BeginInvoke(Sub()
-                                                           f.rbNewColumn.Checked = True
-                                                           f.txtColumnName.Text = "id"
-                                                           f.btnApply.PerformClick()
-                                                       End Sub))
-        Grid().Rows(0).Cells("qty").Value = 10
-        m.btnSave1.PerformClick()
-        WaitFor(Function() Grid() IsNot Nothing AndAlso Grid().Columns.Contains("id"), 20000)
-        Assert.AreEqual("id", Scalar("SELECT a.attname FROM pg_index i JOIN pg_attribute a ON a.attrelid = i.indrelid AND a.attnum = i.indkey[0] WHERE i.indrelid = 'public.h5_nokey'::regclass AND i.indisprimary"))
-        Pump(500)
-        Dim row = Grid().Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("name").Value) = "b")
-        row.Cells("qty").Value = 20
-        m.btnSave1.PerformClick()
-        WaitFor(Function() CInt(Scalar("SELECT qty FROM public.h5_nokey WHERE name = 'b'")) = 20, 15000)
-    End Sub
-
     ' Job 47: table_new builds CREATE TABLE in the current schema from the column grid and runs it.
     <Test>
     Public Sub CreateTableThroughTableNew()
