@@ -40,8 +40,7 @@ Public Class RowDialogTests
         Assert.AreEqual("a", Grid().Rows(0).Cells("name").Value)
     End Sub
 
-    ' With no printer here, Mono's preview says "No printers are installed."; its page is drawn
-    ' below through the document's own PrintPage handler.
+    ' The page is drawn below through the document's own PrintPage handler.
     <Test>
     Public Sub PrintOpensPreviewOfTheRow()
         Dim f = OpenRowWindow()
