@@ -1,17 +1,26 @@
 ' Jobs 23, 38, 41, 42, 43: the tools that work on the loaded table.
 Public Class ToolsTests
     Private Shared Function OpenItems() As DataGridView
-        TestApp.MakeTable("h12_tools", "a:1", "b:2", "b:2")
+        TestApp.MakeTable("h16_tools", "a:1", "b:2", "b:2")
         ' As the other table tests: rows per page set as the Rows combo sets it (Mono's first settings
         ' Save leaves it empty), and the grid's BindingSource kept out of the saved settings.
         TestApp.Settings.Str_Rows_Show = "1000"
         TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
-        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, "h12_tools") IsNot Nothing, 20000)
-        TestApp.OpenTable("h12_tools")
+        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, "h16_tools") IsNot Nothing, 20000)
+        TestApp.OpenTable("h16_tools")
         Return TestApp.Grid()
     End Function
+
+    ' Clicks a button as a user does: its tab page shown first (a hidden button does not click).
+    Private Shared Sub Click(b As Button)
+        Dim p As Control = b
+        While Not TypeOf p Is TabPage : p = p.Parent : End While
+        CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+        TestApp.Pump(100)
+        b.PerformClick()
+    End Sub
 
     Private Shared Function Names(g As DataGridView) As String
         Return String.Join("|", g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
@@ -34,4 +43,70 @@ Public Class ToolsTests
         Assert.AreEqual("a|b|b|c", Names(g), String.Join("|", TestApp.Messages))
     End Sub
 
+    <Test>
+    Public Sub BackupWritesOriginalRows()
+        OpenItems()
+        Dim file = Path.Combine(Path.GetTempPath(), "h16_" & Guid.NewGuid().ToString("N") & ".txt")
+        TestApp.AnswerMessageBoxes()
+        ' Clicked after the dialog handler returns, so the closing message box gets answered.
+        TestApp.OnDialog(Of frmBackup)(Sub(f)
+                                           ImportTests.ChooseFile(file)
+                                           f.BeginInvoke(Sub()
+                                                             f.btnBackup.PerformClick()
+                                                             f.Close()
+                                                         End Sub)
+                                       End Sub)
+        Click(TestApp.Main.btnBackup)
+        Dim text = IO.File.ReadAllText(file)
+        StringAssert.StartsWith("id,name,qty,price", text)
+        StringAssert.Contains(",a,1,", text)
+    End Sub
+
+    <Test>
+    Public Sub FindAndReplaceAllChangesMatchingCells()
+        Dim g = OpenItems()
+        Click(TestApp.Main.btnFindReplace)
+        Dim f = Application.OpenForms.OfType(Of frmFindReplace)().Single()
+        f.cboReplace1.Text = "b"
+        f.cboReplace2.Text = "z"
+        Click(f.btnReplaceAll)
+        Assert.AreEqual("a|z|z", Names(g))
+    End Sub
+
+    <Test>
+    Public Sub TopDuplicatesShowsDistinctValuesOfColumn()
+        OpenItems()
+        Dim shown As String = Nothing
+        TestApp.OnDialog(Of frmTopDuplicates)(Sub(f)
+                                                  f.rb3.Checked = True
+                                                  f.cbSelectedColumn.Checked = True
+                                                  f.clb1.SelectedItem = "name"
+                                                  f.BeginInvoke(Sub()
+                                                                    f.btnApply.PerformClick()
+                                                                    f.Close()
+                                                                End Sub)
+                                              End Sub)
+        TestApp.OnDialog(Of frmDuplicatesDGV)(Sub(d)
+                                                  shown = Names(d.dgv) & " " & d.lbl.Text
+                                                  d.Close()
+                                              End Sub)
+        Click(TestApp.Main.btnTopDuplicate)
+        TestApp.WaitFor(Function() shown IsNot Nothing, 10000)
+        Assert.AreEqual("a|b 2 unique row(s)", shown)
+    End Sub
+
+    <Test>
+    Public Sub CalculationSumsColumn()
+        OpenItems()
+        Dim v As String = Nothing
+        TestApp.OnDialog(Of frmCalculation)(Sub(f)
+                                                f.lv1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "qty").Selected = True
+                                                f.cboOperationType.SelectedItem = "Sum"
+                                                f.btnCalculate.PerformClick()
+                                                v = f.txtValue.Text
+                                                f.Close()
+                                            End Sub)
+        Click(TestApp.Main.btnCalculation)
+        Assert.AreEqual("5", v)
+    End Sub
 End Class
