@@ -207,7 +207,9 @@ Partial Public Class frmSelectionPanel
 
     Private Sub btnSave1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave1.Click
 
-        ' Nothing is saved here; the save runs when the timer ticks.
+        ' Nothing is saved here; the save runs when the timer ticks. The grid's current row is
+        ' committed first, as Windows does when the grid loses focus to this button; Mono does not.
+        CType(CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource, BindingSource).EndEdit()
         tmrMainSave.Start()
 
     End Sub

@@ -31,7 +31,11 @@ Public Class SaveTests
     <Test>
     Public Sub SaveWritesEditToDatabase()
         OpenItems()
-        SetName(1, "saved")
+        ' Left as a user's click on Save leaves it under Mono: the cell's edit ended, its row's not.
+        Grid().CurrentCell = Grid().Rows(1).Cells("name")
+        Dim r = View()(1)
+        r.BeginEdit()
+        r("name") = "saved"
         AnswerMessageBoxes()
         TestApp.Main.btnSave1.PerformClick()
         WaitFor(Function() DbNames()(1) = "saved", 20000)
