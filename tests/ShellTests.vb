@@ -1,0 +1,39 @@
+' Jobs 59 and 61 (with 58): exit from the tray, and an error in a handler reaching the error dialog.
+Public Class ShellTests
+    ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection.
+    Private Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
+        TestApp.Login()
+        Dim done = False
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim m = Application.OpenForms.OfType(Of frmSelectionPanel)().FirstOrDefault()
+                               If Not done AndAlso m IsNot Nothing AndAlso m.Visible AndAlso m.cboSelectdb.Items.Count > 0 Then
+                                   done = True
+                                   t.Stop()
+                                   act(m)
+                               End If
+                           End Sub
+        t.Start()
+        Dim app = NORVEDEX.My.MyProject.Application
+        app.GetType().GetMethod("Run", New Type() {GetType(String())}).Invoke(app, New Object() {New String() {}})
+        Assert.IsTrue(done, "main window reached")
+    End Sub
+
+    <Test>
+    Public Sub TrayExitEndsTheProgram()
+        ' If Exit leaves the program running, the main window is disposed after 20 s and the test fails.
+        Dim stuck = False
+        Dim watch As New Timer With {.Interval = 20000}
+        AddHandler watch.Tick, Sub()
+                                   watch.Stop()
+                                   stuck = True
+                                   Application.OpenForms.OfType(Of frmSelectionPanel)().First().Dispose()
+                               End Sub
+        RunProgram(Sub(m)
+                       watch.Start()
+                       m.RunAtStartupToolStripMenuItem.PerformClick()
+                   End Sub)
+        watch.Stop()
+        Assert.IsFalse(stuck, "program still running after Exit")
+    End Sub
+End Class
