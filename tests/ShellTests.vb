@@ -1,4 +1,4 @@
-' Jobs 59 and 61 (with 58): exit from the tray, and an error in a handler reaching the error dialog.
+' Jobs 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing) reaching the error dialog.
 Public Class ShellTests
     ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection.
     Private Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
@@ -35,5 +35,24 @@ Public Class ShellTests
                    End Sub)
         watch.Stop()
         Assert.IsFalse(stuck, "program still running after Exit")
+    End Sub
+
+    ' Job 61 through job 58: File > Open > Powershell throws here (no powershell.exe on this machine);
+    ' the error reaches the application's handler, which logs it and shows it in frmExceptionMsg.
+    <Test>
+    Public Sub ErrorInHandlerShowsInErrorDialog()
+        TestApp.Settings.ErrorEvent_Log = ""
+        Dim shown As String = Nothing
+        RunProgram(Sub(m)
+                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                                shown = f.txtError.Text
+                                                                f.btnIgnoreError.PerformClick()
+                                                                m.BeginInvoke(Sub() m.Dispose())
+                                                            End Sub)
+                       m.PowershellToolStripMenuItem.PerformClick()
+                   End Sub)
+        StringAssert.Contains("Cannot find the specified file", shown)
+        StringAssert.Contains("PowershellToolStripMenuItem_Click", shown)
+        Assert.AreEqual(shown, TestApp.Settings.ErrorEvent_Log)
     End Sub
 End Class
