@@ -1,7 +1,9 @@
 ' Jobs 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing) reaching the error dialog.
-Public Class ShellTests
+' Named to run after every other test class: a My.Application.Run under Mono leaves the splash unshown
+' in later runs and this run's disposed main window behind.
+Public Class WindowExitTests
     ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection.
-    Private Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
+    Friend Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
         TestApp.Login()
         Dim done = False
         Dim t As New Timer With {.Interval = 200}
@@ -36,18 +38,21 @@ Public Class ShellTests
         watch.Stop()
         Assert.IsFalse(stuck, "program still running after Exit")
     End Sub
+End Class
 
+' Runs after WindowExitTests: after this error path a later My.Application.Run meets its disposed main window.
+Public Class WindowsErrorTests
     ' Job 61 through job 58: File > Open > Powershell throws here (no powershell.exe on this machine);
     ' the error reaches the application's handler, which logs it and shows it in frmExceptionMsg.
     <Test>
     Public Sub ErrorInHandlerShowsInErrorDialog()
         TestApp.Settings.ErrorEvent_Log = ""
         Dim shown As String = Nothing
-        RunProgram(Sub(m)
+        WindowExitTests.RunProgram(Sub(m)
                        TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
                                                                 shown = f.txtError.Text
                                                                 f.btnIgnoreError.PerformClick()
-                                                                m.BeginInvoke(Sub() m.Dispose())
+                                                                m.BeginInvoke(Sub() m.RunAtStartupToolStripMenuItem.PerformClick())
                                                             End Sub)
                        m.PowershellToolStripMenuItem.PerformClick()
                    End Sub)
