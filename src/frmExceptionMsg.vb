@@ -30,7 +30,10 @@ Public Class frmExceptionMsg
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Try
-            Application.ExitThread()
+            ' Under Mono ExitThread leaves the main form, and so the program, open, and here (a dialog) it would end only
+            ' the dialog's loop: the main form is disposed once the program's loop runs again, which ends the program.
+            frmSelectionPanel.BeginInvoke(New MethodInvoker(AddressOf frmSelectionPanel.Dispose))
+            Me.Close()
         Catch ex As Exception
             'Do nothing just catch message
         Finally

@@ -12,8 +12,10 @@ Public Class frmvalidate
     Private Sub frm_closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Cuando cerramos el formulario si el boton de trial esta desactivado osea fecha grace period expirada, cerraramos la aplicación directamente
         ' De lo contrario continuaria la ejecusion del programa.
+        ' Under Mono ExitThread leaves the main form, and so the program, open, and here (a dialog) it would end only
+        ' the dialog's loop: the main form is disposed once the program's loop runs again, which ends the program.
         If btnTrial.Enabled = False Then
-            Application.ExitThread()
+            frmSelectionPanel.BeginInvoke(New MethodInvoker(AddressOf frmSelectionPanel.Dispose))
         End If
 
     End Sub

@@ -1,42 +1,72 @@
-' Jobs 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing) reaching the error dialog.
+' Jobs 57, 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing) reaching the error
+' dialog, whose Close ends the program; a run-out trial, whose dialog ends the program when closed.
 ' Named to run after every other test class: a My.Application.Run under Mono leaves the splash unshown
 ' in later runs and this run's disposed main window behind.
 Public Class WindowExitTests
-    ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection.
+    ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection
+    ' and must end the program: if it is still running 20 s later, every window is disposed and the test fails.
     Friend Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
         TestApp.Login()
-        Dim done = False
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim m = Application.OpenForms.OfType(Of frmSelectionPanel)().FirstOrDefault()
-                               If Not done AndAlso m IsNot Nothing AndAlso m.Visible AndAlso m.cboSelectdb.Items.Count > 0 Then
-                                   done = True
-                                   t.Stop()
-                                   act(m)
-                               End If
-                           End Sub
-        t.Start()
         Dim app = NORVEDEX.My.MyProject.Application
-        app.GetType().GetMethod("Run", New Type() {GetType(String())}).Invoke(app, New Object() {New String() {}})
-        Assert.IsTrue(done, "main window reached")
-    End Sub
-
-    <Test>
-    Public Sub TrayExitEndsTheProgram()
-        ' If Exit leaves the program running, the main window is disposed after 20 s and the test fails.
-        Dim stuck = False
+        Dim done = False, stuck = False
         Dim watch As New Timer With {.Interval = 20000}
         AddHandler watch.Tick, Sub()
                                    watch.Stop()
                                    stuck = True
-                                   Application.OpenForms.OfType(Of frmSelectionPanel)().First().Dispose()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().ToList() : f.Dispose() : Next
                                End Sub
-        RunProgram(Sub(m)
-                       watch.Start()
-                       m.RunAtStartupToolStripMenuItem.PerformClick()
-                   End Sub)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim m = Application.OpenForms.OfType(Of frmSelectionPanel)().FirstOrDefault()
+                               If Not done AndAlso m IsNot Nothing AndAlso m.Visible AndAlso m.cboSelectdb.Items.Count > 0 AndAlso app.SplashScreen Is Nothing Then
+                                   done = True
+                                   t.Stop()
+                                   watch.Start()
+                                   act(m)
+                               End If
+                           End Sub
+        t.Start()
+        ' The framework shows the splash once a process; every run shows it, as a start of the program does.
+        GetType(ApplicationServices.WindowsFormsApplicationBase).GetField("splashShown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(app, Nothing)
+        app.GetType().GetMethod("Run", New Type() {GetType(String())}).Invoke(app, New Object() {New String() {}})
         watch.Stop()
-        Assert.IsFalse(stuck, "program still running after Exit")
+        Assert.IsTrue(done, "main window reached")
+        Assert.IsFalse(stuck, "program still running")
+    End Sub
+
+    ' Posts a window message to c, as the window system sends it (at c's point 5,5): a dialog's loop ends
+    ' after a message it dispatches, not after a timer's tick.
+    Friend Shared Sub Post(c As Control, msg As Integer, wParam As Integer)
+        Dim msgType = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing).
+            Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(5 << 16 Or 5)})
+    End Sub
+
+    <Test>
+    Public Sub TrayExitEndsTheProgram()
+        RunProgram(Sub(m) m.RunAtStartupToolStripMenuItem.PerformClick())
+    End Sub
+
+    ' Issue 8: trial days counted from a day in another month over 30 days ago (the licence server, which
+    ' keeps the PCs whose grace period ended, refuses here, so the Trial menu opens the dialog).
+    <Test>
+    Public Sub RunOutTrialDisablesTryAndClosingEndsTheProgram()
+        TestApp.Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
+        TestApp.Settings.Update_Server_Url = "http://127.0.0.1:1/"
+        TestApp.Settings.Copy_Activated_Validation = False
+        TestApp.Settings.Day_Validation = 1
+        TestApp.Settings.Month_Validation = If(Date.Now.Month = 1, 3, 1)
+        TestApp.Settings.Year_Validation = Date.Now.Year - 1
+        Dim tryEnabled = True
+        RunProgram(Sub(m)
+                       TestApp.OnDialog(Of frmvalidate)(Sub(v)
+                                                            tryEnabled = v.btnTrial.Enabled
+                                                            Post(v, &H10, 0) ' WM_CLOSE, as its close box sends
+                                                        End Sub)
+                       ' "Activate the product now!"
+                       GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.LinkLabel2, New Object() {New LinkLabelLinkClickedEventArgs(m.LinkLabel2.Links(0))})
+                   End Sub)
+        Assert.IsFalse(tryEnabled, "Try enabled")
     End Sub
 End Class
 
@@ -45,17 +75,17 @@ Public Class WindowsErrorTests
     ' Job 61 through job 58: File > Open > Powershell throws here (no powershell.exe on this machine);
     ' the error reaches the application's handler, which logs it and shows it in frmExceptionMsg.
     <Test>
-    Public Sub ErrorInHandlerShowsInErrorDialog()
+    Public Sub ErrorInHandlerShowsInErrorDialogWhoseCloseEndsTheProgram()
         TestApp.Settings.ErrorEvent_Log = ""
         Dim shown As String = Nothing
         WindowExitTests.RunProgram(Sub(m)
-                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
-                                                                shown = f.txtError.Text
-                                                                f.btnIgnoreError.PerformClick()
-                                                                m.BeginInvoke(Sub() m.RunAtStartupToolStripMenuItem.PerformClick())
-                                                            End Sub)
-                       m.PowershellToolStripMenuItem.PerformClick()
-                   End Sub)
+                                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                                                shown = f.txtError.Text
+                                                                                WindowExitTests.Post(f.btnClose, &H201, 1) ' mouse down and up
+                                                                                WindowExitTests.Post(f.btnClose, &H202, 0)
+                                                                            End Sub)
+                                       m.PowershellToolStripMenuItem.PerformClick()
+                                   End Sub)
         StringAssert.Contains("Cannot find the specified file", shown)
         StringAssert.Contains("PowershellToolStripMenuItem_Click", shown)
         Assert.AreEqual(shown, TestApp.Settings.ErrorEvent_Log)
