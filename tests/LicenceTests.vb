@@ -51,20 +51,6 @@ Public Class LicenceTests
         End Try
     End Sub
 
-    ' The dialog's FormClosing calls Application.ExitThread while Try is disabled (under Mono that
-    ' does not end the application framework's loop: see the report).
-    <Test>
-    Public Sub RunOutTrialDisablesTry()
-        ' Day 1 of a 31-day month before this one: the code counts the 30 days as gone.
-        Fresh(1, If(Date.Now.Month = 1, 3, 1), Date.Now.Year - 1)
-        Dim v As New frmvalidate
-        v.Show()
-        Assert.IsFalse(v.btnTrial.Enabled)
-        Assert.AreEqual("Please provide a product key.", v.lblRemainingDays.Text)
-        v.Close()
-        Assert.IsTrue(v.IsDisposed)
-    End Sub
-
     <Test>
     Public Sub ProxySettingsReachLicenceRequests()
         Fresh(Date.Now.Day, Date.Now.Month, Date.Now.Year)

@@ -4,7 +4,7 @@
 ' in later runs and this run's disposed main window behind.
 Public Class WindowExitTests
     ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection
-    ' and must end the program: if it is still running 20 s later, every window is disposed and the test fails.
+    ' and must end the program: if it is still running 20 s later, the test ends it and fails.
     Friend Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
         TestApp.Login()
         Dim app = NORVEDEX.My.MyProject.Application
@@ -14,6 +14,8 @@ Public Class WindowExitTests
                                    watch.Stop()
                                    stuck = True
                                    For Each f In Application.OpenForms.Cast(Of Form)().ToList() : f.Dispose() : Next
+                                   app.ApplicationContext.MainForm = Nothing
+                                   app.ApplicationContext.ExitThread()
                                End Sub
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -84,7 +86,11 @@ Public Class WindowsErrorTests
                                                                                 WindowExitTests.Post(f.btnClose, &H201, 1) ' mouse down and up
                                                                                 WindowExitTests.Post(f.btnClose, &H202, 0)
                                                                             End Sub)
-                                       m.PowershellToolStripMenuItem.PerformClick()
+                                       ' Clicked from a window message, as a user's click is, so the error takes the program's own path.
+                                       Dim b As New Button With {.Parent = m}
+                                       AddHandler b.Click, Sub() m.PowershellToolStripMenuItem.PerformClick()
+                                       WindowExitTests.Post(b, &H201, 1)
+                                       WindowExitTests.Post(b, &H202, 0)
                                    End Sub)
         StringAssert.Contains("Cannot find the specified file", shown)
         StringAssert.Contains("PowershellToolStripMenuItem_Click", shown)
