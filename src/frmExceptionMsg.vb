@@ -16,11 +16,10 @@ Public Class frmExceptionMsg
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestart.Click
         Try
-            ' Restart launches a new instance first; ExitThread then ends this thread's message
-            ' loop so the old instance does not keep running.
-            Application.Restart()
+            ' Restart closes every form and starts a new instance. Under Mono, run in this dialog's loop it leaves
+            ' the program's loop (and this instance) running, so it runs from that loop once the dialog has closed.
+            frmSelectionPanel.BeginInvoke(New MethodInvoker(AddressOf Application.Restart))
             Me.Close()
-            Application.ExitThread()
         Catch ex As Exception
             'Do nothing just catch message
         Finally

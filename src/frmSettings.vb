@@ -529,10 +529,10 @@ Public Class frmSettings
                 ' disk, not from this process.
                 My.Settings.Save()
                 'Restart application
-                Application.Restart()
-                ' Close and ExitThread end this instance after Restart has started the new one.
+                ' Restart closes every form and starts a new instance. Under Mono, run in this dialog's loop it
+                ' leaves the program's loop (and this instance) running, so it runs from that loop once this closes.
+                frmSelectionPanel.BeginInvoke(New MethodInvoker(AddressOf Application.Restart))
                 Me.Close()
-                Application.ExitThread()
             End If
         Catch ex As Exception
         End Try
