@@ -461,8 +461,8 @@ Partial Public Class frmSelectionPanel
         My.Settings.Save()
 
         ' Settings are saved first because ExitThread ends this thread's message loop without
-        ' calling Close on the forms. Mono's ExitThread skips the main form (no creator thread
-        ' recorded) and leaves the loop running; disposing the form ends the application's context.
+        ' calling Close on the forms. Under Mono, while the main form's start-up still runs (splash up),
+        ' ExitThread leaves the program running; disposing the form ends the application's context.
         Dispose()
         Application.ExitThread()
     End Sub

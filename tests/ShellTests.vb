@@ -1,7 +1,7 @@
 ' Jobs 57, 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing) reaching the error
 ' dialog, whose Close ends the program; a run-out trial, whose dialog ends the program when closed.
-' Named to run after every other test class: a My.Application.Run under Mono leaves the splash unshown
-' in later runs and this run's disposed main window behind.
+' Named to run after every other test class: a run through My.Application leaves the framework's state
+' (its context, the disposed main window) behind.
 Public Class WindowExitTests
     ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection
     ' and must end the program: if it is still running 20 s later, the test ends it and fails.
@@ -49,8 +49,9 @@ Public Class WindowExitTests
         RunProgram(Sub(m) m.RunAtStartupToolStripMenuItem.PerformClick())
     End Sub
 
-    ' Issue 8: trial days counted from a day in another month over 30 days ago (the licence server, which
-    ' keeps the PCs whose grace period ended, refuses here, so the Trial menu opens the dialog).
+    ' Issue 8: the trial counted from day 1 of another month a year ago has run out. At start tmr3_Tick asks only
+    ' the licence server (its list of PCs whose grace period ended), which refuses here, so the dialog is opened
+    ' as a user opens it.
     <Test>
     Public Sub RunOutTrialDisablesTryAndClosingEndsTheProgram()
         TestApp.Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
@@ -72,7 +73,7 @@ Public Class WindowExitTests
     End Sub
 End Class
 
-' Runs after WindowExitTests: after this error path a later My.Application.Run meets its disposed main window.
+' Runs after every other test class too (name order).
 Public Class WindowsErrorTests
     ' Job 61 through job 58: File > Open > Powershell throws here (no powershell.exe on this machine);
     ' the error reaches the application's handler, which logs it and shows it in frmExceptionMsg.
