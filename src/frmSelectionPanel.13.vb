@@ -461,7 +461,9 @@ Partial Public Class frmSelectionPanel
         My.Settings.Save()
 
         ' Settings are saved first because ExitThread ends this thread's message loop without
-        ' calling Close on the forms.
+        ' calling Close on the forms. Under Mono, while the main form's start-up still runs (splash up),
+        ' ExitThread leaves the program running; disposing the form ends the application's context.
+        Dispose()
         Application.ExitThread()
     End Sub
 
