@@ -1,15 +1,9 @@
 ' Jobs 13, 14 and 16: editing cells, copy / paste / clear, removing rows.
 Public Class EditTests
     Private Shared Sub OpenItems(Optional extra As String = Nothing)
-        Settings.Str_Rows_Show = "1000"
-        Settings.DataSourceBindingSource = Nothing
         MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4")
         If extra IsNot Nothing Then Sql("ALTER TABLE public.h10_edit ADD COLUMN " & extra)
         StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
-        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
-        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_edit") IsNot Nothing, 20000)
         OpenTable("h10_edit")
     End Sub
 

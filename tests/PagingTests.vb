@@ -2,22 +2,9 @@
 Public Class PagingTests
     Private Sub Open25()
         Settings.Str_Rows_Show = "1000"
-        Settings.DataSourceBindingSource = Nothing
         Dim rows = Enumerable.Range(1, 25).Select(Function(i) "r" & i & ":" & i).ToArray()
         MakeTable("h10_page", rows)
         StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
-        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
-        Try
-        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_page") IsNot Nothing, 20000)
-        Catch
-            For Each tv In AllControls(TestApp.Main.TCTreev).OfType(Of TreeView)()
-                Console.WriteLine("TV " & tv.Name & " " & tv.GetNodeCount(True))
-            Next
-            Process.Start("import", "-window root /tmp/h10x/s.png").WaitForExit()
-            Throw
-        End Try
         OpenTable("h10_page")
     End Sub
 

@@ -11,14 +11,10 @@ Public Class PrimaryKeyTests
 
     <Test>
     Public Sub SaveWithoutKeyAddsKeyThenSaves()
-        Settings.Str_Rows_Show = "1000"
-        Settings.DataSourceBindingSource = Nothing
         Sql("DROP TABLE IF EXISTS public.h14_nokey")
         Sql("CREATE TABLE public.h14_nokey (name varchar(50), qty integer)")
         Sql("INSERT INTO public.h14_nokey VALUES ('a', 1), ('b', 2)")
         StartMain()
-        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
-        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
         OpenTable("h14_nokey")
         AnswerMessageBoxes(DialogResult.Yes)
         ' Clicked after the poll's tick, so the message boxes it opens can be answered.

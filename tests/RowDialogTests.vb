@@ -2,14 +2,8 @@
 ' grid; print goes to the preview.
 Public Class RowDialogTests
     Private Shared Function OpenRowWindow() As frmRownInWindow
-        Settings.Str_Rows_Show = "1000"
-        Settings.DataSourceBindingSource = Nothing
         MakeTable("h10_row", "a:1", "b:2", "c:3")
         StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
-        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
-        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_row") IsNot Nothing, 20000)
         OpenTable("h10_row")
         Grid().CurrentCell = Grid().Rows(1).Cells("name")
         Dim page As Control = TestApp.Main.btnRowInWindow

@@ -1,14 +1,8 @@
 ' Jobs 17-20: saving, autosave, discarding and the overview of pending changes.
 Public Class SaveTests
     Private Shared Sub OpenItems(Optional beforeOpen As Action = Nothing)
-        Settings.Str_Rows_Show = "1000"
-        Settings.DataSourceBindingSource = Nothing
         MakeTable("h10_save", "a:1", "b:2", "c:3")
         StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        ' filter() keeps the grid's BindingSource in the settings, which Settings.Save cannot store.
-        AddHandler TestApp.Main.Disposed, Sub() Settings.DataSourceBindingSource = Nothing
-        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h10_save") IsNot Nothing, 20000)
         If beforeOpen IsNot Nothing Then beforeOpen()
         OpenTable("h10_save")
     End Sub

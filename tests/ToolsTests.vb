@@ -2,13 +2,7 @@
 Public Class ToolsTests
     Private Shared Function OpenItems() As DataGridView
         TestApp.MakeTable("h16_tools", "a:1", "b:2", "b:2")
-        ' As the other table tests: rows per page set as the Rows combo sets it (Mono's first settings
-        ' Save leaves it empty), and the grid's BindingSource kept out of the saved settings.
-        TestApp.Settings.Str_Rows_Show = "1000"
-        TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, "h16_tools") IsNot Nothing, 20000)
         TestApp.OpenTable("h16_tools")
         Return TestApp.Grid()
     End Function

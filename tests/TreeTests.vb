@@ -4,10 +4,6 @@ Public Class TreeTests
     Private Sub StartOnPublic()
         TestApp.MakeTable("h3_items", "apple:1", "pear:2")
         TestApp.MakeTable("h3_other", "x:3")
-        ' Mono's settings Save writes every setting not yet read as "": the rows per page is set here.
-        TestApp.Settings.Str_Rows_Show = "1000"
-        ' filter() keeps the grid's BindingSource in a setting, which Save cannot serialize.
-        TestApp.Settings.DataSourceBindingSource = Nothing
         TestApp.StartMain()
         TestApp.Main.cboSelectdb.SelectedItem = "public"
         TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, "h3_other") IsNot Nothing, 20000)
