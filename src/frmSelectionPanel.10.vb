@@ -168,10 +168,12 @@ Partial Public Class frmSelectionPanel
             ' throws, and the Catch ends the handler.
             If CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentRow.Selected = True Then
 
-                ' Rows are removed from the last selected index down to 0. Each Remove shrinks
-                ' SelectedRows, so counting down keeps the remaining indexes valid.
-                For i = CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows.Count - 1 To 0 Step -1
-                    CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Rows.Remove(CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows(i))
+                ' The selected rows are taken first: Mono's grid clears the selection when the current
+                ' row goes. Each row leaves its table through the binding, as on Windows; Mono's
+                ' Rows.Remove takes it from the grid alone.
+                Dim selected = CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows
+                For i = selected.Count - 1 To 0 Step -1
+                    CType(CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource, BindingSource).RemoveAt(selected(i).Index)
                 Next
             End If
 

@@ -188,6 +188,15 @@ Partial Public Class frmSelectionPanel
         dgcs.BackColor = Color.Gainsboro
         dgcs.Font = New Font("Verdana", 9, FontStyle.Bold)
 
+        ' A row the navigator added is committed here, where each add ends, and the grid reads its
+        ' rows again: Mono's grid shows a row a second time when it is committed later.
+        Dim bsAdded = TryCast(dgv.DataSource, BindingSource)
+        If bsAdded IsNot Nothing AndAlso bsAdded.Count > 0 AndAlso DirectCast(bsAdded(bsAdded.Count - 1), DataRowView).IsNew Then
+            bsAdded.Position = bsAdded.Count - 1
+            bsAdded.EndEdit()
+            bsAdded.ResetBindings(False)
+        End If
+
         With dgv
             .ColumnHeadersDefaultCellStyle = dgcs
             .AutoResizeColumns(DataGridViewAutoSizeColumnsMode.ColumnHeader)
@@ -198,6 +207,9 @@ Partial Public Class frmSelectionPanel
             .CellBorderStyle = My.Settings.BorderCell_User
             .BackgroundColor = Color.WhiteSmoke
             .VirtualMode = True
+            ' Mono's grid, entering its own new row, cancels the edit of the row above and the row it
+            ' adds there; under Mono rows are added through the menus.
+            .AllowUserToAddRows = Type.GetType("Mono.Runtime") Is Nothing
 
             .ColumnHeadersDefaultCellStyle.ForeColor = Color.White
             .ColumnHeadersDefaultCellStyle.BackColor = Color.Black
@@ -224,9 +236,8 @@ Partial Public Class frmSelectionPanel
             .RowsDefaultCellStyle.BackColor = My.Settings.Frm_Color_Row
             .AlternatingRowsDefaultCellStyle.BackColor = My.Settings.Frm_Color_Row1
         End With
-        ' The last row is treated as the new-row placeholder, which only holds while the grid
-        ' allows users to add rows. For an empty grid this is -1 and the loop below does nothing.
-        Dim rowno As Integer = dgv.Rows.Count - 1
+        ' The grid's new-row placeholder; -1 where it has none.
+        Dim rowno As Integer = dgv.NewRowIndex
         For Each row As DataGridViewRow In dgv.Rows
             ' Headers are 1-based: the row at index 0 shows "1".
             row.HeaderCell.Value = (row.Index + 1).ToString()

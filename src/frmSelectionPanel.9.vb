@@ -82,14 +82,16 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     ''' <summary>
-    ''' Works from the last selected row down, because each Remove shrinks SelectedRows and forward
-    ''' indexing would skip rows or run out of range. Any failure during removal is swallowed, and
-    ''' the rows removed up to that point stay removed.
+    ''' Works from the last selected row down, on the rows selected when it starts: Mono's grid clears
+    ''' the selection when the current row goes. Each row leaves its table through the binding, as
+    ''' on Windows; Mono's Rows.Remove takes it from the grid alone. Any failure during removal is
+    ''' swallowed, and the rows removed up to that point stay removed.
     ''' </summary>
     Private Sub DeleteAllSelectedRowsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteAllSelectedRowsToolStripMenuItem.Click
         Try
-            For i = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows.Count - 1 To 0 Step -1
-                DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Rows.Remove(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows(i))
+            Dim selected = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows
+            For i = selected.Count - 1 To 0 Step -1
+                DirectCast(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataSource, BindingSource).RemoveAt(selected(i).Index)
             Next
         Catch ex As Exception
 
@@ -325,6 +327,12 @@ Partial Public Class frmSelectionPanel
                     DirectCast(Me.tcTabInsideTables.TabPages(3).Controls(0), DataGridView).ContextMenuStrip = Me.cmsOtherTabs
 
                 End If
+            ElseIf DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).Type = DataGridViewHitTestType.RowHeader Then
+                ' A clicked row header's row becomes current, as in Windows' grid, not Mono's. Mono's
+                ' CurrentCell clears the selected rows, so they are selected again.
+                Dim selected = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows
+                DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Rows(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).RowIndex).Cells(0)
+                For Each r As DataGridViewRow In selected : r.Selected = True : Next
             End If
         Catch ex As Exception
 

@@ -91,6 +91,38 @@ Public Class EditTests
         Assert.AreEqual(2, t.GetChanges(DataRowState.Deleted).Rows.Count)
     End Sub
 
+    ' Job 16: a click on e's header makes e current and selected, so Main "Remove all selected rows"
+    ' removes it; so do b and d selected (d current), and the row menu's "Delete all selected rows"
+    ' a and c; Save deletes them all.
+    <Test>
+    Public Sub RemoveAllSelectedRowsAndSave()
+        MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4", "e:5")
+        StartMain()
+        OpenTable("h10_edit")
+        Dim r = Grid().GetRowDisplayRectangle(4, False)
+        Dim click = New MouseEventArgs(MouseButtons.Left, 1, 5, r.Y + 5, 0)
+        For Each m In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {click})
+        Next
+        TestApp.Main.RemoveAllSelectedRowsToolStripMenuItem.PerformClick()
+        CollectionAssert.AreEqual({"a", "b", "c", "d"}, Names())
+        SelectRows(1, 3)
+        TestApp.Main.RemoveAllSelectedRowsToolStripMenuItem.PerformClick()
+        CollectionAssert.AreEqual({"a", "c"}, Names())
+        SelectRows(0, 1)
+        TestApp.Main.DeleteAllSelectedRowsToolStripMenuItem.PerformClick()
+        Assert.IsEmpty(Names())
+        AnswerMessageBoxes()
+        TestApp.Main.btnSave1.PerformClick()
+        WaitFor(Function() CInt(Scalar("SELECT count(*) FROM public.h10_edit")) = 0, 20000)
+    End Sub
+
+    ' Selects the rows in order, the last one current, as clicks on their headers with Ctrl leave them.
+    Private Shared Sub SelectRows(ParamArray rows As Integer())
+        Grid().CurrentCell = Grid().Rows(rows.Last()).Cells("name")
+        For Each i In rows : Grid().Rows(i).Selected = True : Next
+    End Sub
+
     ' Job 16: "Advanced Remove Row" removes between two 1-based positions.
     <Test>
     Public Sub AdvancedRemoveBetweenPositions()

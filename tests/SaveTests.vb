@@ -36,6 +36,31 @@ Public Class SaveTests
         Assert.IsNull(View().Table.GetChanges())
     End Sub
 
+    ' Job 15: "Add one row", values typed into the new row's cells by keyboard, then Save inserts it.
+    <Test>
+    Public Sub AddedRowTypedIntoIsSaved()
+        OpenItems()
+        TestApp.Main.AddRowToolStripMenuItem.PerformClick()
+        TypeInto(3, "name", "d", Keys.Tab)
+        TypeInto(3, "qty", "4", Keys.Enter)
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        CollectionAssert.AreEqual({"a", "b", "c", "d"}, Grid().Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
+        AnswerMessageBoxes()
+        TestApp.Main.btnSave1.PerformClick()
+        WaitFor(Function() DbNames().Length = 4, 20000)
+        CollectionAssert.AreEqual({"a", "b", "c", "d"}, DbNames())
+        Assert.AreEqual(4, Scalar("SELECT qty FROM public.h10_save WHERE name = 'd'"))
+    End Sub
+
+    ' A click on the cell, the text typed into its editor, then the key that ends the edit.
+    Private Shared Sub TypeInto(row As Integer, column As String, text As String, key As Keys)
+        Grid().CurrentCell = Grid().Rows(row).Cells(column)
+        Grid().BeginEdit(True)
+        Grid().EditingControl.Text = text
+        GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid().EditingControl, {key})
+        Pump(100)
+    End Sub
+
     ' Job 17 rules: nothing to save is said so; a save the database refuses is reported and the edit
     ' stays pending; opening a table again offers to save pending edits first.
     <Test>
