@@ -195,9 +195,9 @@ Public Class frmInsertData
             'Import data from file to a temporary datatable
             content_to_dt = import_data(txtInputFile.Text, False, ",", CStr(0))
 
-            ' Writing starts at row index Rows.Count - 1. With Rows.Count of 5 and a three-line
-            ' file, rows 4, 5 and 6 are filled.
-            column_length = dgvInsert.Rows.Count - 1
+            ' Writing starts at the first added row, the binding's row count (the grid has no new-row
+            ' placeholder under Mono). With 4 rows and a three-line file, rows 4, 5 and 6 are filled.
+            column_length = bS.Count
 
             ' One binding row is added per file line before any cell is written, so the row
             ' indices used below must exist in dgvInsert by then. bS is assigned in
@@ -264,7 +264,7 @@ Public Class frmInsertData
 
             ' Same steps as import_csv_coma with "." as the separator, so a decimal point inside a
             ' value also splits it into two fields.
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For i = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
@@ -317,7 +317,7 @@ Public Class frmInsertData
             ' Tab shares this importer with Space, so it splits on the box that is checked.
             content_to_dt = import_data(txtInputFile.Text, False, If(cbDelTab.Checked, vbTab, " "), CStr(0))
 
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For fix_row_counter = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
@@ -367,7 +367,7 @@ Public Class frmInsertData
             Me.Cursor = Cursors.AppStarting
             'Import data from file to a temporary datatable
             content_to_dt = import_data(txtInputFile.Text, False, txtCBOther.Text, CStr(0))
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For fix_row_counter = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
@@ -423,7 +423,7 @@ Public Class frmInsertData
             'Import data from file to a temporary datatable
             content_to_dt = import_data(txtInputFile.Text, False, ".", CStr(0))
 
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For i = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
@@ -480,7 +480,7 @@ Public Class frmInsertData
             'Import data from file to a temporary datatable
             content_to_dt = import_data(txtInputFile.Text, False, ",", CStr(0))
 
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For i = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
@@ -538,7 +538,7 @@ Public Class frmInsertData
             ' Tab shares this importer with Space, so it splits on the box that is checked.
             content_to_dt = import_data(txtInputFile.Text, False, If(cbDelTab.Checked, vbTab, " "), CStr(0))
 
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For i = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
@@ -589,7 +589,7 @@ Public Class frmInsertData
             'Import data from file to a temporary datatable
             content_to_dt = import_data(txtInputFile.Text, False, txtCBOther.Text, CStr(0))
 
-            column_length = dgvInsert.Rows.Count - 1
+            column_length = bS.Count
 
             For fix_row_counter = 0 To content_to_dt.Rows.Count - 1
                 bS.AddNew()
