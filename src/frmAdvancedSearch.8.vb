@@ -204,6 +204,8 @@ Partial Public Class frmAdvancedSearch
     ''' first, so they reflect only a search run after the view was loaded.
     ''' </summary>
     Private Sub cboView_SelectedIndexChanged(sender As Object, e As EventArgs)
+        ' Mono raises this when the selected view is removed from the list (Windows does not).
+        If cboView.SelectedIndex = -1 Then Return
         Me.btnSave.Enabled = False
         Me.btnExport.Enabled = False
 

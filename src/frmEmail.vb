@@ -112,8 +112,8 @@ Public Class frmEmail
         Attach = ofd.FileName
 
         ' For example, "C:\logs\err.txt" gives idx 7 and the label "...\err.txt", with the
-        ' backslash kept.
-        Dim idx As Integer = Attach.LastIndexOf("\")
+        ' separator kept ("/tmp/err.txt" gives ".../err.txt" under Mono).
+        Dim idx As Integer = Attach.LastIndexOf(IO.Path.DirectorySeparatorChar)
         lblPath.Text = "..." & Attach.Substring(idx)
     End Sub
 End Class

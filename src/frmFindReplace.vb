@@ -247,7 +247,7 @@ Public Class frmFindReplace
             ' makes every row after the first scan from column 0.
             For j = pFindCell.X To dgvGrid.Columns.Count - 1
                 dgvCell = dgvGrid(j, i)
-                If dgvCell.Value.ToString().ToLower().Contains(strFind.ToLower()) Then
+                If Convert.ToString(dgvCell.Value).ToLower().Contains(strFind.ToLower()) Then
                     pFindCell.X = j
                     pFindCell.Y = i
                     bFound = True
@@ -308,7 +308,7 @@ Public Class frmFindReplace
         For h = pEquals.Y To dgvGrid.Rows.Count - 1
             For k = pEquals.X To dgvGrid.Columns.Count - 1
                 dgvCell = dgvGrid(k, h)
-                If dgvCell.Value.ToString().ToLower().Equals(strFind.ToLower()) Then
+                If Convert.ToString(dgvCell.Value).ToLower().Equals(strFind.ToLower()) Then
                     pEquals.X = k
                     pEquals.Y = h
                     bFound = True
@@ -367,7 +367,7 @@ Public Class frmFindReplace
         For srch_row = pSearch.Y To dgvGrid.Rows.Count - 1
             For srch_col = pSearch.X To dgvGrid.Columns.Count - 1
                 dgvCell = dgvGrid(srch_col, srch_row)
-                If dgvCell.Value.ToString().ToLower().Contains(strFind.ToLower()) Then
+                If Convert.ToString(dgvCell.Value).ToLower().Contains(strFind.ToLower()) Then
                     pSearch.X = srch_col
                     pSearch.Y = srch_row
                     bFound = True
@@ -424,7 +424,7 @@ Public Class frmFindReplace
         For o_row = pReplaceFrom.Y To dgvGrid.Rows.Count - 1
             For o_col = pReplaceFrom.X To dgvGrid.Columns.Count - 1
                 dgvCell = dgvGrid(o_col, o_row)
-                If dgvCell.Value.ToString().ToLower().Equals(strFind.ToLower()) Then
+                If Convert.ToString(dgvCell.Value).ToLower().Equals(strFind.ToLower()) Then
                     pReplaceFrom.X = o_col
                     pReplaceFrom.Y = o_row
                     bFound = True

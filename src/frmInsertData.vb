@@ -162,6 +162,12 @@ Public Class frmInsertData
                     import_txt_other_header()
                 End If
             End If
+            ' Under Mono AddNew leaves the position where it was (Windows moves it to the new row), so
+            ' the last row read stays pending unless ended here; and Mono's grid adds a stray row for
+            ' each new row ended, so it reads the list again before the next import counts its rows.
+            bS.MoveLast()
+            bS.EndEdit()
+            bS.ResetBindings(False)
         End If
     End Sub
 

@@ -403,9 +403,9 @@ Partial Public Class frmSelectionPanel
             If e.KeyCode = Keys.Enter Then
                 Dim X As Integer
                 ' CDbl accepts decimal text, and CInt rounds half to even, so "2.5" gives an upper
-                ' bound of CInt(3.5) = 4. Non-numeric text throws and shows the message. A value
-                ' of -1 or less runs no iteration and shows nothing.
-                For X = 1 To CInt(CDbl(tstxtHowMuch.Text) + 1)
+                ' bound of CInt(2.5) = 2. Non-numeric text throws and shows the message. A value
+                ' of 0 or less runs no iteration and shows nothing.
+                For X = 1 To CInt(CDbl(tstxtHowMuch.Text))
                     BindingNavigatorAddNewItem.PerformClick()
                     setrownumber(DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView))
                 Next

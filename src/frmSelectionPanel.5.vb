@@ -111,6 +111,7 @@ Partial Public Class frmSelectionPanel
     End Sub
     Private Sub txtCellContent_ENTER(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCellContent.KeyDown
         If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
             BindingNavigatorMoveNextItem.PerformClick()
             ' On a browser tab, the cell text is used as the address after the navigator moves to
             ' the next record.
@@ -315,6 +316,7 @@ Partial Public Class frmSelectionPanel
                     tcTables.SelectedIndex = (nt - 1)
                     tcTables.Controls.RemoveAt(nt)
                 End If
+                tcTabInsideTables = DirectCast(tcTables.SelectedTab.Controls(0), TabControl)
             End If
 
         Catch ex As Exception

@@ -31,6 +31,7 @@ Partial Public Class frmSelectionPanel
         AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowsAdded, New DataGridViewRowsAddedEventHandler(AddressOf Me.dgv_RowsAdded)
 
         AddHandler Me.TCTreev.Selected, New System.Windows.Forms.TabControlEventHandler(AddressOf Me.tab_selected_treeview)
+        RemoveHandler Me.Nud1.ValueChanged, AddressOf Me.NumericUpDown1_ValueChanged
         AddHandler Me.Nud1.ValueChanged, New System.EventHandler(AddressOf Me.NumericUpDown1_ValueChanged)
         AddHandler Me.txtColRow.TextChanged, New System.EventHandler(AddressOf Me.txtColRow_TextChanged)
     End Sub

@@ -114,6 +114,12 @@ Public Class frmUserSessions
                         My.Settings.Login_Main_Cnn = Un_cnn
                         My.Settings.Login_User_Cnn = "; UiD= " + xe.GetAttribute("UserName").ToString
                         My.Settings.Login_Password_Cnn = Pw_cnn
+                        ' Server and database of the session, as frmLogin stores them: the schema list reads them.
+                        Dim b As New Npgsql.NpgsqlConnectionStringBuilder(Un_cnn)
+                        My.Settings.Login_Server_Cnn = "Server=" & b.Host & ";Port=" & b.Port
+                        My.Settings.Login_Database_Cnn = ";Database=" & b.Database
+                        My.Settings.NoLogin_Server = b.Host
+                        My.Settings.NoLogin_Database = b.Database
 
                         'encrypt cnnstrings
                         main_cnnStringEncrypted = Encrypt(My.Settings.Login_Main_Cnn, "wcmx7432")

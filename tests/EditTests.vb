@@ -28,7 +28,9 @@ Public Class EditTests
         Grid().CurrentCell = Grid().Rows(0).Cells("name")
         Pump(100)
         TestApp.Main.txtCellContent.Text = "edited"
-        Press(TestApp.Main.txtCellContent, Keys.Enter)
+        ' Enter as the keyboard sends it to the box; the next row's cell gets no line break.
+        WindowExitTests.Post(TestApp.Main.txtCellContent, &H100, Keys.Enter)
+        Pump(200)
         Assert.AreEqual(1, Grid().CurrentCell.RowIndex)
         CollectionAssert.AreEqual({"edited", "b", "c", "d"}, Names())
     End Sub

@@ -4,18 +4,18 @@ Imports System.Reflection
 Public Class LoginTests
     Private ReadOnly sessions As String = NORVEDEX.My.MyProject.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\DataUsers\UsersSessionsPostgreSQL.xml"
 
-    Private Sub Fill(f As frmLogin, user As String, pw As String)
+    Private Sub Fill(f As frmLogin, user As String, pw As String, Optional db As String = Nothing)
         Dim b As New NpgsqlConnectionStringBuilder(TestApp.Cnn)
         f.txtServer.Text = b.Host
         f.txtPort.Text = b.Port.ToString()
-        f.txtDatabase.Text = b.Database
+        f.txtDatabase.Text = If(db, b.Database)
         f.txtUser.Text = user
         f.txtPassword.Text = pw
     End Sub
 
-    Private Sub LoginAs(user As String, pw As String)
+    Private Sub LoginAs(user As String, pw As String, Optional db As String = Nothing)
         TestApp.OnDialog(Of frmLogin)(Sub(f)
-                                          Fill(f, user, pw)
+                                          Fill(f, user, pw, db)
                                           f.btnConnect.PerformClick()
                                       End Sub)
     End Sub
@@ -79,12 +79,15 @@ Public Class LoginTests
         Assert.IsTrue(TestApp.Main.Visible)
     End Sub
 
+    ' The other user's session is on another database: its schemas are listed and opened there.
     <Test>
     Public Sub UserSessionsSwitchesToSessionSavedByLogin()
         OtherRole()
+        Dim db = New NpgsqlConnectionStringBuilder(TestApp.Cnn).Database & "_b"
+        If TestApp.Table("SELECT 1 FROM pg_database WHERE datname = '" & db & "'").Rows.Count = 0 Then TestApp.Sql("CREATE DATABASE " & db)
         File.Delete(sessions)
         TestApp.StartMain()
-        LoginAs("h3_other", "h3pw")
+        LoginAs("h3_other", "h3pw", db)
         Call New frmLogin().ShowDialog(TestApp.Main)
         LoginAs("norvedex", "norvedex")
         Call New frmLogin().ShowDialog(TestApp.Main)
@@ -95,6 +98,8 @@ Public Class LoginTests
         TestApp.Main.GetType().GetMethod("LinkLabel1_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(TestApp.Main, New Object() {TestApp.Main.llSignInOut, Nothing})
         TestApp.WaitFor(Function() TestApp.Main.lblshowuser.Text = "h3_other", 20000)
         StringAssert.Contains("h3_other", TestApp.Main.txthidecnn.Text)
+        Assert.Contains("public", TestApp.Main.cboSelectdb.Items)
+        StringAssert.Contains("Database=" & db & ";", TestApp.Main.txthidecnn.Text)
     End Sub
 
     <Test>

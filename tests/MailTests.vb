@@ -20,6 +20,25 @@ Public Class MailTests
         StringAssert.Contains("Grid freezes", Decoded(mail))
     End Sub
 
+    ' Job 56: "Add Attach" names the file the dialog returned, and the report carries it.
+    <Test>
+    Public Sub ReportCarriesFileAddedThroughAttachDialog()
+        Dim server = StartServer()
+        Dim log = Path.Combine(Path.GetTempPath(), "h15_err.txt")
+        File.WriteAllText(log, "trace")
+        Dim f As New frmEmail
+        f.Show()
+        f.txtUserName.Text = "Ann"
+        f.txtUserEmail.Text = "ann@example.org"
+        f.txtBodyMail.Text = "See log"
+        ImportTests.ChooseFile(log)
+        f.btnAddAttach.PerformClick()
+        Assert.AreEqual(".../h15_err.txt", f.lblPath.Text)
+        TestApp.AnswerMessageBoxes()
+        f.btnSendMail.PerformClick()
+        StringAssert.Contains("name=h15_err.txt", Message(server))
+    End Sub
+
     <Test>
     Public Sub FeedbackDeliversToSmtpServer()
         Dim server = StartServer()

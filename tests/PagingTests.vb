@@ -8,14 +8,18 @@ Public Class PagingTests
         OpenTable("h10_page")
     End Sub
 
-    ' Job 9: 10 rows a page from the combo, page 3 from the spinner, move last / first from the row menu.
+    ' Job 9: 10 rows a page from the combo, page 3 from the spinner's arrow, move last / first from the row menu.
     <Test>
     Public Sub PagesThroughTable()
         Open25()
         TestApp.Main.cboRowPage.SelectedItem = "10"
         WaitFor(Function() TestApp.Main.cboRowPage.Enabled AndAlso Grid().Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow) = 10, 20000)
         Assert.AreEqual("10", Settings.Str_Rows_Show)
-        TestApp.Main.Nud1.Value = 3
+        ' Two clicks on the spinner's up arrow: each reads its page once (1 s pause), not once per earlier load.
+        Dim w = Stopwatch.StartNew()
+        TestApp.Main.Nud1.UpButton()
+        TestApp.Main.Nud1.UpButton()
+        Assert.Less(w.ElapsedMilliseconds, 6000L)
         WaitFor(Function() TestApp.Main.cboRowPage.Enabled AndAlso CStr(Grid().Rows(0).Cells("name").Value) = "r21", 20000)
         Assert.AreEqual("21-25 of 25 rows fetched", TestApp.Main.lblAllCount.Text)
         Assert.AreEqual(3D, TestApp.Main.Nud1.Maximum)

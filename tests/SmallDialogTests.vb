@@ -18,6 +18,7 @@ Public Class SmallDialogTests
         Assert.AreEqual(SystemColors.Window, f.txtUserEmail.BackColor)
     End Sub
 
+    ' Job 39: a view of two conditions, saved under the name typed, is listed again on reopening.
     <Test>
     Public Sub ViewSavedUnderTypedNameIsListedAfterReopening()
         Dim ds As New DataSet
@@ -29,6 +30,11 @@ Public Class SmallDialogTests
         f.cbo1.SelectedItem = "name"
         f.cboFilter1.SelectedItem = "like"
         f.txtValue1.Text = "pear"
+        f.cb1Plus.Checked = True
+        f.cboANDOR1.SelectedItem = "OR"
+        f.cbo2.SelectedItem = "name"
+        f.cboFilter2.SelectedItem = "like"
+        f.txtValue2.Text = "plum"
         f.btnAvSearch.PerformClick()
         OnDialog(Of frmAddNameView)(Sub(d)
                                         d.txtName.Text = "h6 pears"
@@ -40,6 +46,13 @@ Public Class SmallDialogTests
         Dim again As New frmAdvancedSearch
         again.Show()
         Assert.Contains("h6 pears", again.cboView.Items)
+        ' The view open in the combo, ticked in the list and removed, is gone from both and from the file.
+        again.cboView.SelectedItem = "h6 pears"
+        again.tbFilters.SelectedTab = again.tb3
+        again.lv1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "h6 pears").Checked = True
+        again.btnRemoveView.PerformClick()
+        Assert.IsFalse(again.cboView.Items.Contains("h6 pears"))
+        StringAssert.DoesNotContain("h6 pears", File.ReadAllText(NORVEDEX.My.MyProject.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\DataViews\UsersViewsPostgreSQL.xml"))
     End Sub
 
     <Test>

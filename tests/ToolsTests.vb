@@ -20,21 +20,28 @@ Public Class ToolsTests
         Return String.Join("|", g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
     End Function
 
+    ' Two files imported one after the other, then Save: every line of both reaches the table.
     <Test>
     Public Sub InsertDataFromFileAppendsRowsToGrid()
         Dim g = OpenItems()
-        ' Tab-separated, ending in a line break: one row, split on tabs.
-        Dim csv = ImportTests.WriteCsv("9" & vbTab & "c" & vbTab & "3" & vbTab & "3.5")
-        TestApp.OnDialog(Of frmInsertData)(Sub(f)
-                                                ImportTests.ChooseFile(csv)
-                                                f.btnOpenFile.PerformClick()
-                                                f.cbDelTab.Checked = True
-                                                f.btnApplyAction.PerformClick()
-                                                f.Close()
-                                            End Sub)
+        ' Tab-separated, ending in a line break: one row a line, split on tabs.
+        Dim files = {ImportTests.WriteCsv("9" & vbTab & "c" & vbTab & "3" & vbTab & "3.5", "10" & vbTab & "d" & vbTab & "4" & vbTab & "4.5"),
+                     ImportTests.WriteCsv("11" & vbTab & "e" & vbTab & "5" & vbTab & "5.5")}
+        ' Clicked after the dialog handler returns, so a message box gets answered.
+        TestApp.OnDialog(Of frmInsertData)(Sub(f) f.BeginInvoke(Sub()
+                                                                   For Each csv In files
+                                                                       ImportTests.ChooseFile(csv)
+                                                                       f.btnOpenFile.PerformClick()
+                                                                       f.cbDelTab.Checked = True
+                                                                       f.btnApplyAction.PerformClick()
+                                                                   Next
+                                                                   f.Close()
+                                                               End Sub))
         TestApp.AnswerMessageBoxes()
         TestApp.Main.InsertDataFromFileToolStripMenuItem.PerformClick()
-        Assert.AreEqual("a|b|b|c", Names(g), String.Join("|", TestApp.Messages))
+        Assert.AreEqual("a|b|b|c|d|e", Names(g), String.Join("|", TestApp.Messages))
+        TestApp.Main.btnSave1.PerformClick()
+        TestApp.WaitFor(Function() CLng(TestApp.Scalar("SELECT count(*) FROM public.h16_tools")) = 6, 20000)
     End Sub
 
     <Test>
@@ -65,6 +72,19 @@ Public Class ToolsTests
         f.cboReplace2.Text = "z"
         Click(f.btnReplaceAll)
         Assert.AreEqual("a|z|z", Names(g))
+        ' Find Next and Replace, on part of a cell and on the whole cell, say when the word is nowhere.
+        TestApp.AnswerMessageBoxes()
+        f.cboFind.Text = "zz"
+        Click(f.btnFindNext)
+        f.cb1MCase.Checked = False
+        f.cb1MAll.Checked = True
+        Click(f.btnFindNext)
+        f.cboReplace1.Text = "zz"
+        Click(f.BtnReplace)
+        f.cbMCase2.Checked = False
+        f.cbMCell2.Checked = True
+        Click(f.BtnReplace)
+        Assert.AreEqual(4, TestApp.Messages.Where(Function(m) m = "'zz' was not found.").Count(), String.Join("|", TestApp.Messages))
     End Sub
 
     <Test>

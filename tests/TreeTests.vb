@@ -58,5 +58,9 @@ Public Class TreeTests
         TestApp.Main.tsmRemove.PerformClick()
         Assert.AreEqual({"h3_items (RO)", "h3_other"}, tabs())
         Assert.AreEqual(1, TestApp.Main.tcTables.SelectedIndex)
+        ' The next table opened goes into the grid of the tab left selected.
+        OpenWith(TestApp.Main.InCurrentTabToolStripMenuItem, "h3_items")
+        Dim shown = DirectCast(TestApp.Main.tcTables.SelectedTab.Controls(0), TabControl).TabPages(0).Controls(0)
+        Assert.AreEqual("apple", DirectCast(shown, DataGridView).Rows(0).Cells("name").Value)
     End Sub
 End Class
