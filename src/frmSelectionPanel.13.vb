@@ -588,7 +588,7 @@ Partial Public Class frmSelectionPanel
                 Dim X As Integer
 
                 ' Same parsing and bounds as the Enter handler of tstxtHowMuch.
-                For X = 1 To CInt(CDbl(tstxtHowManyFromMenu.Text) + 1)
+                For X = 1 To CInt(CDbl(tstxtHowManyFromMenu.Text))
                     BindingNavigatorAddNewItem.PerformClick()
                     setrownumber(DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView))
                 Next

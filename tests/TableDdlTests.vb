@@ -30,7 +30,7 @@ Public Class TableDdlTests
         Assert.AreEqual(3L, Scalar("SELECT count(*) FROM public.h5_addrow WHERE name LIKE 'n%'"))
     End Sub
 
-    ' Job 15: Main "Add multiple rows > How many?" adds the number typed, on Enter.
+    ' Job 15: Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed, on Enter.
     <Test>
     Public Sub HowManyAddsRowsAskedFor()
         MakeTable("h5_many", "a:1", "b:2")
@@ -39,6 +39,10 @@ Public Class TableDdlTests
         WindowExitTests.Post(m.tstxtHowMuch.TextBox, &H100, Keys.Enter)
         Pump(300)
         Assert.AreEqual(4, CType(Settings.DataSourceBindingSource.List, DataView).Count)
+        m.tstxtHowManyFromMenu.Text = "1"
+        WindowExitTests.Post(m.tstxtHowManyFromMenu.TextBox, &H100, Keys.Enter)
+        Pump(300)
+        Assert.AreEqual(5, CType(Settings.DataSourceBindingSource.List, DataView).Count)
     End Sub
 
     ' Job 47: table_new builds CREATE TABLE in the current schema from the column grid and runs it.
