@@ -25,6 +25,8 @@ Partial Public Class frmSelectionPanel
             ' Only on explicit Dispose; components stays Nothing when the designer added none.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+                ' Mono's NotifyIcon does not join components: left to its finalizer, it takes the tray icon down after the window system is gone.
+                nti1.Dispose()
             End If
         Finally
             ' Runs in Finally so the base form is still disposed even when disposing the

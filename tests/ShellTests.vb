@@ -44,9 +44,29 @@ Public Class WindowExitTests
             Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(5 << 16 Or 5)})
     End Sub
 
+    ' The window closed to the tray, Exit chosen from the tray icon's menu.
     <Test>
     Public Sub TrayExitEndsTheProgram()
-        RunProgram(Sub(m) m.RunAtStartupToolStripMenuItem.PerformClick())
+        RunProgram(Sub(m)
+                       Post(m, &H10, 0) ' WM_CLOSE, as its close box sends
+                       TestApp.WaitFor(Function() m.nti1.Visible, 5000)
+                       GetType(NotifyIcon).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.nti1, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                       m.RunAtStartupToolStripMenuItem.PerformClick()
+                   End Sub)
+    End Sub
+
+    ' The same in a process of its own, with a tray the icon docks into: the process ends with no error at its exit.
+    <Test>
+    Public Sub TrayExitPrintsNoError()
+        Dim tray = Process.Start("sh", "-c 'exec trayer 2>/dev/null'")
+        Dim p = Process.Start(New ProcessStartInfo("sh", "-c 'exec mono --debug """ & GetType(Runner).Assembly.Location & """ WindowExitTests.TrayExitEndsTheProgram 2>&1'") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output = p.StandardOutput.ReadToEndAsync()
+        Dim ended = p.WaitForExit(30000)
+        If Not ended Then p.Kill()
+        tray.Kill()
+        Assert.IsTrue(ended, "process ended")
+        StringAssert.Contains("1 passed, 0 failed", output.Result)
+        StringAssert.DoesNotContain("FATAL UNHANDLED EXCEPTION", output.Result)
     End Sub
 
     ' Issue 8: the trial counted from day 1 of another month a year ago has run out. At start tmr3_Tick asks only
