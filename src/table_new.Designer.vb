@@ -46,6 +46,8 @@ Partial Class table_new
         CType(Me.nudColumns, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgvColumns, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        ' The columns first: setting the spinner below sets the grid's row count, which adds a column to a grid that has none.
+        Me.dgvColumns.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colName, Me.colType, Me.colLength, Me.colNotNull, Me.colPK})
         '
         'GroupBox1
         '
@@ -118,7 +120,6 @@ Partial Class table_new
         '
         Me.dgvColumns.AllowUserToAddRows = False
         Me.dgvColumns.BackgroundColor = System.Drawing.Color.White
-        Me.dgvColumns.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colName, Me.colType, Me.colLength, Me.colNotNull, Me.colPK})
         Me.dgvColumns.Location = New System.Drawing.Point(12, 85)
         Me.dgvColumns.Name = "dgvColumns"
         Me.dgvColumns.Size = New System.Drawing.Size(520, 170)

@@ -38,10 +38,24 @@ Public Class TableDdlTests
         AnswerMessageBoxes()
         Dim preview = ""
         OnDialog(Of table_new)(Sub(f) f.BeginInvoke(Sub()
+                                                        Dim g = f.dgvColumns
+                                                        ' Into the cell of the column whose header the user sees: text typed, a check box clicked.
+                                                        Dim type = Sub(r As Integer, col As String, text As String)
+                                                                       g.CurrentCell = g.Rows(r).Cells(col)
+                                                                       g.BeginEdit(True)
+                                                                       If text Is Nothing Then
+                                                                           g.GetType().GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, r)})
+                                                                       Else
+                                                                           g.EditingControl.Text = text
+                                                                       End If
+                                                                       g.EndEdit()
+                                                                   End Sub
+                                                        ' Mono makes the form's BindingContext at the first edit of a combo cell and rebinds the grid then, which ends that edit.
+                                                        Dim made = f.BindingContext
                                                         f.txtTableName.Text = "h5_made"
                                                         f.nudColumns.Value = 2
-                                                        f.dgvColumns.Rows(0).SetValues("code", "integer", "", True, True)
-                                                        f.dgvColumns.Rows(1).SetValues("label", "character varying", "30", False, False)
+                                                        type(0, "colName", "code") : type(0, "colType", "integer") : type(0, "colNotNull", Nothing) : type(0, "colPK", Nothing)
+                                                        type(1, "colName", "label") : type(1, "colType", "character varying") : type(1, "colLength", "30")
                                                         f.btnCreate.PerformClick()
                                                         preview = f.txtpreview.Text
                                                         f.Close()
