@@ -30,7 +30,9 @@ Public Class SmallDialogTests
         f.cboFilter1.SelectedItem = "like"
         f.txtValue1.Text = "pear"
         f.btnAvSearch.PerformClick()
+        Dim okShows = False
         OnDialog(Of frmAddNameView)(Sub(d)
+                                        okShows = d.ClientRectangle.Contains(d.btnOK.Bounds)
                                         d.txtName.Text = "h6 pears"
                                         d.btnOK.PerformClick()
                                     End Sub)
@@ -40,6 +42,7 @@ Public Class SmallDialogTests
         Dim again As New frmAdvancedSearch
         again.Show()
         Assert.Contains("h6 pears", again.cboView.Items)
+        Assert.IsTrue(okShows, "OK button inside the name dialog")
     End Sub
 
     <Test>
