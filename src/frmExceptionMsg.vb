@@ -31,6 +31,8 @@ Public Class frmExceptionMsg
         Try
             ' Under Mono ExitThread leaves the main form, and so the program, open, and here (a dialog) it would end only
             ' the dialog's loop: the main form is disposed once the program's loop runs again, which ends the program.
+            ' A modal dialog the error came from is closed too, or its loop would run the Dispose and go on alone.
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x IsNot Me).ToList() : f.DialogResult = DialogResult.Cancel : Next
             frmSelectionPanel.BeginInvoke(New MethodInvoker(AddressOf frmSelectionPanel.Dispose))
             Me.Close()
         Catch ex As Exception

@@ -1,17 +1,16 @@
-' Jobs 57, 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing) reaching the error
+' Jobs 57, 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing, or in a modal dialog) reaching the error
 ' dialog, whose Close ends the program; a run-out trial, whose dialog ends the program when closed.
 ' Named to run after every other test class: a run through My.Application leaves the framework's state
 ' (its context, the disposed main window) behind.
 Public Class WindowExitTests
     ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection
-    ' and must end the program: if it is still running 20 s later, the test ends it and fails.
+    ' and must end the program: if it is still running 20 s later, the test ends it (a loop each 20 s) and fails.
     Friend Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
         TestApp.Login()
         Dim app = NORVEDEX.My.MyProject.Application
         Dim done = False, stuck = False
         Dim watch As New Timer With {.Interval = 20000}
         AddHandler watch.Tick, Sub()
-                                   watch.Stop()
                                    stuck = True
                                    For Each f In Application.OpenForms.Cast(Of Form)().ToList() : f.Dispose() : Next
                                    app.ApplicationContext.MainForm = Nothing
@@ -116,5 +115,25 @@ Public Class WindowsErrorTests
         StringAssert.Contains("Cannot find the specified file", shown)
         StringAssert.Contains("PowershellToolStripMenuItem_Click", shown)
         Assert.AreEqual(shown, TestApp.Settings.ErrorEvent_Log)
+    End Sub
+
+    ' Job 61 from inside a modal dialog: "Get a discount of 20 %" > "Buy now" throws here (no browser); Close ends
+    ' the program all the same, and the settings are saved (the error log read back from the file).
+    <Test>
+    Public Sub ErrorInModalDialogShowsInErrorDialogWhoseCloseEndsTheProgram()
+        TestApp.Settings.ErrorEvent_Log = ""
+        WindowExitTests.RunProgram(Sub(m)
+                                       TestApp.OnDialog(Of frmPromotionalCode)(Sub(d)
+                                                                                   WindowExitTests.Post(d.btnBuy, &H201, 1)
+                                                                                   WindowExitTests.Post(d.btnBuy, &H202, 0)
+                                                                               End Sub)
+                                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                                                WindowExitTests.Post(f.btnClose, &H201, 1)
+                                                                                WindowExitTests.Post(f.btnClose, &H202, 0)
+                                                                            End Sub)
+                                       m.tsmiGetDiscount.PerformClick()
+                                   End Sub)
+        TestApp.Settings.Reload()
+        StringAssert.Contains("btnBuy_Click", TestApp.Settings.ErrorEvent_Log)
     End Sub
 End Class
