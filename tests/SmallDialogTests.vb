@@ -36,7 +36,9 @@ Public Class SmallDialogTests
         f.cboFilter2.SelectedItem = "like"
         f.txtValue2.Text = "plum"
         f.btnAvSearch.PerformClick()
+        Dim okShows = False
         OnDialog(Of frmAddNameView)(Sub(d)
+                                        okShows = d.ClientRectangle.Contains(d.btnOK.Bounds)
                                         d.txtName.Text = "h6 pears"
                                         d.btnOK.PerformClick()
                                     End Sub)
@@ -53,6 +55,7 @@ Public Class SmallDialogTests
         again.btnRemoveView.PerformClick()
         Assert.IsFalse(again.cboView.Items.Contains("h6 pears"))
         StringAssert.DoesNotContain("h6 pears", File.ReadAllText(NORVEDEX.My.MyProject.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\DataViews\UsersViewsPostgreSQL.xml"))
+        Assert.IsTrue(okShows, "OK button inside the name dialog")
     End Sub
 
     <Test>
