@@ -492,6 +492,8 @@ Partial Public Class frmSelectionPanel
 
         Try
             Dim AddMyHeader As String = ""
+            ' Mono opens the current cell's editor on the right-click; its old text would overwrite Paste / Delete.
+            CType(tcTabInsideTables.TabPages.Item(0).Controls.Item(0), DataGridView).EndEdit()
 
 
             ' Nothing happens unless the current cell is selected. With no current cell this

@@ -465,6 +465,13 @@ Partial Public Class frmSelectionPanel
         ' The end of the selected range is written as a short date string in the current culture.
         ' The grid parses it back when the edit is committed.
         CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell.Value = e.End.ToShortDateString()
+        ' Mono leaves the open editor's old text, which it would commit back: show the date in it.
+        CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RefreshEdit()
+    End Sub
+
+    ' Mono's image cell gives DBNull to ImageConverter, which throws; Windows shows its empty image.
+    Private Sub dgv_NullImage(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+        If IsDBNull(e.Value) AndAlso e.DesiredType Is GetType(Image) Then e.Value = Nothing : e.FormattingApplied = True
     End Sub
 
     Private Sub dgv_RemovedRow(ByVal sender As Object, ByVal e As DataGridViewRowsRemovedEventArgs)

@@ -29,6 +29,7 @@ Partial Public Class frmSelectionPanel
         AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValuePushed, New DataGridViewCellValueEventHandler(AddressOf Me.dgv_CellValuePushed)
         AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).NewRowNeeded, New DataGridViewRowEventHandler(AddressOf Me.dgv_NewRowNeeded)
         AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowsAdded, New DataGridViewRowsAddedEventHandler(AddressOf Me.dgv_RowsAdded)
+        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellFormatting, New DataGridViewCellFormattingEventHandler(AddressOf Me.dgv_NullImage)
 
         AddHandler Me.TCTreev.Selected, New System.Windows.Forms.TabControlEventHandler(AddressOf Me.tab_selected_treeview)
         AddHandler Me.Nud1.ValueChanged, New System.EventHandler(AddressOf Me.NumericUpDown1_ValueChanged)

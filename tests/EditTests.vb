@@ -43,10 +43,8 @@ Public Class EditTests
         g.GetType().GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0)})
         Dim mc = g.Controls.OfType(Of MonthCalendar)().Single()
         mc.GetType().GetMethod("OnDateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mc, {New DateRangeEventArgs(#3/4/2021#, #3/4/2021#)})
-        Assert.AreEqual(#3/4/2021#, g.Rows(0).Cells("due").Value)
-        g.CancelEdit()
-
         g.CurrentCell = g.Rows(1).Cells("qty")
+        Assert.AreEqual(#3/4/2021#, g.Rows(0).Cells("due").Value)
         g.BeginEdit(True)
         g.EditingControl.Text = "abc"
         g.EndEdit()
@@ -71,6 +69,28 @@ Public Class EditTests
         g.CurrentCell = g.Rows(3).Cells("name")
         Press(TestApp.Main, Keys.Delete)
         Assert.AreEqual(DBNull.Value, g.Rows(3).Cells("name").Value)
+    End Sub
+
+    ' Job 14: the cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click.
+    <Test>
+    Public Sub CellMenuCopyPasteAndDelete()
+        OpenItems()
+        MenuOnCell(Grid().Rows(3).Cells("name"), TestApp.Main.cmsCopy)
+        MenuOnCell(Grid().Rows(0).Cells("name"), TestApp.Main.cmsPaste)
+        MenuOnCell(Grid().Rows(1).Cells("name"), TestApp.Main.cmsDelete)
+        Grid().CurrentCell = Grid().Rows(2).Cells("name")
+        CollectionAssert.AreEqual({"d", "", "c", "d"}, Names())
+    End Sub
+
+    ' Makes the cell current, right-clicks it and picks the menu item, with the events Mono raises for the mouse.
+    Private Shared Sub MenuOnCell(c As DataGridViewCell, item As ToolStripItem)
+        Grid().CurrentCell = c
+        Dim r = Grid().GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)
+        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
+        Next
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(TestApp.Main.cmsDataCell, {New ToolStripItemClickedEventArgs(item)})
+        Pump(100)
     End Sub
 
     ' Job 16: Main "Remove only selected row" removes the current row (it used to add one), as the

@@ -53,6 +53,20 @@ Public Class MailTests
         End Using
     End Sub
 
+    ' Job 22: a table whose picture column holds a NULL is drawn.
+    <Test>
+    Public Sub TableWithNullPictureIsDrawn()
+        MailTests.MakePicture("h16_pic", Color.Red)
+        TestApp.Sql("INSERT INTO public.h16_pic (pic) VALUES (NULL)")
+        Dim shown As String = Nothing
+        TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                 shown = f.txtError.Text
+                                                 f.Close()
+                                             End Sub)
+        ExportTests.Open("h16_pic")
+        Assert.IsNull(shown)
+    End Sub
+
     ' A table name (id, pic bytea) whose one row holds a 4x3 PNG of the given colour; returns its bytes.
     Friend Shared Function MakePicture(name As String, c As Color) As Byte()
         Dim ms As New MemoryStream
