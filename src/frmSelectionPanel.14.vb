@@ -139,9 +139,10 @@ Partial Public Class frmSelectionPanel
     Private Sub clb2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clb2.SelectedIndexChanged
         'Uncheck all options if a option is clicked
         Dim i As Integer
-        ' Every check is cleared whenever the selection moves in clb2.
+        ' Every other check is cleared whenever the selection moves in clb2. Mono raises this on
+        ' every item click, after the click's tick, so the clicked item keeps its own.
         For i = 0 To clb2.Items.Count - 1
-            clb2.SetItemChecked(i, False)
+            If i <> clb2.SelectedIndex Then clb2.SetItemChecked(i, False)
         Next
     End Sub
     Private Sub pbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbClose.Click

@@ -13,11 +13,12 @@ Public Class GridLayoutTests
     Public Sub SortPanelSortsCheckedColumnDescending()
         Open()
         TestApp.Main.SortColumnToolStripMenuItem.PerformClick()
-        Dim clb = TestApp.Main.clb2
-        clb.SetItemChecked(clb.Items.IndexOf("qty"), True)
+        For Each col In {"qty", "qty", "name", "name"}
+            ClickItem(TestApp.Main.clb2, col)
+        Next
         TestApp.Main.rb1.Checked = True
         TestApp.Main.btnApplySort.PerformClick()
-        Assert.AreEqual({"fig", "pear", "apple"}, Names())
+        Assert.AreEqual({"pear", "fig", "apple"}, Names())
     End Sub
 
     <Test>
@@ -60,6 +61,14 @@ Public Class GridLayoutTests
             DirectCast(page.Parent, TabControl).SelectedTab = page
         Next
         Pump(100)
+    End Sub
+
+    ' A mouse click on the item, with the events Mono raises for it.
+    Private Sub ClickItem(clb As CheckedListBox, item As String)
+        Dim r = clb.GetItemRectangle(clb.Items.IndexOf(item))
+        For Each m In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(clb, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 20, r.Y + 2, 0)})
+        Next
     End Sub
 
     Private Function Names() As String()
