@@ -274,10 +274,11 @@ Partial Public Class frmSelectionPanel
                             If FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                                 ' The loop walks the selection from the end and gives the font to
-                                ' every selected cell, not only the current one.
+                                ' every selected cell, not only the current one. Cells get a copy:
+                                ' Mono's dialog disposes its own Font once it is changed again.
                                 For i = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).SelectedCells.Count - 1 To 0 Step -1
                                     cell = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).SelectedCells.Item(i)
-                                    cell.Style.Font = FontDialog1.Font
+                                    cell.Style.Font = New Font(FontDialog1.Font, FontDialog1.Font.Style)
                                 Next i
 
                             End If
@@ -292,7 +293,7 @@ Partial Public Class frmSelectionPanel
 
                                 For i = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).SelectedCells.Count - 1 To 0 Step -1
                                     cell = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).SelectedCells.Item(i)
-                                    cell.Style.Font = FontDialog1.Font
+                                    cell.Style.Font = New Font(FontDialog1.Font, FontDialog1.Font.Style)
                                 Next i
 
                             End If
@@ -730,7 +731,8 @@ Partial Public Class frmSelectionPanel
 
                                     For rowIdx = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).SelectedRows.Count - 1 To 0 Step -1
                                         cell = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).SelectedRows.Item(rowIdx).Cells.Item(i)
-                                        cell.Style.Font = FontDialog1.Font
+                                        ' A copy, as for the cell font: Mono's dialog disposes its own.
+                                        cell.Style.Font = New Font(FontDialog1.Font, FontDialog1.Font.Style)
                                     Next rowIdx
                                 Next i
 

@@ -47,6 +47,41 @@ Public Class GridLayoutTests
         Assert.AreEqual(40, CInt(Settings.RowHeight))
     End Sub
 
+    ' Job 30: "Word cell font", "Word row font", "Word cell font", each with another size: all are drawn.
+    <Test>
+    Public Sub CellAndRowFontsStayUsableWhenFontDialogIsUsedAgain()
+        Open()
+        Dim shown As String = Nothing
+        OnDialog(Of frmExceptionMsg)(Sub(f)
+                                         shown = f.txtError.Text
+                                         f.Close()
+                                     End Sub)
+        Dim items = {TestApp.Main.ToolStripMenuItem7, TestApp.Main.ToolStripMenuItem12, TestApp.Main.ToolStripMenuItem7}
+        For r = 0 To 2
+            Grid().CurrentCell = Grid().Rows(r).Cells("name")
+            Grid().Rows(r).Selected = True
+            AnswerFontDialog(If(r = 1, "6", "11"))
+            items(r).PerformClick()
+        Next
+        Grid().Refresh()
+        Assert.IsNull(shown)
+        Assert.AreEqual(6, Grid().Rows(1).Cells("qty").Style.Font.Size)
+    End Sub
+
+    ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
+    Private Sub AnswerFontDialog(size As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Dim sizes = TestApp.AllControls(f).OfType(Of ListBox)().First(Function(l) l.Items.Contains(size))
+                               sizes.SelectedIndex = sizes.Items.IndexOf(size)
+                               TestApp.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     Private Sub Open()
         MakeTable("h6_layout", "apple:1", "pear:5", "fig:9")
         StartMain()
