@@ -599,6 +599,8 @@ Partial Public Class frmSelectionPanel
             Dim f As Single = dgv1.DefaultCellStyle.Font.Size
             dgv1.DefaultCellStyle.Font = New Font("Verdana", f + 1, FontStyle.Regular)
             My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f))
+            ' Mono's grid would also take the key, Ctrl or not, and type "+" into the current cell.
+            e.SuppressKeyPress = True
 
         ElseIf e.Control = True And e.KeyCode = Keys.Subtract Then
             Dim dgv2 As DataGridView = tcTabInsideTables.TabPages(0).Controls.Item(0)
@@ -606,6 +608,7 @@ Partial Public Class frmSelectionPanel
             ' At font size 1 this asks for a 0 pt font, which the Font constructor rejects.
             dgv2.DefaultCellStyle.Font = New Font("Verdana", f - 1, FontStyle.Regular)
             My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f))
+            e.SuppressKeyPress = True
 
         ElseIf e.Shift = True And e.KeyCode = Keys.F7 Then
             BrowserRowInWindowsToolStripMenuItem.PerformClick()

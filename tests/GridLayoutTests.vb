@@ -68,6 +68,27 @@ Public Class GridLayoutTests
         Assert.AreEqual(6, Grid().Rows(1).Cells("qty").Style.Font.Size)
     End Sub
 
+    ' Job 29: Ctrl+numpad + / - zoom the grid and type nothing into the current cell. The key reaches the grid
+    ' as Mono dispatches a key press, Ctrl held in Mono's X11 key state.
+    <Test>
+    Public Sub CtrlPlusZoomsWithoutTypingIntoCell()
+        Open()
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Dim size = Grid().DefaultCellStyle.Font.Size
+        Dim kb = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim state = DirectCast(kb.GetType().GetField("key_state_table", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(kb), Byte())
+        state(Keys.ControlKey) = &H80
+        For Each k In {Keys.Add, Keys.Add, Keys.Subtract}
+            For Each m In {Message.Create(Grid().Handle, &H100, New IntPtr(k), IntPtr.Zero), Message.Create(Grid().Handle, &H102, New IntPtr(If(k = Keys.Add, 43, 45)), IntPtr.Zero)}
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {m})
+            Next
+        Next
+        state(Keys.ControlKey) = 0
+        Grid().CurrentCell = Grid().Rows(1).Cells("name")
+        Assert.AreEqual(size + 1, Grid().DefaultCellStyle.Font.Size)
+        Assert.AreEqual({"apple", "pear", "fig"}, Names())
+    End Sub
+
     ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
     Private Sub AnswerFontDialog(size As String)
         Dim t As New Timer With {.Interval = 100}
