@@ -45,6 +45,9 @@ Public Class frmRownInWindow
         ' picture dialog.
         AddHandler dgv1.SelectionChanged, AddressOf dgv_SelectionChanged
         AddHandler dgv1.DataError, AddressOf dgv_DataError
+        ' Mono makes the first cell current while binding, where Windows does it once the grid is
+        ' shown, after this: the box is joined to that cell here.
+        CurrentCell_To_TxtContent(dgv1, EventArgs.Empty)
         setrownumber(dgv1)
 
 

@@ -22,16 +22,26 @@ Public Class RowDialogTests
     Public Sub ApplyWritesRowBackToMainGrid()
         Dim f = OpenRowWindow()
         Assert.AreEqual("b", f.dgv1.Rows(0).Cells("name").Value)
+        TypeKeys(f.txtCellContent, "7")
         f.dgv1.CurrentCell = f.dgv1.Rows(0).Cells("name")
-        f.txtCellContent.Text = "win"
+        TypeKeys(f.txtCellContent, "win")
         f.dgv1.CurrentCell = f.dgv1.Rows(0).Cells("qty")
-        f.txtCellContent.Text = "42"
+        TypeKeys(f.txtCellContent, "42")
         f.dgv1.EndEdit()
         AnswerMessageBoxes()
         f.btnApply.PerformClick()
+        Assert.AreEqual(7, Grid().Rows(1).Cells("id").Value)
         Assert.AreEqual("win", Grid().Rows(1).Cells("name").Value)
         Assert.AreEqual(42, Grid().Rows(1).Cells("qty").Value)
         Assert.AreEqual("a", Grid().Rows(0).Cells("name").Value)
+    End Sub
+
+    ' Keys typed into the box over its text, as Mono delivers them; the first go to the cell current on opening.
+    Private Shared Sub TypeKeys(box As TextBox, text As String)
+        box.SelectAll()
+        For Each ch In text
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+        Next
     End Sub
 
     ' The page is drawn below through the document's own PrintPage handler.
