@@ -87,12 +87,14 @@ Public Class SaveTests
         WaitFor(Function() DbNames()(2) = "auto", 20000)
     End Sub
 
-    ' Job 19: "Revert all changes" rejects every edit; "Revert partially > modified" reverts the ticked row.
+    ' Job 19: "Revert all changes" (its shortcut Ctrl+R, as the form's key handling gets it) rejects every
+    ' edit; "Revert partially > modified" reverts the ticked row.
     <Test>
     Public Sub DiscardRevertsEdits()
         OpenItems()
         SetName(0, "x")
-        TestApp.Main.tsmiDiscardAll.PerformClick()
+        Dim m = Message.Create(Grid().Handle, &H100, New IntPtr(Keys.R), IntPtr.Zero)
+        GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(TestApp.Main, {m, Keys.Control Or Keys.R})
         Assert.AreEqual("a", View()(0)("name"))
         SetName(1, "y")
         SetName(2, "z")
