@@ -13,11 +13,12 @@ Public Class GridLayoutTests
     Public Sub SortPanelSortsCheckedColumnDescending()
         Open()
         TestApp.Main.SortColumnToolStripMenuItem.PerformClick()
-        Dim clb = TestApp.Main.clb2
-        clb.SetItemChecked(clb.Items.IndexOf("qty"), True)
+        For Each col In {"qty", "qty", "name", "name"}
+            ClickItem(TestApp.Main.clb2, col)
+        Next
         TestApp.Main.rb1.Checked = True
         TestApp.Main.btnApplySort.PerformClick()
-        Assert.AreEqual({"fig", "pear", "apple"}, Names())
+        Assert.AreEqual({"pear", "fig", "apple"}, Names())
     End Sub
 
     <Test>
@@ -46,6 +47,62 @@ Public Class GridLayoutTests
         Assert.AreEqual(40, CInt(Settings.RowHeight))
     End Sub
 
+    ' Job 30: "Word cell font", "Word row font", "Word cell font", each with another size: all are drawn.
+    <Test>
+    Public Sub CellAndRowFontsStayUsableWhenFontDialogIsUsedAgain()
+        Open()
+        Dim shown As String = Nothing
+        OnDialog(Of frmExceptionMsg)(Sub(f)
+                                         shown = f.txtError.Text
+                                         f.Close()
+                                     End Sub)
+        Dim items = {TestApp.Main.ToolStripMenuItem7, TestApp.Main.ToolStripMenuItem12, TestApp.Main.ToolStripMenuItem7}
+        For r = 0 To 2
+            Grid().CurrentCell = Grid().Rows(r).Cells("name")
+            Grid().Rows(r).Selected = True
+            AnswerFontDialog(If(r = 1, "6", "11"))
+            items(r).PerformClick()
+        Next
+        Grid().Refresh()
+        Assert.IsNull(shown)
+        Assert.AreEqual(6, Grid().Rows(1).Cells("qty").Style.Font.Size)
+    End Sub
+
+    ' Job 29: Ctrl+numpad + / - zoom the grid and type nothing into the current cell. The key reaches the grid
+    ' as Mono dispatches a key press, Ctrl held in Mono's X11 key state.
+    <Test>
+    Public Sub CtrlPlusZoomsWithoutTypingIntoCell()
+        Open()
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Dim size = Grid().DefaultCellStyle.Font.Size
+        Dim kb = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim state = DirectCast(kb.GetType().GetField("key_state_table", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(kb), Byte())
+        state(Keys.ControlKey) = &H80
+        For Each k In {Keys.Add, Keys.Add, Keys.Subtract}
+            For Each m In {Message.Create(Grid().Handle, &H100, New IntPtr(k), IntPtr.Zero), Message.Create(Grid().Handle, &H102, New IntPtr(If(k = Keys.Add, 43, 45)), IntPtr.Zero)}
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {m})
+            Next
+        Next
+        state(Keys.ControlKey) = 0
+        Grid().CurrentCell = Grid().Rows(1).Cells("name")
+        Assert.AreEqual(size + 1, Grid().DefaultCellStyle.Font.Size)
+        Assert.AreEqual({"apple", "pear", "fig"}, Names())
+    End Sub
+
+    ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
+    Private Sub AnswerFontDialog(size As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               Dim sizes = TestApp.AllControls(f).OfType(Of ListBox)().First(Function(l) l.Items.Contains(size))
+                               sizes.SelectedIndex = sizes.Items.IndexOf(size)
+                               TestApp.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     Private Sub Open()
         MakeTable("h6_layout", "apple:1", "pear:5", "fig:9")
         StartMain()
@@ -60,6 +117,14 @@ Public Class GridLayoutTests
             DirectCast(page.Parent, TabControl).SelectedTab = page
         Next
         Pump(100)
+    End Sub
+
+    ' A mouse click on the item, with the events Mono raises for it.
+    Private Sub ClickItem(clb As CheckedListBox, item As String)
+        Dim r = clb.GetItemRectangle(clb.Items.IndexOf(item))
+        For Each m In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(clb, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 20, r.Y + 2, 0)})
+        Next
     End Sub
 
     Private Function Names() As String()
