@@ -1,13 +1,13 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
 ' Job 40: the main window's Chart button opens frmchart (frmSelectedChart fed from the main grid),
-' drawn by the chart stand-in in stubs/Charting. Chart types are reached late-bound: the test
-' project also references the framework's assembly of the same namespace.
+' drawn by the chart stand-in in stubs/Charting.
 Public Class ChartTests
     <Test>
     Public Sub ChartButtonDrawsGridColumns()
         MakeTable("h13_chart", "apple:5", "pear:9", "plum:3")
-        Dim m = StartMain()
         OpenTable("h13_chart")
-        Dim chart As Object = Nothing
+        Dim chart As Chart = Nothing
         OnDialog(Of frmchart)(Sub(f)
                                   f.cboXAxis.SelectedItem = "name"
                                   f.clb1.SelectedItem = "qty"
@@ -15,16 +15,15 @@ Public Class ChartTests
                                   f.btnExecute.PerformClick()
                                   chart = f.crt1
                                   ' The chart binds its points when it paints.
-                                  WaitFor(Function() Points(chart).Count > 0, 10000)
+                                  WaitFor(Function() chart.Series(0).Points.Count > 0, 10000)
                                   f.Close()
                               End Sub)
-        m.btnOpenChart.PerformClick()
-        Dim pts = Points(chart)
-        Assert.AreEqual({"apple", "pear", "plum"}, pts.Select(Function(p) CStr(p.AxisLabel)).ToArray())
-        Assert.AreEqual({5.0, 9.0, 3.0}, pts.Select(Function(p) CDbl(p.YValues(0))).ToArray())
+        TestApp.Main.btnOpenChart.PerformClick()
+        Assert.AreEqual("apple 5|pear 9|plum 3", Points(chart))
     End Sub
 
-    Private Shared Function Points(chart As Object) As List(Of Object)
-        Return CType(CType(chart.Series, IEnumerable).Cast(Of Object)().First().Points, IEnumerable).Cast(Of Object)().ToList()
+    ' The label and value of each point of the chart's first series.
+    Friend Shared Function Points(chart As Chart) As String
+        Return String.Join("|", chart.Series(0).Points.Select(Function(p) p.AxisLabel & " " & p.YValues(0)))
     End Function
 End Class

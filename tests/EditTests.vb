@@ -3,22 +3,12 @@ Public Class EditTests
     Private Shared Sub OpenItems(Optional extra As String = Nothing)
         MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4")
         If extra IsNot Nothing Then Sql("ALTER TABLE public.h10_edit ADD COLUMN " & extra)
-        StartMain()
         OpenTable("h10_edit")
     End Sub
 
-    Private Shared Sub Press(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
-        Pump(100)
-    End Sub
-
-    Private Shared Function State(i As Integer) As DataRowState
-        Return DirectCast(Grid().Rows(i).DataBoundItem, DataRowView).Row.RowState
-    End Function
-
     ' The rows left in the grid's view (Mono's grid may still paint a removed row).
     Private Shared Function Names() As String()
-        Return DirectCast(DirectCast(Grid().DataSource, BindingSource).List, DataView).Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray()
+        Return View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray()
     End Function
 
     ' Job 13: typing in the input box writes the current cell; Enter moves to the next row.
@@ -29,7 +19,7 @@ Public Class EditTests
         Pump(100)
         TestApp.Main.txtCellContent.Text = "edited"
         ' Enter as the keyboard sends it to the box; the next row's cell gets no line break.
-        WindowExitTests.Post(TestApp.Main.txtCellContent, &H100, Keys.Enter)
+        Post(TestApp.Main.txtCellContent, &H100, Keys.Enter)
         Pump(200)
         Assert.AreEqual(1, Grid().CurrentCell.RowIndex)
         CollectionAssert.AreEqual({"edited", "b", "c", "d"}, Names())
@@ -42,9 +32,9 @@ Public Class EditTests
         Dim g = Grid()
         g.CurrentCell = g.Rows(0).Cells("due")
         g.BeginEdit(True)
-        g.GetType().GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0)})
+        Raise(g, "OnCellContentClick", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0))
         Dim mc = g.Controls.OfType(Of MonthCalendar)().Single()
-        mc.GetType().GetMethod("OnDateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mc, {New DateRangeEventArgs(#3/4/2021#, #3/4/2021#)})
+        Raise(mc, "OnDateSelected", New DateRangeEventArgs(#3/4/2021#, #3/4/2021#))
         g.CurrentCell = g.Rows(1).Cells("qty")
         Assert.AreEqual(#3/4/2021#, g.Rows(0).Cells("due").Value)
         g.BeginEdit(True)
@@ -89,9 +79,9 @@ Public Class EditTests
         Grid().CurrentCell = c
         Dim r = Grid().GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)
         For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
+            Raise(Grid(), m, New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0))
         Next
-        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(TestApp.Main.cmsDataCell, {New ToolStripItemClickedEventArgs(item)})
+        Raise(TestApp.Main.cmsDataCell, "OnItemClicked", New ToolStripItemClickedEventArgs(item))
         Pump(100)
     End Sub
 
@@ -109,8 +99,7 @@ Public Class EditTests
         TestApp.Main.DeleteOnlySelectedRowToolStripMenuItem.PerformClick()
         Pump(100)
         CollectionAssert.AreEqual({"c", "d"}, Names())
-        Dim t = DirectCast(DirectCast(g.DataSource, BindingSource).List, DataView).Table
-        Assert.AreEqual(2, t.GetChanges(DataRowState.Deleted).Rows.Count)
+        Assert.AreEqual(2, View().Table.GetChanges(DataRowState.Deleted).Rows.Count)
     End Sub
 
     ' Job 16: a click on e's header makes e current and selected, so Main "Remove all selected rows"
@@ -119,12 +108,11 @@ Public Class EditTests
     <Test>
     Public Sub RemoveAllSelectedRowsAndSave()
         MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4", "e:5")
-        StartMain()
         OpenTable("h10_edit")
         Dim r = Grid().GetRowDisplayRectangle(4, False)
         Dim click = New MouseEventArgs(MouseButtons.Left, 1, 5, r.Y + 5, 0)
         For Each m In {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {click})
+            Raise(Grid(), m, click)
         Next
         TestApp.Main.RemoveAllSelectedRowsToolStripMenuItem.PerformClick()
         CollectionAssert.AreEqual({"a", "b", "c", "d"}, Names())

@@ -5,10 +5,10 @@ Public Class ExportTests
     <Test>
     Public Sub ExportsWholeTableToXlsxFromExportOption()
         TestApp.MakeTable("h9_exp", "apple:3", "pear:5")
-        Open("h9_exp")
+        TestApp.OpenTable("h9_exp")
         Dim file = Path.Combine(Path.GetTempPath(), "h9_exp.xlsx")
         IO.File.Delete(file)
-        AnswerFileDialog(file)
+        TestApp.AnswerFileDialog(file)
         TestApp.AnswerMessageBoxes(DialogResult.No)
         TestApp.OnDialog(Of frmExportOption)(Sub(f)
                                                  f.lv1.Items(0).Focused = True
@@ -28,10 +28,10 @@ Public Class ExportTests
     <Test>
     Public Sub ExportsColumnsGridFromItsMenu()
         TestApp.MakeTable("h9_meta", "apple:3")
-        Open("h9_meta")
+        TestApp.OpenTable("h9_meta")
         Dim file = Path.Combine(Path.GetTempPath(), "h9_meta.xlsx")
         IO.File.Delete(file)
-        AnswerFileDialog(file)
+        TestApp.AnswerFileDialog(file)
         TestApp.AnswerMessageBoxes(DialogResult.No)
         TestApp.Main.tcTabInsideTables.SelectedIndex = 1
         TestApp.Main.ExportGridToolStripMenuItem.PerformClick()
@@ -42,7 +42,7 @@ Public Class ExportTests
     <Test>
     Public Sub ExportsAdvancedSearchResult()
         TestApp.MakeTable("h9_adv", "apple:3", "pear:5")
-        Open("h9_adv")
+        TestApp.OpenTable("h9_adv")
         Dim file = Path.Combine(Path.GetTempPath(), "h9_adv.xlsx")
         IO.File.Delete(file)
         TestApp.AnswerMessageBoxes(DialogResult.No)
@@ -57,7 +57,7 @@ Public Class ExportTests
                                                                  End Sub)
                                                End Sub)
         TestApp.OnDialog(Of frmAdSearchExport)(Sub(f)
-                                                   AnswerFileDialog(file)
+                                                   TestApp.AnswerFileDialog(file)
                                                    f.BeginInvoke(Sub()
                                                                      f.lv1.Items(1).Focused = True
                                                                      f.btnSearch.PerformClick()
@@ -69,25 +69,5 @@ Public Class ExportTests
         Assert.AreEqual("name", ws.Cell(2, 2).GetString())
         Assert.AreEqual("pear", ws.Cell(3, 2).GetString())
         Assert.IsTrue(ws.Cell(4, 2).IsEmpty(), "only the found row")
-    End Sub
-
-    ' The main window on the public schema with the table open in the current tab.
-    Friend Shared Sub Open(table As String)
-        TestApp.StartMain()
-        TestApp.OpenTable(table)
-    End Sub
-
-    ' Answers the next Mono file dialog (save or open) with the given file.
-    Friend Shared Sub AnswerFileDialog(file As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim all = TestApp.AllControls(f).ToList()
-                               all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("(*")).Text = file
-                               all.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-                           End Sub
-        t.Start()
     End Sub
 End Class

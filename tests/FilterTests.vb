@@ -3,7 +3,7 @@ Public Class FilterTests
     <Test>
     Public Sub HeaderDropDownFiltersRowsAndColumnsClearShowsAll()
         MakeTable("h6_fruit", "apple:1", "pear:2", "apple:3")
-        Open("h6_fruit")
+        OpenTable("h6_fruit")
         Dim g = Grid()
         Assert.IsTrue(g.Visible, "table grid shown")
         g.CurrentCell = g.Rows(0).Cells("name")
@@ -12,27 +12,12 @@ Public Class FilterTests
         list.SelectedItem = "apple"
         Press(list, Keys.Enter)
         Pump(200)
-        Assert.AreEqual({"apple", "apple"}, Shown(g))
+        Assert.AreEqual({"apple", "apple"}, GridNames())
         Assert.AreEqual("2 of 3 records found", DataGridViewAutoFilterColumnHeaderCell.GetFilterStatus(g))
         Assert.AreEqual("2 of 3 records found", TestApp.Main.lblAllcount2.Text)
         TestApp.Main.btnFilterMain.PerformClick()
         Pump(200)
-        Assert.AreEqual(3, Shown(g).Length)
+        Assert.AreEqual(3, GridNames().Length)
         Assert.AreEqual("", DataGridViewAutoFilterColumnHeaderCell.GetFilterStatus(g))
-    End Sub
-
-    Private Sub Open(table As String)
-        StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        WaitFor(Function() FindNode(TestApp.Main.TCTreev, table) IsNot Nothing, 20000)
-        OpenTable(table)
-    End Sub
-
-    Private Function Shown(g As DataGridView) As String()
-        Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
-    End Function
-
-    Private Sub Press(c As Control, k As Keys)
-        c.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
     End Sub
 End Class

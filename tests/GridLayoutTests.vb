@@ -18,14 +18,13 @@ Public Class GridLayoutTests
         Next
         TestApp.Main.rb1.Checked = True
         TestApp.Main.btnApplySort.PerformClick()
-        Assert.AreEqual({"pear", "fig", "apple"}, Names())
+        Assert.AreEqual({"pear", "fig", "apple"}, GridNames())
     End Sub
 
     <Test>
     Public Sub ShowHidePanelHidesUncheckedColumn()
         Open()
-        Reveal(TestApp.Main.btnShowColumn)
-        TestApp.Main.btnShowColumn.PerformClick()
+        Click(TestApp.Main.btnShowColumn)
         Dim clb = TestApp.Main.clb1
         clb.SetItemChecked(clb.Items.IndexOf("price"), False)
         TestApp.Main.btnApply.PerformClick()
@@ -80,54 +79,34 @@ Public Class GridLayoutTests
         state(Keys.ControlKey) = &H80
         For Each k In {Keys.Add, Keys.Add, Keys.Subtract}
             For Each m In {Message.Create(Grid().Handle, &H100, New IntPtr(k), IntPtr.Zero), Message.Create(Grid().Handle, &H102, New IntPtr(If(k = Keys.Add, 43, 45)), IntPtr.Zero)}
-                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(), {m})
+                Raise(Grid(), "WndProc", m)
             Next
         Next
         state(Keys.ControlKey) = 0
         Grid().CurrentCell = Grid().Rows(1).Cells("name")
         Assert.AreEqual(size + 1, Grid().DefaultCellStyle.Font.Size)
-        Assert.AreEqual({"apple", "pear", "fig"}, Names())
+        Assert.AreEqual({"apple", "pear", "fig"}, GridNames())
     End Sub
 
     ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
     Private Sub AnswerFontDialog(size As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim sizes = TestApp.AllControls(f).OfType(Of ListBox)().First(Function(l) l.Items.Contains(size))
-                               sizes.SelectedIndex = sizes.Items.IndexOf(size)
-                               TestApp.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
-    Private Sub Open()
-        MakeTable("h6_layout", "apple:1", "pear:5", "fig:9")
-        StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h6_layout") IsNot Nothing, 20000)
-        OpenTable("h6_layout")
-    End Sub
-
-    ' Selects the ribbon tab that holds the control, as the user does before clicking it.
-    Private Sub Reveal(c As Control)
-        For Each page In TestApp.AllControls(TestApp.Main).OfType(Of TabPage)().Where(Function(t) t.Contains(c))
-            DirectCast(page.Parent, TabControl).SelectedTab = page
-        Next
-        Pump(100)
+        OnDialog(Of Form)(Sub(f)
+                              Dim sizes = AllControls(f).OfType(Of ListBox)().First(Function(l) l.Items.Contains(size))
+                              sizes.SelectedIndex = sizes.Items.IndexOf(size)
+                              AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                          End Sub, "DialogForm")
     End Sub
 
     ' A mouse click on the item, with the events Mono raises for it.
     Private Sub ClickItem(clb As CheckedListBox, item As String)
         Dim r = clb.GetItemRectangle(clb.Items.IndexOf(item))
         For Each m In {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(clb, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 20, r.Y + 2, 0)})
+            Raise(clb, m, New MouseEventArgs(MouseButtons.Left, 1, r.X + 20, r.Y + 2, 0))
         Next
     End Sub
 
-    Private Function Names() As String()
-        Return Grid().Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
-    End Function
+    Private Sub Open()
+        MakeTable("h6_layout", "apple:1", "pear:5", "fig:9")
+        OpenTable("h6_layout")
+    End Sub
 End Class

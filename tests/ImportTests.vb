@@ -64,7 +64,7 @@ Public Class ImportTests
     Private Shared Function OpenWizard(file As String, Optional preview As Boolean = True) As frmWizard
         Dim w As New frmWizard
         w.Show()
-        ChooseFile(file)
+        TestApp.AnswerFileDialog(file)
         w.btnImportCSV.PerformClick()
         Assert.AreEqual(file, w.txtInputFile.Text)
         Assert.AreEqual("CSV", TestApp.Settings.Wizard_Import_Format)
@@ -80,20 +80,5 @@ Public Class ImportTests
         For Each t In {w.tmr1, w.tmr2, w.tmr3, w.tmr4} : t.Interval = 1 : Next
         w.btnCreateTable.PerformClick()
         TestApp.WaitFor(Function() w.lblCongratulation.Visible, 60000)
-    End Sub
-
-    ' Answers the next file dialog (Mono's) with the given path.
-    Friend Shared Sub ChooseFile(file As String)
-        Dim bf = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim fd = f.GetType().GetField("owner", bf).GetValue(f)
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", bf).GetValue(fd), ComboBox).Text = file
-                               CType(GetType(FileDialog).GetField("openSaveButton", bf).GetValue(fd), Button).PerformClick()
-                           End Sub
-        t.Start()
     End Sub
 End Class

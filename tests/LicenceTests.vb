@@ -1,25 +1,10 @@
-Imports System.Net
 Imports System.Reflection
 
 ' Issue 8 / job 57: the trial and activation against the refusing licence-server stand-in; job 52: frmProxy.
 Public Class LicenceTests
-
-    ' Settings of a PC whose trial is not activated, talking to a freshly started refusing server.
-    Private Sub Fresh(Optional day As Integer = 0, Optional month As Integer = 0, Optional year As Integer = 0)
-        Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
-        Settings.Update_Server_Url = "http://127.0.0.1:1/"
-        Settings.Copy_Activated_Validation = False
-        Settings.Product_Key_Validation = ""
-        Settings.Proxy_Bool_FTP = False
-        Settings.Day_Validation = day
-        Settings.Month_Validation = month
-        Settings.Year_Validation = year
-        Settings.Save()
-    End Sub
-
     <Test>
     Public Sub FirstStartKeepsTrialAndTryGoesOnToMainWindow()
-        Fresh()
+        FreshTrial()
         StartMain()
         ' At a first start tmr3 only records the day; it opens no frmvalidate.
         WaitFor(Function() Settings.Day_Validation = Date.Now.Day, 10000)
@@ -35,7 +20,7 @@ Public Class LicenceTests
 
     <Test>
     Public Sub ActivatingThroughRefusingServerShowsErrorAndStaysInactive()
-        Fresh(Date.Now.Day, Date.Now.Month, Date.Now.Year)
+        FreshTrial(Date.Now.Day, Date.Now.Month, Date.Now.Year)
         Try
             Dim v As New frmvalidate
             v.Show()
@@ -52,15 +37,15 @@ Public Class LicenceTests
     End Sub
 
     <Test>
-    Public Sub ProxySettingsReachLicenceRequests()
-        Fresh(Date.Now.Day, Date.Now.Month, Date.Now.Year)
+    Public Sub ProxyDialogSavesProxySettings()
+        FreshTrial(Date.Now.Day, Date.Now.Month, Date.Now.Year)
         Try
             Dim p As New frmProxy
             p.Show()
             p.chkUseProxy.Checked = True
             p.txtServerPort.Text = "127.0.0.1:3128"
             p.btnOK.PerformClick()
-            ' Validation.Ftp sets req.Proxy from these; Mono's FtpWebRequest keeps no proxy (see the report).
+            ' Validation.Ftp gives its requests a proxy from these two settings.
             Settings.Reload()
             Assert.IsTrue(Settings.Proxy_Bool_FTP)
             Assert.AreEqual("127.0.0.1:3128", Settings.ServerPort_Proxy)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Jobs 2-4: logging in through frmLogin, switching to a saved session, the connection status.
 Public Class LoginTests
     Private ReadOnly sessions As String = NORVEDEX.My.MyProject.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\DataUsers\UsersSessionsPostgreSQL.xml"
@@ -70,7 +68,7 @@ Public Class LoginTests
         OtherRole()
         TestApp.StartMain()
         TestApp.AnswerMessageBoxes(DialogResult.Yes)
-        TestApp.Main.GetType().GetMethod("frmCustomerDetails_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(TestApp.Main, New Object() {TestApp.Main, New KeyEventArgs(Keys.Control Or Keys.Alt Or Keys.D1)})
+        TestApp.Raise(TestApp.Main, "frmCustomerDetails_KeyDown", TestApp.Main, New KeyEventArgs(Keys.Control Or Keys.Alt Or Keys.D1))
         Dim f = Application.OpenForms.OfType(Of frmLogin)().Single()
         Assert.IsFalse(TestApp.Main.Visible)
         Fill(f, "h3_other", "h3pw")
@@ -95,7 +93,7 @@ Public Class LoginTests
                                                  s.lv1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "h3_other").Selected = True
                                                  s.btnApply.PerformClick()
                                              End Sub)
-        TestApp.Main.GetType().GetMethod("LinkLabel1_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(TestApp.Main, New Object() {TestApp.Main.llSignInOut, Nothing})
+        TestApp.Raise(TestApp.Main, "LinkLabel1_LinkClicked", TestApp.Main.llSignInOut, Nothing)
         TestApp.WaitFor(Function() TestApp.Main.lblshowuser.Text = "h3_other", 20000)
         StringAssert.Contains("h3_other", TestApp.Main.txthidecnn.Text)
         Assert.Contains("public", TestApp.Main.cboSelectdb.Items)

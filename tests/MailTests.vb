@@ -31,7 +31,7 @@ Public Class MailTests
         f.txtUserName.Text = "Ann"
         f.txtUserEmail.Text = "ann@example.org"
         f.txtBodyMail.Text = "See log"
-        ImportTests.ChooseFile(log)
+        TestApp.AnswerFileDialog(log)
         f.btnAddAttach.PerformClick()
         Assert.AreEqual(".../h15_err.txt", f.lblPath.Text)
         TestApp.AnswerMessageBoxes()
@@ -56,12 +56,12 @@ Public Class MailTests
 
     <Test>
     Public Sub PictureEmailWritesMessageWithImage()
-        Dim png = MailTests.MakePicture("h9_pic", Color.Red)
-        ExportTests.Open("h9_pic")
+        Dim png = MakePicture("h9_pic", Color.Red)
+        TestApp.OpenTable("h9_pic")
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook")
         Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir).Length, 0)
         TestApp.OnDialog(Of frmLoadPictureFromCell)(Sub(f) f.BeginInvoke(Sub() f.ToolsToolStripMenuItemEmail.PerformClick()))
-        MailTests.DoubleClickPicture()
+        DoubleClickPicture()
         Dim files = Directory.GetFiles(dir).OrderBy(Function(x) File.GetLastWriteTime(x)).ToArray()
         Assert.AreEqual(before + 1, files.Length, "message written")
         Dim mail = File.ReadAllText(files.Last())
@@ -75,14 +75,14 @@ Public Class MailTests
     ' Job 22: a table whose picture column holds a NULL is drawn.
     <Test>
     Public Sub TableWithNullPictureIsDrawn()
-        MailTests.MakePicture("h16_pic", Color.Red)
+        MakePicture("h16_pic", Color.Red)
         TestApp.Sql("INSERT INTO public.h16_pic (pic) VALUES (NULL)")
         Dim shown As String = Nothing
         TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
                                                  shown = f.txtError.Text
                                                  f.Close()
                                              End Sub)
-        ExportTests.Open("h16_pic")
+        TestApp.OpenTable("h16_pic")
         Assert.IsNull(shown)
     End Sub
 
@@ -112,7 +112,7 @@ Public Class MailTests
         Dim g = TestApp.Grid()
         g.CurrentCell = g.Rows(0).Cells(1)
         g.Rows(0).Cells(1).Selected = True
-        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(1, 0)})
+        TestApp.Raise(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
     End Sub
 
     Private Function StartServer() As SmtpServer

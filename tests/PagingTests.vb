@@ -4,7 +4,6 @@ Public Class PagingTests
         Settings.Str_Rows_Show = "1000"
         Dim rows = Enumerable.Range(1, 25).Select(Function(i) "r" & i & ":" & i).ToArray()
         MakeTable("h10_page", rows)
-        StartMain()
         OpenTable("h10_page")
     End Sub
 
@@ -51,8 +50,7 @@ Public Class PagingTests
                     f = Application.OpenForms.OfType(Of frmTableInfo)().FirstOrDefault()
                     Return f IsNot Nothing AndAlso f.dgv1.Rows.Count >= 4
                 End Function, 10000)
-        Dim names = f.dgv1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
-        CollectionAssert.AreEquivalent({"id", "name", "qty", "price"}, names)
+        CollectionAssert.AreEquivalent({"id", "name", "qty", "price"}, GridNames(f.dgv1))
     End Sub
 
     ' Job 12: tree menu "Open > In floating tab" shows the table's rows and columns in frmFloatTable.

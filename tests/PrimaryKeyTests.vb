@@ -3,8 +3,7 @@
 Public Class PrimaryKeyTests
     ' Edits a row of the grid's view and ends the row's edit, as leaving the row does.
     Private Shared Sub SetQty(name As String, qty As Integer)
-        Dim v = DirectCast(DirectCast(Grid().DataSource, BindingSource).List, DataView)
-        Dim r = v.Cast(Of DataRowView)().First(Function(x) CStr(x("name")) = name)
+        Dim r = View().Cast(Of DataRowView)().First(Function(x) CStr(x("name")) = name)
         r("qty") = qty
         r.EndEdit()
     End Sub
@@ -14,7 +13,6 @@ Public Class PrimaryKeyTests
         Sql("DROP TABLE IF EXISTS public.h14_nokey")
         Sql("CREATE TABLE public.h14_nokey (name varchar(50), qty integer)")
         Sql("INSERT INTO public.h14_nokey VALUES ('a', 1), ('b', 2)")
-        StartMain()
         OpenTable("h14_nokey")
         AnswerMessageBoxes(DialogResult.Yes)
         ' Clicked after the poll's tick, so the message boxes it opens can be answered.

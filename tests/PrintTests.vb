@@ -3,7 +3,6 @@ Public Class PrintTests
     <Test>
     Public Sub PrintCurrentRowsPreviewsTheGrid()
         TestApp.MakeTable("h17_print", "a:1", "b:2")
-        TestApp.StartMain()
         TestApp.OpenTable("h17_print")
         Dim corner As Color = Color.Empty
         TestApp.AnswerMessageBoxes()

@@ -3,13 +3,9 @@
 Public Class RowDialogTests
     Private Shared Function OpenRowWindow() As frmRownInWindow
         MakeTable("h10_row", "a:1", "b:2", "c:3")
-        StartMain()
         OpenTable("h10_row")
         Grid().CurrentCell = Grid().Rows(1).Cells("name")
-        Dim page As Control = TestApp.Main.btnRowInWindow
-        While Not TypeOf page Is TabPage : page = page.Parent : End While
-        TestApp.Main.tbcMenu.SelectedTab = DirectCast(page, TabPage)
-        TestApp.Main.btnRowInWindow.PerformClick()
+        Click(TestApp.Main.btnRowInWindow)
         Dim f As frmRownInWindow = Nothing
         WaitFor(Function()
                     f = Application.OpenForms.OfType(Of frmRownInWindow)().FirstOrDefault()
@@ -40,7 +36,7 @@ Public Class RowDialogTests
     Private Shared Sub TypeKeys(box As TextBox, text As String)
         box.SelectAll()
         For Each ch In text
-            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+            Raise(box, "WndProc", Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero))
         Next
     End Sub
 
@@ -64,7 +60,7 @@ Public Class RowDialogTests
         Using bmp As New Bitmap(f.dgv1.Width, f.dgv1.Height), g = Graphics.FromImage(bmp)
             g.Clear(Color.White)
             Dim r As New Rectangle(0, 0, bmp.Width, bmp.Height)
-            doc.GetType().GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(doc, {New Printing.PrintPageEventArgs(g, r, r, Nothing)})
+            Raise(doc, "OnPrintPage", New Printing.PrintPageEventArgs(g, r, r, Nothing))
             Assert.AreEqual(f.dgv1.BackgroundColor.ToArgb(), bmp.GetPixel(bmp.Width - 2, bmp.Height - 2).ToArgb())
         End Using
     End Sub

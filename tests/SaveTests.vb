@@ -7,11 +7,6 @@ Public Class SaveTests
         OpenTable("h10_save")
     End Sub
 
-    ' The rows the grid shows, as the grid's edits reach them.
-    Private Shared Function View() As DataView
-        Return DirectCast(DirectCast(Grid().DataSource, BindingSource).List, DataView)
-    End Function
-
     Private Shared Sub SetName(i As Integer, value As Object)
         View()(i)("name") = value
         View()(i).EndEdit()
@@ -44,7 +39,7 @@ Public Class SaveTests
         TypeInto(3, "name", "d", Keys.Tab)
         TypeInto(3, "qty", "4", Keys.Enter)
         Grid().CurrentCell = Grid().Rows(0).Cells("name")
-        CollectionAssert.AreEqual({"a", "b", "c", "d"}, Grid().Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
+        CollectionAssert.AreEqual({"a", "b", "c", "d"}, GridNames())
         AnswerMessageBoxes()
         TestApp.Main.btnSave1.PerformClick()
         WaitFor(Function() DbNames().Length = 4, 20000)
@@ -57,7 +52,7 @@ Public Class SaveTests
         Grid().CurrentCell = Grid().Rows(row).Cells(column)
         Grid().BeginEdit(True)
         Grid().EditingControl.Text = text
-        GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid().EditingControl, {key})
+        Raise(Grid().EditingControl, "ProcessDialogKey", key)
         Pump(100)
     End Sub
 
@@ -99,10 +94,7 @@ Public Class SaveTests
                                                     ' Clicked after the poll's tick, so its message box can be answered.
                                                     f.BeginInvoke(New Action(AddressOf f.btnOK.PerformClick))
                                                 End Sub)
-                      Dim page As Control = TestApp.Main.btnAutoSaving
-                      While Not TypeOf page Is TabPage : page = page.Parent : End While
-                      TestApp.Main.tbcMenu.SelectedTab = DirectCast(page, TabPage)
-                      TestApp.Main.btnAutoSaving.PerformClick()
+                      Click(TestApp.Main.btnAutoSaving)
                   End Sub)
         Assert.AreEqual(120000, Settings.AutoSave_Time)
         Assert.IsTrue(TestApp.Main.Timersave.Enabled)
@@ -119,7 +111,7 @@ Public Class SaveTests
         OpenItems()
         SetName(0, "x")
         Dim m = Message.Create(Grid().Handle, &H100, New IntPtr(Keys.R), IntPtr.Zero)
-        GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(TestApp.Main, {m, Keys.Control Or Keys.R})
+        Raise(TestApp.Main, "ProcessCmdKey", m, Keys.Control Or Keys.R)
         Assert.AreEqual("a", View()(0)("name"))
         SetName(1, "y")
         SetName(2, "z")

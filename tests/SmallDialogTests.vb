@@ -4,9 +4,9 @@ Public Class SmallDialogTests
     Public Sub EmailFlagsEmptyNameAndMalformedAddress()
         Dim f As New frmEmail
         f.Show()
-        Click(f.txtUserName)
-        Click(f.txtUserEmail)
-        Click(f.txtUserEmail)
+        Raise(f.txtUserName, "OnClick", EventArgs.Empty)
+        Raise(f.txtUserEmail, "OnClick", EventArgs.Empty)
+        Raise(f.txtUserEmail, "OnClick", EventArgs.Empty)
         f.txtUserEmail.Text = "someone.example.org"
         f.ValidateChildren()
         Assert.AreEqual(Color.MistyRose, f.txtUserName.BackColor)
@@ -81,9 +81,5 @@ Public Class SmallDialogTests
         f.PropertiesToolStripMenuItem.PerformClick()
         StringAssert.Contains("40 x 30 pixels", shown)
         StringAssert.Contains("Png", shown)
-    End Sub
-
-    Private Sub Click(c As Control)
-        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 End Class

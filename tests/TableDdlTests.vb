@@ -1,19 +1,13 @@
-' Jobs 15, 17, 47, 48 and 49: rows added through "Advanced Add Row" and saved, a primary key added
-' when saving fails without one, and the Management "Tables" dialogs (create, delete, update).
+' Jobs 15, 17, 47, 48 and 49: rows added through "Advanced Add Row" and "How many?" and saved, and the
+' Management "Tables" dialogs (create, delete, update).
 Public Class TableDdlTests
-
-    ' Opens a table of public in the main window.
-    Private Function OpenInMain(name As String) As frmSelectionPanel
-        StartMain()
-        OpenTable(name)
-        Return TestApp.Main
-    End Function
 
     ' Job 15: frmAddRow adds the rows asked for; the main Save (job 17) writes them.
     <Test>
     Public Sub AdvancedAddRowAddsRowsThatSaveWrites()
         MakeTable("h5_addrow", "a:1", "b:2")
-        Dim m = OpenInMain("h5_addrow")
+        OpenTable("h5_addrow")
+        Dim m = TestApp.Main
         AnswerMessageBoxes(DialogResult.Yes)
         OnDialog(Of frmAddRow)(Sub(f) f.BeginInvoke(Sub()
                                                        f.rbAddN.Checked = True
@@ -34,13 +28,14 @@ Public Class TableDdlTests
     <Test>
     Public Sub HowManyAddsRowsAskedFor()
         MakeTable("h5_many", "a:1", "b:2")
-        Dim m = OpenInMain("h5_many")
+        OpenTable("h5_many")
+        Dim m = TestApp.Main
         m.tstxtHowMuch.Text = "2"
-        WindowExitTests.Post(m.tstxtHowMuch.TextBox, &H100, Keys.Enter)
+        Post(m.tstxtHowMuch.TextBox, &H100, Keys.Enter)
         Pump(300)
         Assert.AreEqual(4, CType(Settings.DataSourceBindingSource.List, DataView).Count)
         m.tstxtHowManyFromMenu.Text = "1"
-        WindowExitTests.Post(m.tstxtHowManyFromMenu.TextBox, &H100, Keys.Enter)
+        Post(m.tstxtHowManyFromMenu.TextBox, &H100, Keys.Enter)
         Pump(300)
         Assert.AreEqual(5, CType(Settings.DataSourceBindingSource.List, DataView).Count)
     End Sub
@@ -59,7 +54,7 @@ Public Class TableDdlTests
                                                                        g.CurrentCell = g.Rows(r).Cells(col)
                                                                        g.BeginEdit(True)
                                                                        If text Is Nothing Then
-                                                                           g.GetType().GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, r)})
+                                                                           Raise(g, "OnCellContentClick", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, r))
                                                                        Else
                                                                            g.EditingControl.Text = text
                                                                        End If

@@ -70,6 +70,20 @@ Module TestApp
         enc.Dispose()
     End Sub
 
+    ' Settings of a PC whose trial (counted from the given day) is not activated, talking to a freshly started
+    ' refusing licence server.
+    Public Sub FreshTrial(Optional day As Integer = 0, Optional month As Integer = 0, Optional year As Integer = 0)
+        Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
+        Settings.Update_Server_Url = "http://127.0.0.1:1/"
+        Settings.Copy_Activated_Validation = False
+        Settings.Product_Key_Validation = ""
+        Settings.Proxy_Bool_FTP = False
+        Settings.Day_Validation = day
+        Settings.Month_Validation = month
+        Settings.Year_Validation = year
+        Settings.Save()
+    End Sub
+
     ' The main window as the program starts it, connected to the test database.
     Public Function StartMain() As frmSelectionPanel
         Login()
@@ -79,10 +93,17 @@ Module TestApp
         Return Main
     End Function
 
-    ' Opens a table of the public schema in the main window's current tab, as a double-click does.
-    Public Sub OpenTable(name As String)
+    ' The public schema selected in the main window, and the table's node in its tree.
+    Public Sub ShowPublic(name As String)
         If Main.cboSelectdb.Text <> "public" Then Main.cboSelectdb.SelectedItem = "public"
         WaitFor(Function() FindNode(Main.TCTreev, name) IsNot Nothing, 20000)
+    End Sub
+
+    ' Opens a table of the public schema in the main window's current tab, as a double-click does (the
+    ' main window started first if it is not showing).
+    Public Sub OpenTable(name As String)
+        If Not Main.Visible Then StartMain()
+        ShowPublic(name)
         Dim node = FindNode(Main.TCTreev, name)
         node.TreeView.SelectedNode = node
         Main.txttableshow.Text = name
@@ -115,6 +136,16 @@ Module TestApp
         Return Main.FndRep
     End Function
 
+    ' The rows the table grid shows, as the grid's edits reach them.
+    Public Function View() As DataView
+        Return DirectCast(DirectCast(Grid().DataSource, BindingSource).List, DataView)
+    End Function
+
+    ' The name column of the grid's rows (the table grid's if none is given), the new row left out.
+    Public Function GridNames(Optional g As DataGridView = Nothing) As String()
+        Return If(g, Grid()).Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)).ToArray()
+    End Function
+
     Public Sub Pump(ms As Integer)
         Dim w = Stopwatch.StartNew()
         While w.ElapsedMilliseconds < ms
@@ -132,13 +163,52 @@ Module TestApp
         End While
     End Sub
 
-    ' Runs act on the next shown form of type T (a modal dialog the code opens), once.
-    Public Sub OnDialog(Of T As Form)(act As Action(Of T))
+    ' Runs act on the next shown form of type T (a modal dialog the code opens), once; given a type name,
+    ' on the next form of that name (Mono's file, font and colour dialogs are its internal DialogForm).
+    Public Sub OnDialog(Of T As Form)(act As Action(Of T), Optional typeName As String = Nothing)
         handlers.Add(Function(f)
-                         If TypeOf f Is T AndAlso f.Visible Then act(DirectCast(f, T)) : Return True
+                         If TypeOf f Is T AndAlso f.Visible AndAlso If(typeName, f.GetType().Name) = f.GetType().Name Then act(DirectCast(f, T)) : Return True
                          Return False
                      End Function)
         poll.Start()
+    End Sub
+
+    ' Answers the next file dialog (Mono's, open or save) with the given file.
+    Public Sub AnswerFileDialog(file As String)
+        Dim bf = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        OnDialog(Of Form)(Sub(f)
+                              Dim fd = f.GetType().GetField("owner", bf).GetValue(f)
+                              CType(GetType(FileDialog).GetField("fileNameComboBox", bf).GetValue(fd), ComboBox).Text = file
+                              CType(GetType(FileDialog).GetField("openSaveButton", bf).GetValue(fd), Button).PerformClick()
+                          End Sub, "DialogForm")
+    End Sub
+
+    ' Calls a protected or private method of the object (a control's On... method, as the window system raises it).
+    Public Function Raise(target As Object, method As String, ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ' A key pressed on the control, as its KeyDown gets it.
+    Public Sub Press(c As Control, k As Keys)
+        Raise(c, "OnKeyDown", New KeyEventArgs(k))
+        Pump(100)
+    End Sub
+
+    ' Clicks a button as a user does: its tab pages shown first (a hidden button does not click).
+    Public Sub Click(b As Button)
+        For Each page In AllControls(b.FindForm()).OfType(Of TabPage)().Where(Function(t) t.Contains(b))
+            DirectCast(page.Parent, TabControl).SelectedTab = page
+        Next
+        Pump(100)
+        b.PerformClick()
+    End Sub
+
+    ' Posts a window message to c, as the window system sends it (at c's point 5,5): a dialog's loop ends
+    ' after a message it dispatches, not after a timer's tick.
+    Public Sub Post(c As Control, msg As Integer, wParam As Integer)
+        Dim msgType = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing).
+            Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(5 << 16 Or 5)})
     End Sub
 
     ' Answers every message box from now on with the given button, keeping its text in Messages.

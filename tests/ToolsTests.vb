@@ -2,22 +2,8 @@
 Public Class ToolsTests
     Private Shared Function OpenItems() As DataGridView
         TestApp.MakeTable("h16_tools", "a:1", "b:2", "b:2")
-        TestApp.StartMain()
         TestApp.OpenTable("h16_tools")
         Return TestApp.Grid()
-    End Function
-
-    ' Clicks a button as a user does: its tab page shown first (a hidden button does not click).
-    Private Shared Sub Click(b As Button)
-        Dim p As Control = b
-        While Not TypeOf p Is TabPage : p = p.Parent : End While
-        CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
-        TestApp.Pump(100)
-        b.PerformClick()
-    End Sub
-
-    Private Shared Function Names(g As DataGridView) As String
-        Return String.Join("|", g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("name").Value)))
     End Function
 
     ' Two files imported one after the other, then Save: every line of both reaches the table.
@@ -30,7 +16,7 @@ Public Class ToolsTests
         ' Clicked after the dialog handler returns, so a message box gets answered.
         TestApp.OnDialog(Of frmInsertData)(Sub(f) f.BeginInvoke(Sub()
                                                                    For Each csv In files
-                                                                       ImportTests.ChooseFile(csv)
+                                                                       TestApp.AnswerFileDialog(csv)
                                                                        f.btnOpenFile.PerformClick()
                                                                        f.cbDelTab.Checked = True
                                                                        f.btnApplyAction.PerformClick()
@@ -39,7 +25,7 @@ Public Class ToolsTests
                                                                End Sub))
         TestApp.AnswerMessageBoxes()
         TestApp.Main.InsertDataFromFileToolStripMenuItem.PerformClick()
-        Assert.AreEqual("a|b|b|c|d|e", Names(g), String.Join("|", TestApp.Messages))
+        Assert.AreEqual({"a", "b", "b", "c", "d", "e"}, TestApp.GridNames(g), String.Join("|", TestApp.Messages))
         TestApp.Main.btnSave1.PerformClick()
         TestApp.WaitFor(Function() CLng(TestApp.Scalar("SELECT count(*) FROM public.h16_tools")) = 6, 20000)
     End Sub
@@ -51,7 +37,7 @@ Public Class ToolsTests
         TestApp.AnswerMessageBoxes()
         ' Clicked after the dialog handler returns, so the closing message box gets answered.
         TestApp.OnDialog(Of frmBackup)(Sub(f)
-                                           ImportTests.ChooseFile(file)
+                                           TestApp.AnswerFileDialog(file)
                                            f.BeginInvoke(Sub()
                                                              f.btnBackup.PerformClick()
                                                              f.Close()
@@ -71,7 +57,7 @@ Public Class ToolsTests
         f.cboReplace1.Text = "b"
         f.cboReplace2.Text = "z"
         Click(f.btnReplaceAll)
-        Assert.AreEqual("a|z|z", Names(g))
+        Assert.AreEqual({"a", "z", "z"}, TestApp.GridNames(g))
         ' Find Next and Replace, on part of a cell and on the whole cell, say when the word is nowhere.
         TestApp.AnswerMessageBoxes()
         f.cboFind.Text = "zz"
@@ -101,7 +87,7 @@ Public Class ToolsTests
                                                                 End Sub)
                                               End Sub)
         TestApp.OnDialog(Of frmDuplicatesDGV)(Sub(d)
-                                                  shown = Names(d.dgv) & " " & d.lbl.Text
+                                                  shown = String.Join("|", TestApp.GridNames(d.dgv)) & " " & d.lbl.Text
                                                   d.Close()
                                               End Sub)
         Click(TestApp.Main.btnTopDuplicate)

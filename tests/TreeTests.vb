@@ -5,8 +5,7 @@ Public Class TreeTests
         TestApp.MakeTable("h3_items", "apple:1", "pear:2")
         TestApp.MakeTable("h3_other", "x:3")
         TestApp.StartMain()
-        TestApp.Main.cboSelectdb.SelectedItem = "public"
-        TestApp.WaitFor(Function() TestApp.FindNode(TestApp.Main.TCTreev, "h3_other") IsNot Nothing, 20000)
+        TestApp.ShowPublic("h3_other")
         TestApp.Pump(300)
     End Sub
 

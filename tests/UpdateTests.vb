@@ -3,11 +3,7 @@ Public Class UpdateTests
     <Test>
     Public Sub NewerVersionShowsNewVersionAvailableEqualDoesNot()
         Dim v = NORVEDEX.My.MyProject.Application.Info.Version
-        Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
-        Settings.Copy_Activated_Validation = False
-        Settings.Day_Validation = Date.Now.Day
-        Settings.Month_Validation = Date.Now.Month
-        Settings.Year_Validation = Date.Now.Year
+        FreshTrial(Date.Now.Day, Date.Now.Month, Date.Now.Year)
         Settings.Update_Server_Url = "http://127.0.0.1:" & UpdateServer.UpdateServer.Start(v.ToString, 0) & "/version"
         StartMain()
         Pump(3500)

@@ -4,13 +4,13 @@ Public Class ViewTests
     <Test>
     Public Sub ReplacesPictureInBlobCell()
         MailTests.MakePicture("h9_img", Color.Red)
-        ExportTests.Open("h9_img")
+        TestApp.OpenTable("h9_img")
         Dim png = Path.Combine(Path.GetTempPath(), "h9_blue.png")
         Using bm As New Bitmap(2, 2)
             bm.Save(png, Imaging.ImageFormat.Png)
         End Using
         TestApp.OnDialog(Of frmLoadPictureFromCell)(Sub(f)
-                                                        ExportTests.AnswerFileDialog(png)
+                                                        TestApp.AnswerFileDialog(png)
                                                         f.BeginInvoke(Sub()
                                                                           f.btnLoad.PerformClick()
                                                                           f.btnDownload.PerformClick()
@@ -23,9 +23,9 @@ Public Class ViewTests
     <Test>
     Public Sub ZoomsGridFontFromTrackbarAndMenu()
         TestApp.MakeTable("h9_zoom", "a:1")
-        ExportTests.Open("h9_zoom")
+        TestApp.OpenTable("h9_zoom")
         TestApp.Main.tbZoom.Value = 15
-        Raise(TestApp.Main.tbZoom, "OnScroll", EventArgs.Empty)
+        TestApp.Raise(TestApp.Main.tbZoom, "OnScroll", EventArgs.Empty)
         Assert.AreEqual(15, TestApp.Grid().DefaultCellStyle.Font.Size)
         Assert.AreEqual("50 %", TestApp.Main.lblPercentZoom.Text)
         Assert.AreEqual(15, CInt(TestApp.Settings.Str_Value_Zoom))
@@ -36,11 +36,11 @@ Public Class ViewTests
     <Test>
     Public Sub ColoursSelectedCellBack()
         TestApp.MakeTable("h9_col", "a:1", "b:2")
-        ExportTests.Open("h9_col")
+        TestApp.OpenTable("h9_col")
         Dim g = TestApp.Grid()
         g.CurrentCell = g.Rows(1).Cells(1)
         TestApp.Main.ColorDialog1.Color = Color.Red
-        AnswerDialogOk()
+        TestApp.OnDialog(Of Form)(Sub(f) TestApp.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick(), "DialogForm")
         TestApp.Main.BackcolorCellToolStripMenuItem.PerformClick()
         Assert.AreEqual(Color.Red.ToArgb(), g.Rows(1).Cells(1).Style.BackColor.ToArgb())
         Assert.IsTrue(g.Rows(0).Cells(1).Style.BackColor.IsEmpty, "other cells keep theirs")
@@ -49,7 +49,7 @@ Public Class ViewTests
     <Test>
     Public Sub ShowsRowsVerticallyInPanelAndFloatingWindow()
         TestApp.MakeTable("h9_vert", "a:1", "b:2")
-        ExportTests.Open("h9_vert")
+        TestApp.OpenTable("h9_vert")
         TestApp.Main.InConfrontedTabToolStripMenuItem.PerformClick()
         Dim v = TestApp.Main.dgv1
         Assert.AreEqual("name", v.Rows(1).Cells("Column Name").Value)
@@ -62,12 +62,12 @@ Public Class ViewTests
     <Test>
     Public Sub SumsSelectedCellsInStatusLabel()
         TestApp.MakeTable("h9_sum", "a:2", "b:4")
-        ExportTests.Open("h9_sum")
+        TestApp.OpenTable("h9_sum")
         Dim g = TestApp.Grid()
         g.ClearSelection()
         g.CurrentCell = g.Rows(0).Cells(2)
         g.Rows(1).Cells(2).Selected = True
-        Raise(g, "OnSelectionChanged", EventArgs.Empty)
+        TestApp.Raise(g, "OnSelectionChanged", EventArgs.Empty)
         StringAssert.Contains("Sum: 6", TestApp.Main.lblSumAvg.Text)
         StringAssert.Contains("Avg: 3", TestApp.Main.lblSumAvg.Text)
         StringAssert.Contains("Count: 2", TestApp.Main.lblSumAvg.Text)
@@ -81,21 +81,5 @@ Public Class ViewTests
         Assert.IsFalse(m.tbcMenu.Visible, "ribbon hidden")
         m.btnShowMenu.PerformClick()
         Assert.IsTrue(m.tbcMenu.Visible, "ribbon shown")
-    End Sub
-
-    Private Sub Raise(c As Object, method As String, e As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    ' Clicks OK on the next Mono common dialog (colour, font).
-    Private Sub AnswerDialogOk()
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               TestApp.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                           End Sub
-        t.Start()
     End Sub
 End Class

@@ -5,7 +5,7 @@
 Public Class WindowExitTests
     ' Runs the program as My.Application starts it; act gets the main window once it is on the saved connection
     ' and must end the program: if it is still running 20 s later, the test ends it (a loop each 20 s) and fails.
-    Friend Shared Sub RunProgram(act As Action(Of frmSelectionPanel))
+    Private Sub RunProgram(act As Action(Of frmSelectionPanel))
         TestApp.Login()
         Dim app = NORVEDEX.My.MyProject.Application
         Dim done = False, stuck = False
@@ -35,21 +35,13 @@ Public Class WindowExitTests
         Assert.IsFalse(stuck, "program still running")
     End Sub
 
-    ' Posts a window message to c, as the window system sends it (at c's point 5,5): a dialog's loop ends
-    ' after a message it dispatches, not after a timer's tick.
-    Friend Shared Sub Post(c As Control, msg As Integer, wParam As Integer)
-        Dim msgType = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing).
-            Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(5 << 16 Or 5)})
-    End Sub
-
     ' The window closed to the tray, Exit chosen from the tray icon's menu.
     <Test>
     Public Sub TrayExitEndsTheProgram()
         RunProgram(Sub(m)
                        Post(m, &H10, 0) ' WM_CLOSE, as its close box sends
                        TestApp.WaitFor(Function() m.nti1.Visible, 5000)
-                       GetType(NotifyIcon).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.nti1, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                       Raise(m.nti1, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
                        m.RunAtStartupToolStripMenuItem.PerformClick()
                    End Sub)
     End Sub
@@ -73,12 +65,7 @@ Public Class WindowExitTests
     ' as a user opens it.
     <Test>
     Public Sub RunOutTrialDisablesTryAndClosingEndsTheProgram()
-        TestApp.Settings.Licence_Server_FTP = "ftp://127.0.0.1:" & LicenceServer.LicenceServer.Start(0) & "/"
-        TestApp.Settings.Update_Server_Url = "http://127.0.0.1:1/"
-        TestApp.Settings.Copy_Activated_Validation = False
-        TestApp.Settings.Day_Validation = 1
-        TestApp.Settings.Month_Validation = If(Date.Now.Month = 1, 3, 1)
-        TestApp.Settings.Year_Validation = Date.Now.Year - 1
+        FreshTrial(1, If(Date.Now.Month = 1, 3, 1), Date.Now.Year - 1)
         Dim tryEnabled = True
         RunProgram(Sub(m)
                        TestApp.OnDialog(Of frmvalidate)(Sub(v)
@@ -86,32 +73,29 @@ Public Class WindowExitTests
                                                             Post(v, &H10, 0) ' WM_CLOSE, as its close box sends
                                                         End Sub)
                        ' "Activate the product now!"
-                       GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.LinkLabel2, New Object() {New LinkLabelLinkClickedEventArgs(m.LinkLabel2.Links(0))})
+                       Raise(m.LinkLabel2, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(m.LinkLabel2.Links(0)))
                    End Sub)
         Assert.IsFalse(tryEnabled, "Try enabled")
     End Sub
-End Class
 
-' Runs after every other test class too (name order).
-Public Class WindowsErrorTests
     ' Job 61 through job 58: File > Open > Powershell throws here (no powershell.exe on this machine);
     ' the error reaches the application's handler, which logs it and shows it in frmExceptionMsg.
     <Test>
     Public Sub ErrorInHandlerShowsInErrorDialogWhoseCloseEndsTheProgram()
         TestApp.Settings.ErrorEvent_Log = ""
         Dim shown As String = Nothing
-        WindowExitTests.RunProgram(Sub(m)
-                                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
-                                                                                shown = f.txtError.Text
-                                                                                WindowExitTests.Post(f.btnClose, &H201, 1) ' mouse down and up
-                                                                                WindowExitTests.Post(f.btnClose, &H202, 0)
-                                                                            End Sub)
-                                       ' Clicked from a window message, as a user's click is, so the error takes the program's own path.
-                                       Dim b As New Button With {.Parent = m}
-                                       AddHandler b.Click, Sub() m.PowershellToolStripMenuItem.PerformClick()
-                                       WindowExitTests.Post(b, &H201, 1)
-                                       WindowExitTests.Post(b, &H202, 0)
-                                   End Sub)
+        RunProgram(Sub(m)
+                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                                shown = f.txtError.Text
+                                                                Post(f.btnClose, &H201, 1) ' mouse down and up
+                                                                Post(f.btnClose, &H202, 0)
+                                                            End Sub)
+                       ' Clicked from a window message, as a user's click is, so the error takes the program's own path.
+                       Dim b As New Button With {.Parent = m}
+                       AddHandler b.Click, Sub() m.PowershellToolStripMenuItem.PerformClick()
+                       Post(b, &H201, 1)
+                       Post(b, &H202, 0)
+                   End Sub)
         StringAssert.Contains("Cannot find the specified file", shown)
         StringAssert.Contains("PowershellToolStripMenuItem_Click", shown)
         Assert.AreEqual(shown, TestApp.Settings.ErrorEvent_Log)
@@ -122,17 +106,17 @@ Public Class WindowsErrorTests
     <Test>
     Public Sub ErrorInModalDialogShowsInErrorDialogWhoseCloseEndsTheProgram()
         TestApp.Settings.ErrorEvent_Log = ""
-        WindowExitTests.RunProgram(Sub(m)
-                                       TestApp.OnDialog(Of frmPromotionalCode)(Sub(d)
-                                                                                   WindowExitTests.Post(d.btnBuy, &H201, 1)
-                                                                                   WindowExitTests.Post(d.btnBuy, &H202, 0)
-                                                                               End Sub)
-                                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
-                                                                                WindowExitTests.Post(f.btnClose, &H201, 1)
-                                                                                WindowExitTests.Post(f.btnClose, &H202, 0)
-                                                                            End Sub)
-                                       m.tsmiGetDiscount.PerformClick()
-                                   End Sub)
+        RunProgram(Sub(m)
+                       TestApp.OnDialog(Of frmPromotionalCode)(Sub(d)
+                                                                   Post(d.btnBuy, &H201, 1)
+                                                                   Post(d.btnBuy, &H202, 0)
+                                                               End Sub)
+                       TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                                Post(f.btnClose, &H201, 1)
+                                                                Post(f.btnClose, &H202, 0)
+                                                            End Sub)
+                       m.tsmiGetDiscount.PerformClick()
+                   End Sub)
         TestApp.Settings.Reload()
         StringAssert.Contains("btnBuy_Click", TestApp.Settings.ErrorEvent_Log)
     End Sub
