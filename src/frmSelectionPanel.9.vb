@@ -4,36 +4,47 @@ Imports Npgsql
 Partial Public Class frmSelectionPanel
     Inherits System.Windows.Forms.Form
 
+    Private ReadOnly joinedGrids As New List(Of Control)
     ''' <summary>
     ''' Every handler assumes the first control on inner tab page 0 is a DataGridView; anything else
     ''' makes DirectCast throw InvalidCastException.
     ''' </summary>
     Private Sub all_handler()
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.MenuCell_Click)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.cTabControl2_Mousedown)
-        AddHandler Me.tcTables.MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.TabControl_Menu)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Sorted, New System.EventHandler(AddressOf Me.dgv_Sorted)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataError, New System.Windows.Forms.DataGridViewDataErrorEventHandler(AddressOf Me.dgv_DataError)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).EditingControlShowing, New DataGridViewEditingControlShowingEventHandler(AddressOf Me.dgv_CustomMenu)
-        AddHandler Me.spc1.SplitterMoved, New System.Windows.Forms.SplitterEventHandler(AddressOf Me.split1_SplitterMoved)
-        AddHandler Me.spc1.SplitterMoving, New System.Windows.Forms.SplitterCancelEventHandler(AddressOf Me.split1_SplitterMoving)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectionChanged, New System.EventHandler(AddressOf Me.dgv_SelectionChanged)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValueChanged, New DataGridViewCellEventHandler(AddressOf Me.CellValueChanged)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellContentClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_OpenCalender)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellDoubleClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_doubleClick)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_CloseCalendar)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowHeaderMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.dgv_RowHeaderMouseClick)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ColumnHeaderMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.dgv_ColumnHeaderMouseClick)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ColumnHeaderMouseDoubleClick, New DataGridViewCellMouseEventHandler(AddressOf Me.dgv_ColumnHeaderMouseDoubleClick)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValueNeeded, New DataGridViewCellValueEventHandler(AddressOf Me.dgv_CellValueNeeded)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValuePushed, New DataGridViewCellValueEventHandler(AddressOf Me.dgv_CellValuePushed)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).NewRowNeeded, New DataGridViewRowEventHandler(AddressOf Me.dgv_NewRowNeeded)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowsAdded, New DataGridViewRowsAddedEventHandler(AddressOf Me.dgv_RowsAdded)
-        AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellFormatting, New DataGridViewCellFormattingEventHandler(AddressOf Me.dgv_NullImage)
+        ' It runs again after every page, save, sort and login: each grid is joined once, and the form's
+        ' own controls are let go before they are joined again, so that every handler runs once.
+        If Not joinedGrids.Contains(Me.tcTabInsideTables.TabPages(0).Controls(0)) Then
+            joinedGrids.Add(Me.tcTabInsideTables.TabPages(0).Controls(0))
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.MenuCell_Click)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.cTabControl2_Mousedown)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Sorted, New System.EventHandler(AddressOf Me.dgv_Sorted)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataError, New System.Windows.Forms.DataGridViewDataErrorEventHandler(AddressOf Me.dgv_DataError)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).EditingControlShowing, New DataGridViewEditingControlShowingEventHandler(AddressOf Me.dgv_CustomMenu)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectionChanged, New System.EventHandler(AddressOf Me.dgv_SelectionChanged)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValueChanged, New DataGridViewCellEventHandler(AddressOf Me.CellValueChanged)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellContentClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_OpenCalender)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellDoubleClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_doubleClick)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_CloseCalendar)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowHeaderMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.dgv_RowHeaderMouseClick)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ColumnHeaderMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.dgv_ColumnHeaderMouseClick)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ColumnHeaderMouseDoubleClick, New DataGridViewCellMouseEventHandler(AddressOf Me.dgv_ColumnHeaderMouseDoubleClick)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValueNeeded, New DataGridViewCellValueEventHandler(AddressOf Me.dgv_CellValueNeeded)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValuePushed, New DataGridViewCellValueEventHandler(AddressOf Me.dgv_CellValuePushed)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).NewRowNeeded, New DataGridViewRowEventHandler(AddressOf Me.dgv_NewRowNeeded)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowsAdded, New DataGridViewRowsAddedEventHandler(AddressOf Me.dgv_RowsAdded)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellFormatting, New DataGridViewCellFormattingEventHandler(AddressOf Me.dgv_NullImage)
+        End If
 
+        RemoveHandler Me.tcTables.MouseDown, AddressOf Me.TabControl_Menu
+        AddHandler Me.tcTables.MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.TabControl_Menu)
+        RemoveHandler Me.spc1.SplitterMoved, AddressOf Me.split1_SplitterMoved
+        AddHandler Me.spc1.SplitterMoved, New System.Windows.Forms.SplitterEventHandler(AddressOf Me.split1_SplitterMoved)
+        RemoveHandler Me.spc1.SplitterMoving, AddressOf Me.split1_SplitterMoving
+        AddHandler Me.spc1.SplitterMoving, New System.Windows.Forms.SplitterCancelEventHandler(AddressOf Me.split1_SplitterMoving)
+        RemoveHandler Me.TCTreev.Selected, AddressOf Me.tab_selected_treeview
         AddHandler Me.TCTreev.Selected, New System.Windows.Forms.TabControlEventHandler(AddressOf Me.tab_selected_treeview)
         RemoveHandler Me.Nud1.ValueChanged, AddressOf Me.NumericUpDown1_ValueChanged
         AddHandler Me.Nud1.ValueChanged, New System.EventHandler(AddressOf Me.NumericUpDown1_ValueChanged)
+        RemoveHandler Me.txtColRow.TextChanged, AddressOf Me.txtColRow_TextChanged
         AddHandler Me.txtColRow.TextChanged, New System.EventHandler(AddressOf Me.txtColRow_TextChanged)
     End Sub
 

@@ -73,6 +73,29 @@ Public Class ViewTests
         StringAssert.Contains("Count: 2", TestApp.Main.lblSumAvg.Text)
     End Sub
 
+    ' Job 32: a double-click on a number cell opens its column's summary once, also after a page change.
+    <Test>
+    Public Sub DoubleClickOnNumberShowsSummaryOnceAfterPaging()
+        TestApp.Settings.Str_Rows_Show = "2"
+        TestApp.MakeTable("h9_sum", "a:2", "b:4", "c:6")
+        TestApp.StartMain()
+        TestApp.OpenTable("h9_sum")
+        TestApp.Main.Nud1.UpButton()
+        TestApp.WaitFor(Function() TestApp.Main.Nud1.Enabled AndAlso CStr(TestApp.Grid().Rows(0).Cells("name").Value) = "c", 20000)
+        Dim opened = 0
+        For i = 1 To 3
+            TestApp.OnDialog(Of frmResumeData)(Sub(d)
+                                                   opened += 1
+                                                   d.Close()
+                                               End Sub)
+        Next
+        Dim g = TestApp.Grid()
+        g.CurrentCell = g.Rows(0).Cells("qty")
+        Raise(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0))
+        TestApp.Pump(500)
+        Assert.AreEqual(1, opened)
+    End Sub
+
     <Test>
     Public Sub HidesAndShowsRibbon()
         TestApp.StartMain()
