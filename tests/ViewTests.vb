@@ -78,7 +78,6 @@ Public Class ViewTests
     Public Sub DoubleClickOnNumberShowsSummaryOnceAfterPaging()
         TestApp.Settings.Str_Rows_Show = "2"
         TestApp.MakeTable("h9_sum", "a:2", "b:4", "c:6")
-        TestApp.StartMain()
         TestApp.OpenTable("h9_sum")
         TestApp.Main.Nud1.UpButton()
         TestApp.WaitFor(Function() TestApp.Main.Nud1.Enabled AndAlso CStr(TestApp.Grid().Rows(0).Cells("name").Value) = "c", 20000)
@@ -91,7 +90,7 @@ Public Class ViewTests
         Next
         Dim g = TestApp.Grid()
         g.CurrentCell = g.Rows(0).Cells("qty")
-        Raise(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0))
+        TestApp.Raise(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 0))
         TestApp.Pump(500)
         Assert.AreEqual(1, opened)
     End Sub
