@@ -1,22 +1,11 @@
 Imports Npgsql
-Imports System.Security.Cryptography
-Imports System.Text
 Public Class db_new
     Dim con As NpgsqlConnection
     Dim cmd As NpgsqlCommand
-    Private DES As New TripleDESCryptoServiceProvider
-    Private MD5 As New MD5CryptoServiceProvider
-#Region "Coding"
-    Function MD5Hash(ByVal value As String) As Byte()
-        Return MD5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(value))
+    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.3.vb).
+    Private Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
+        Return frmSelectionPanel.Decrypt(EncryptedString, Keys)
     End Function
-    Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
-        DES.Key = MD5Hash(Keys)
-        DES.Mode = CipherMode.ECB
-        Dim Buffer As Byte() = Convert.FromBase64String(EncryptedString)
-        Return ASCIIEncoding.ASCII.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
-    End Function
-#End Region
     Private Sub load_tree()
         Try
             con = New NpgsqlConnection(txtcnn.Text)

@@ -10,7 +10,7 @@ Public Class frmCnnSatus
 
     Private Sub frmCnnSatus_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.BackColor = My.Settings.Frm_Color
-        Dim main As frmSelectionPanel = If(TryCast(Me.Owner, frmSelectionPanel), frmSelectionPanel)
+        Dim main As frmSelectionPanel = Me.Owner
         lv1.Items.Add("Server").SubItems.Add(main.txthidesv.Text)
         lv1.Items.Add("Database").SubItems.Add(main.txthidedb.Text)
         lv1.Items.Add("Schema").SubItems.Add(main.txthideSchema.Text)

@@ -49,7 +49,7 @@ Public Class frmCustomView
     End Sub
 
     Private Sub load_login_settings()
-        txthidecnn.Text = frmSelectionPanel.txthidecnn.Text
+        txthidecnn.Text = My.Settings.Login_Main_Cnn
         txthidetable.Text = My.Settings.Login_Table_Cnn
     End Sub
 

@@ -26,7 +26,7 @@ Public Class frmImportData
     '--------------------------------------------------------------------------------------------------------
     'chargement de chaine de connexion
     Private Sub load_login_settings()
-        txthidecnn.Text = frmSelectionPanel.txthidecnn.Text
+        txthidecnn.Text = My.Settings.Login_Main_Cnn
         txthidedb.Text = My.Settings.NoLogin_Database
         txthidesv.Text = My.Settings.NoLogin_Server
     End Sub
@@ -483,22 +483,16 @@ Public Class frmImportData
         Return res
     End Function
 
-    Private Sub cbCommaImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelComma.CheckedChanged
+    Private Sub cbCommaImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If cbDelComma.Checked = True Then
             cbDelPoint.Checked = False
-            cbDelTab.Checked = False
-            cbDelSpace.Checked = False
-            cbDelOther.Checked = False
         End If
     End Sub
 
-    Private Sub cbPointImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelPoint.CheckedChanged
+    Private Sub cbPointImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If cbDelPoint.Checked = True Then
             cbDelComma.Checked = False
-            cbDelTab.Checked = False
-            cbDelSpace.Checked = False
-            cbDelOther.Checked = False
         End If
     End Sub
 #End Region

@@ -740,16 +740,11 @@ Partial Public Class frmWizard
         Return frmSelectionPanel.Decrypt(EncryptedString, Keys)
     End Function
 
-    ' New table for tmr2 and tmr3: the grid's columns, and for rbKey1 first a generated key column
-    ' whose name clashes with none of them.
+    ' New table for tmr2 and tmr3: the grid's columns, and for rbKey1 first a generated key column "id".
     Private Sub create_table_schema_Timer2()
         Try
-            Dim key As String = "id"
-            While dgv1Import.Columns.Cast(Of DataGridViewColumn).Any(Function(c) c.HeaderText.ToLowerInvariant = key)
-                key &= "_"
-            End While
             Dim cols As New List(Of String)
-            If rbKey1.Checked Then cols.Add(quote_identifier(key) & " bigserial Primary key")
+            If rbKey1.Checked Then cols.Add(quote_identifier("id") & " bigserial Primary key")
             For Each c As DataGridViewColumn In dgv1Import.Columns
                 cols.Add(quote_identifier(c.HeaderText) & " varchar(250)")
             Next

@@ -41,7 +41,6 @@ Partial Class table_new
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.txtcnn = New System.Windows.Forms.TextBox()
         Me.txthidedatabase = New System.Windows.Forms.TextBox()
-        Me.txthidesv = New System.Windows.Forms.TextBox()
         Me.GroupBox1.SuspendLayout()
         CType(Me.nudColumns, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgvColumns, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -210,20 +209,12 @@ Partial Class table_new
         Me.txthidedatabase.Size = New System.Drawing.Size(40, 20)
         Me.txthidedatabase.TabIndex = 11
         '
-        'txthidesv
-        '
-        Me.txthidesv.Location = New System.Drawing.Point(104, 374)
-        Me.txthidesv.Name = "txthidesv"
-        Me.txthidesv.Size = New System.Drawing.Size(40, 20)
-        Me.txthidesv.TabIndex = 12
-        '
         'table_new
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(544, 405)
-        Me.Controls.Add(Me.txthidesv)
         Me.Controls.Add(Me.txthidedatabase)
         Me.Controls.Add(Me.txtcnn)
         Me.Controls.Add(Me.btnCancel)
@@ -270,5 +261,4 @@ Partial Class table_new
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents txtcnn As System.Windows.Forms.TextBox
     Friend WithEvents txthidedatabase As System.Windows.Forms.TextBox
-    Friend WithEvents txthidesv As System.Windows.Forms.TextBox
 End Class

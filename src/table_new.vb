@@ -1,24 +1,14 @@
 Imports Npgsql
-Imports System.Security.Cryptography
-Imports System.Text
 Public Class table_new
     Private con As NpgsqlConnection
     Private cmd As NpgsqlCommand
-    Dim DES As New TripleDESCryptoServiceProvider
-    Dim MD5 As New MD5CryptoServiceProvider
-    Public Function MD5Hash(ByVal value As String) As Byte()
-        Return MD5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(value))
-    End Function
-    Public Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
-        DES.Key = MD5Hash(Keys)
-        DES.Mode = CipherMode.ECB
-        Dim Buffer As Byte() = Convert.FromBase64String(EncryptedString)
-        Return ASCIIEncoding.ASCII.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
+    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.3.vb).
+    Private Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
+        Return frmSelectionPanel.Decrypt(EncryptedString, Keys)
     End Function
     Private Sub load_login_settings()
         txtcnn.Text = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
         txthidedatabase.Text = My.Settings.NoLogin_Schema
-        txthidesv.Text = My.Settings.NoLogin_Database
     End Sub
     Private Function quote_identifier(ByVal name As String) As String
         Return """" & name.Replace("""", """""") & """"
@@ -28,7 +18,6 @@ Public Class table_new
         Me.BackColor = My.Settings.Frm_Color
         colType.Items.AddRange(New String() {"bigint", "bigserial", "bit", "bit varying", "boolean", "box", "bytea", "character", "character varying", "cidr", "circle", "date", "double precision", "inet", "integer", "interval", "json", "line", "lseg", "macaddr", "money", "numeric", "path", "point", "polygon", "real", "smallint", "smallserial", "serial", "text", "time", "timestamp", "tsquery", "tsvector", "txid_snapshot", "uuid", "xml"})
         dgvColumns.RowCount = CInt(nudColumns.Value)
-        txthidesv.Visible = False
         txtcnn.Visible = False
         txthidedatabase.Visible = False
         Try

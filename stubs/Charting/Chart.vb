@@ -58,10 +58,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 Dim ys = s.YValueMembers.Split(","c).Select(Function(m) m.Trim()).ToArray()
                 For Each row As DataRow In dt.Rows
                     Dim p As New DataPoint
-                    If s.XValueMember <> "" Then
-                        Dim x = row(s.XValueMember)
-                        If Not TypeOf x Is String AndAlso Not IsDBNull(x) AndAlso IsNumeric(x) Then p.XValue = CDbl(x) Else p.AxisLabel = x.ToString()
-                    End If
+                    If s.XValueMember <> "" Then p.AxisLabel = row(s.XValueMember).ToString()
                     p.YValues = ys.Select(Function(m) If(IsDBNull(row(m)), 0.0, CDbl(row(m)))).ToArray()
                     s.Points.Add(p)
                 Next
@@ -230,18 +227,13 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             Dim catAxis = area.AxisX, valAxis = area.AxisY
             Dim leftAxis = If(horizontal, catAxis, valAxis), bottomAxis = If(horizontal, valAxis, catAxis)
             Dim leftLabels = If(horizontal, cats, ticks.Select(Function(v) v.ToString()).ToArray())
-            Dim bottomLabels = If(horizontal, ticks.Select(Function(v) v.ToString()).ToArray(), cats)
             Dim lineH = g.MeasureString("Ag", bottomAxis.LabelStyle.Font).Height
             Dim leftW = If(leftLabels.Length = 0, 0, leftLabels.Max(Function(t) g.MeasureString(t, leftAxis.LabelStyle.Font).Width))
             leftW = Math.Min(leftW, r.Width / 3.0F)
             Dim leftTitleW = If(leftAxis.Title = "", 0, g.MeasureString(leftAxis.Title, leftAxis.TitleFont).Height)
             Dim bottomTitleH = If(bottomAxis.Title = "", 0, g.MeasureString(bottomAxis.Title, bottomAxis.TitleFont).Height)
-            ' Category labels that do not fit side by side are turned upright.
-            Dim bottomW = If(bottomLabels.Length = 0, 0, bottomLabels.Max(Function(t) g.MeasureString(t, bottomAxis.LabelStyle.Font).Width))
-            Dim upright = Not horizontal AndAlso n > 0 AndAlso bottomW > (r.Width - leftW - leftTitleW) / n
-            Dim bottomH = If(upright, Math.Min(bottomW, r.Height / 3.0F), lineH)
             Dim p As New RectangleF(r.X + leftTitleW + leftW + 6, r.Y + lineH + 4, 0, 0)
-            p.Width = r.Right - p.X - 10 : p.Height = r.Bottom - p.Y - bottomH - bottomTitleH - 6
+            p.Width = r.Right - p.X - 10 : p.Height = r.Bottom - p.Y - lineH - bottomTitleH - 6
             If p.Width < 10 OrElse p.Height < 10 Then Return
 
             If Not area.BackColor.IsEmpty Then
@@ -273,12 +265,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 If horizontal Then
                     Dim sz = g.MeasureString(cats(i), catAxis.LabelStyle.Font)
                     g.DrawString(cats(i), catAxis.LabelStyle.Font, Brushes.Black, p.Left - sz.Width - 3, pos - sz.Height / 2)
-                ElseIf upright Then
-                    Dim st = g.Save()
-                    g.TranslateTransform(pos - lineH / 2, p.Bottom + 3)
-                    g.RotateTransform(90)
-                    g.DrawString(cats(i), catAxis.LabelStyle.Font, Brushes.Black, 0, 0)
-                    g.Restore(st)
                 Else
                     DrawText(g, cats(i), catAxis.LabelStyle.Font, Color.Black, Rectangle.Round(New RectangleF(pos - slot / 2, p.Bottom + 2, slot, lineH)))
                 End If

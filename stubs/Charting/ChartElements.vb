@@ -32,7 +32,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum ChartValueType
-        Auto
         [Double]
     End Enum
 
@@ -50,15 +49,11 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     <Flags>
     Public Enum AreaAlignmentOrientations
         None = 0
-        Vertical = 1
-        Horizontal = 2
         All = 3
     End Enum
 
     Public Enum LightStyle
         None
-        Simplistic
-        Realistic
     End Enum
 
     <Flags>
@@ -75,7 +70,6 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Enum TextAntiAliasingQuality
         Normal
-        High
     End Enum
 
     ''' <summary>Base of the elements kept in named collections.</summary>

@@ -10,8 +10,6 @@ Namespace Microsoft.Office.Interop.Outlook
     End Enum
 
     Public Enum OlAccountType
-        olExchange = 0
-        olImap = 1
         olPop3 = 2
     End Enum
 
