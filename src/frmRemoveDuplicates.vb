@@ -113,8 +113,9 @@ Public Class frmRemoveDuplicates
     End Sub
 
     Private Sub clb1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles clb1.SelectedIndexChanged
-        For i As Integer = 0 To clb1.Items.Count - 1 'uncheck all
-            clb1.SetItemChecked(i, False)
+        ' Mono: raised after the click's tick, so the clicked item keeps its own.
+        For i As Integer = 0 To clb1.Items.Count - 1 'uncheck all others
+            If i <> clb1.SelectedIndex Then clb1.SetItemChecked(i, False)
         Next
     End Sub
 

@@ -178,6 +178,7 @@ Partial Public Class frmSelectionPanel
             Nud1.Value = 1
 
         ElseIf Nud1.Value = 1 Then
+            Nud1.Maximum = 5000
             Nud1.Value = 2
 
         End If

@@ -20,8 +20,8 @@ Partial Public Class frmSelectionPanel
                     FindInTreeView(DirectCast(TCTreev.TabPages(0).Controls(0), TreeView).Nodes(0).Nodes(0).Nodes, txtSearchTree.Text)
                     btnClearSearch.Visible = True
                     btnSearchTree.Visible = False
-                ElseIf TCTreev.SelectedIndex = 1 Then
-                    FindInTreeView(DirectCast(TCTreev.TabPages(1).Controls(0), TreeView).Nodes(0).Nodes(0).Nodes, txtSearchTree.Text)
+                ElseIf TCTreev.SelectedIndex = 1 Or TCTreev.SelectedIndex = 3 Then
+                    FindInTreeView(DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).Nodes(0).Nodes(0).Nodes, txtSearchTree.Text)
                     btnClearSearch.Visible = True
                     btnSearchTree.Visible = False
                 ElseIf TCTreev.SelectedIndex = 2 Then
@@ -47,11 +47,11 @@ Partial Public Class frmSelectionPanel
                         i = i + 1
 
                     Next
-                ElseIf TCTreev.SelectedIndex = 1 Then
+                ElseIf TCTreev.SelectedIndex = 1 Or TCTreev.SelectedIndex = 3 Then
                     btnClearSearch.Visible = False
                     btnSearchTree.Visible = True
                     Dim i As Integer = 0
-                    For Each item As TreeNode In DirectCast(TCTreev.TabPages(1).Controls(0), TreeView).Nodes(0).Nodes(0).Nodes(0).Nodes
+                    For Each item As TreeNode In DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).Nodes(0).Nodes(0).Nodes(0).Nodes
                         item.ForeColor = Color.Black
                         item.BackColor = Color.White
                         item.Parent.ForeColor = Color.Sienna

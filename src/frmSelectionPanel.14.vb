@@ -112,8 +112,8 @@ Partial Public Class frmSelectionPanel
     End Sub
     Private Sub btnApplySort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApplySort.Click
         Dim i As Integer
-        ' rb1 sorts descending and rb2 ascending. With neither selected, nothing happens.
-        If rb1.Checked = True Then
+        ' rb2 sorts descending and rb1 ascending. With neither selected, nothing happens.
+        If rb2.Checked = True Then
             ' The grid sorts by one column at a time, so if several items are checked, the last
             ' one wins. Item i maps to grid column i by position.
             For i = 0 To clb2.Items.Count - 1
@@ -124,7 +124,7 @@ Partial Public Class frmSelectionPanel
 
                 End If
             Next
-        ElseIf rb2.Checked = True Then
+        ElseIf rb1.Checked = True Then
             For i = 0 To clb2.Items.Count - 1
                 If clb2.GetItemCheckState(i) = CheckState.Checked Then
                     CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Sort(CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Columns(i), System.ComponentModel.ListSortDirection.Ascending)

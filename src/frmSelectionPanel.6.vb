@@ -411,6 +411,7 @@ Partial Public Class frmSelectionPanel
         Else
             lblAllCount.Text = 1 & "-" & defaultRows & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
             Nud1.Enabled = True
+            Nud1.Maximum = 5000
             Nud1.Value = 1
         End If
         txttableshow.Text = DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode.Text

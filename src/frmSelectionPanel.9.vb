@@ -287,7 +287,7 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     ''' <summary>
-    ''' Tab 0 reloads tables, 1 procedures and 2 views; any other tab does nothing.
+    ''' Tab 0 reloads tables, 1 procedures, 2 views and 3 functions.
     ''' </summary>
     Private Sub ToolStripButton5_Click_1(sender As Object, e As EventArgs) Handles ToolStripbtnRefresh.Click
         If TCTreev.SelectedIndex = 0 Then
@@ -296,6 +296,8 @@ Partial Public Class frmSelectionPanel
             Call tree_procedures()
         ElseIf TCTreev.SelectedIndex = 2 Then
             Call tree_views()
+        ElseIf TCTreev.SelectedIndex = 3 Then
+            Call tree_functions()
         End If
 
     End Sub

@@ -193,7 +193,7 @@ Public Class table_update
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         If rbAdd.Checked = True Then
-            If cboDataType.Text <> "" And txtcolumn.Text <> "" Then
+            If (cboDataType.Text <> "" Or cbPK.Checked) And txtcolumn.Text <> "" Then
                 'Add button
                 btnAdd1.Enabled = True
                 txtpreview.Text = txtcolumn.Text

@@ -10,13 +10,16 @@ Public Class GridLayoutTests
     End Sub
 
     <Test>
-    Public Sub SortPanelSortsCheckedColumnDescending()
+    Public Sub SortPanelSortsCheckedColumnEachWay()
         Open()
         TestApp.Main.SortColumnToolStripMenuItem.PerformClick()
         For Each col In {"qty", "qty", "name", "name"}
             ClickItem(TestApp.Main.clb2, col)
         Next
         TestApp.Main.rb1.Checked = True
+        TestApp.Main.btnApplySort.PerformClick()
+        Assert.AreEqual({"apple", "fig", "pear"}, GridNames())
+        TestApp.Main.rb2.Checked = True
         TestApp.Main.btnApplySort.PerformClick()
         Assert.AreEqual({"pear", "fig", "apple"}, GridNames())
     End Sub
@@ -98,7 +101,7 @@ Public Class GridLayoutTests
     End Sub
 
     ' A mouse click on the item, with the events Mono raises for it.
-    Private Sub ClickItem(clb As CheckedListBox, item As String)
+    Friend Shared Sub ClickItem(clb As CheckedListBox, item As String)
         Dim r = clb.GetItemRectangle(clb.Items.IndexOf(item))
         For Each m In {"OnMouseDown", "OnMouseUp"}
             Raise(clb, m, New MouseEventArgs(MouseButtons.Left, 1, r.X + 20, r.Y + 2, 0))

@@ -30,6 +30,22 @@ Public Class PagingTests
         Assert.AreEqual("r21", CStr(Grid().CurrentRow.Cells("name").Value))
     End Sub
 
+    ' Job 9: from page 2 to a one-page table, a new "Rows" value there, back to the big table: page 2 is reached.
+    <Test>
+    Public Sub SpinnerReachesPagesAfterOnePageTable()
+        MakeTable("h21_one", "s1:1")
+        Open25()
+        TestApp.Main.cboRowPage.SelectedItem = "10"
+        TestApp.Main.Nud1.UpButton()
+        WaitFor(Function() TestApp.Main.Nud1.Enabled AndAlso CStr(Grid().Rows(0).Cells("name").Value) = "r11", 20000)
+        OpenTable("h21_one")
+        TestApp.Main.cboRowPage.SelectedItem = "20"
+        Assert.IsTrue(TestApp.Main.cboRowPage.Enabled)
+        OpenTable("h10_page")
+        TestApp.Main.Nud1.UpButton()
+        WaitFor(Function() CStr(Grid().Rows(0).Cells("name").Value) = "r21", 20000)
+    End Sub
+
     ' Job 10: Main "Reload" reads the table again from the database.
     <Test>
     Public Sub ReloadShowsRowsAddedInDatabase()

@@ -118,4 +118,28 @@ Public Class TableDdlTests
         Assert.AreEqual(1, col.Rows.Count, "column added")
         Assert.AreEqual("character varying|20|NO", col.Rows(0)(0) & "|" & col.Rows(0)(1) & "|" & col.Rows(0)(2))
     End Sub
+
+    ' Job 49: with "Primary Key" ticked (no data type then), Add builds the ADD COLUMN ... BIGSERIAL PRIMARY KEY.
+    <Test>
+    Public Sub AddPrimaryKeyColumnThroughTableUpdate()
+        Sql("DROP TABLE IF EXISTS public.h21_nopk")
+        Sql("CREATE TABLE public.h21_nopk (name varchar(50))")
+        Login()
+        Settings.Login_Table_Cnn = "h21_nopk"
+        AnswerMessageBoxes()
+        OnDialog(Of table_update)(Sub(f) f.BeginInvoke(Sub()
+                                                           f.rbAdd.Checked = True
+                                                           f.btnSelect.PerformClick()
+                                                           f.txtcolumn.Text = "nr"
+                                                           f.cbPK.Checked = True
+                                                           f.btnAdd.PerformClick()
+                                                           f.btnAdd1.PerformClick()
+                                                           f.btnExecute.PerformClick()
+                                                           f.Close()
+                                                       End Sub))
+        TestApp.Main.UpdateToolStripMenuItem.PerformClick()
+        Dim col = Table("SELECT data_type FROM information_schema.columns WHERE table_name = 'h21_nopk' AND column_name = 'nr'")
+        Assert.AreEqual(1, col.Rows.Count, "column added")
+        Assert.AreEqual("bigint", col.Rows(0)(0))
+    End Sub
 End Class

@@ -95,6 +95,24 @@ Public Class ToolsTests
         Assert.AreEqual("a|b 2 unique row(s)", shown)
     End Sub
 
+    ' Job 42: "Show only unique entries" with a column ticked by a click lists its distinct values.
+    <Test>
+    Public Sub UniqueEntriesOfClickedColumn()
+        OpenItems()
+        Dim shown As String = Nothing
+        TestApp.OnDialog(Of frmDuplicatesDGV)(Sub(d)
+                                                  shown = String.Join("|", TestApp.GridNames(d.dgv))
+                                                  d.Close()
+                                              End Sub)
+        Click(TestApp.Main.btnRemoveDuplicates)
+        Dim f = Application.OpenForms.OfType(Of frmRemoveDuplicates)().Single()
+        f.rb2.Checked = True
+        GridLayoutTests.ClickItem(f.clb1, "name")
+        Click(f.btnApply)
+        TestApp.WaitFor(Function() shown IsNot Nothing, 10000)
+        Assert.AreEqual("a|b", shown)
+    End Sub
+
     <Test>
     Public Sub CalculationSumsColumn()
         OpenItems()

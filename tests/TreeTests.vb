@@ -29,6 +29,23 @@ Public Class TreeTests
         Assert.AreEqual("", TestApp.Main.txtSearchTree.Text)
     End Sub
 
+    ' Job 6: on the Functions tab the toolbar's refresh shows a new function, the search box selects it, Clear resets it.
+    <Test>
+    Public Sub FunctionsTabRefreshesAndSearches()
+        TestApp.Sql("DROP FUNCTION IF EXISTS public.h21_fb()")
+        StartOnPublic()
+        TestApp.Main.TCTreev.SelectedIndex = 3
+        TestApp.Sql("CREATE FUNCTION public.h21_fb() RETURNS int LANGUAGE sql AS 'SELECT 2'")
+        TestApp.Main.ToolStripbtnRefresh.PerformClick()
+        Dim fb = TestApp.FindNode(TestApp.Main.TCTreev, "h21_fb")
+        Assert.IsNotNull(fb)
+        TestApp.Main.txtSearchTree.Text = "h21_f"
+        Assert.AreSame(fb, fb.TreeView.SelectedNode)
+        Assert.AreEqual(Color.Orange, fb.BackColor)
+        TestApp.Main.btnClearSearch.PerformClick()
+        Assert.AreEqual(Color.White, fb.BackColor)
+    End Sub
+
     <Test>
     Public Sub OpenInCurrentTabFillsDataAndMetadataTabs()
         StartOnPublic()
