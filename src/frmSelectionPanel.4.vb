@@ -570,7 +570,12 @@ Partial Public Class frmSelectionPanel
             ' this cast fails.
             Dim dgv As DataGridView = tcTabInsideTables.TabPages(0).Controls.Item(0)
             For Each c As DataGridViewCell In dgv.SelectedCells
-                c.Value = String.Empty
+                ' Mono: a value the column refuses is thrown here, not handed to DataError as on Windows.
+                Try
+                    c.Value = String.Empty
+                Catch ex As Exception
+                    dgv_DataError(dgv, New DataGridViewDataErrorEventArgs(ex, c.ColumnIndex, c.RowIndex, DataGridViewDataErrorContexts.Commit))
+                End Try
             Next
 
         ElseIf e.KeyCode = Keys.Delete Then

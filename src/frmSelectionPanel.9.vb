@@ -463,8 +463,9 @@ Partial Public Class frmSelectionPanel
             ' ArgumentException.
             txtCellContent.DataBindings.Clear()
             ' OnPropertyChanged writes each edit in the text box straight back to the cell's
-            ' Value.
-            txtCellContent.DataBindings.Add("Text", DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell, "Value", True, DataSourceUpdateMode.OnPropertyChanged)
+            ' Value. Mono: the box's filling from the cell would be written back too, so it is
+            ' set only once the binding has filled the box.
+            txtCellContent.DataBindings.Add("Text", DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell, "Value", True, DataSourceUpdateMode.Never).DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
             txtCellContent.ReadOnly = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell.ReadOnly
             lblSumAvg.Visible = True
             If (String.IsNullOrEmpty(Calculate_Sum(iscells))).ToString Then

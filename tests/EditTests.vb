@@ -63,6 +63,17 @@ Public Class EditTests
         Assert.AreEqual(DBNull.Value, g.Rows(3).Cells("name").Value)
     End Sub
 
+    ' Job 14: Ctrl+D on a number cell ends as the grid's DataError does: the cell marked, its value kept.
+    <Test>
+    Public Sub ClearNumberCellGoesToDataError()
+        OpenItems()
+        Dim g = Grid()
+        g.CurrentCell = g.Rows(0).Cells("qty")
+        Press(TestApp.Main, Keys.Control Or Keys.D)
+        StringAssert.StartsWith("Update error", g.Rows(0).Cells("qty").ErrorText)
+        Assert.AreEqual(1, g.Rows(0).Cells("qty").Value)
+    End Sub
+
     ' Job 14: the cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click.
     <Test>
     Public Sub CellMenuCopyPasteAndDelete()

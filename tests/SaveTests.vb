@@ -140,4 +140,20 @@ Public Class SaveTests
         StringAssert.EndsWith("(1 row(s) deleted)", deleted)
         StringAssert.EndsWith("(1 row(s) modified)", modified)
     End Sub
+
+    ' Job 20: cells only clicked (a date, NULLs, numbers, text) leave their rows unchanged; the row typed
+    ' into through the input box is the one modified.
+    <Test>
+    Public Sub OnlyTypedRowIsModified()
+        OpenItems(Sub() Sql("ALTER TABLE public.h10_save ADD COLUMN due date; UPDATE public.h10_save SET due = '2021-03-04' WHERE id = 1"))
+        For Each r As DataGridViewRow In Grid().Rows
+            For Each c As DataGridViewCell In r.Cells
+                Grid().CurrentCell = c
+            Next
+        Next
+        Grid().CurrentCell = Grid().Rows(1).Cells("name")
+        TestApp.Main.txtCellContent.Text = "typed"
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Assert.AreEqual("typed", View().Table.GetChanges(DataRowState.Modified).Rows.Cast(Of DataRow).Single()("name"))
+    End Sub
 End Class
