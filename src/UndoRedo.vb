@@ -280,7 +280,8 @@ Public Class UndoRedo
 
         End If
 
-        For Each lvi As ListViewItem In myList.Items
+        ' Mono: the items' own enumerator skips the item after a removed one, so a copy is walked.
+        For Each lvi As ListViewItem In myList.Items.Cast(Of ListViewItem).ToList()
             If lvi.Checked Then
                 element = lvi.SubItems(2).Text
 

@@ -9,7 +9,7 @@ Public Class frmDiscardOnly
     Dim myBDatasource As BindingSource
     Dim ds As DataSet
     ''' <summary>
-    ''' Captured once, when this form is created, so later changes to FndRep are not seen here.
+    ''' Taken again at each load, as every table opened gets a new grid.
     ''' </summary>
     Dim dgv As DataGridView = frmSelectionPanel.FndRep
 
@@ -34,6 +34,7 @@ Public Class frmDiscardOnly
         ' All three tabs are filled from this same DataSet, so the tabs only list rows whose
         ' changes have not been accepted yet.
         ds = My.Settings.ds_Row_in_Windows
+        dgv = frmSelectionPanel.FndRep
         myBDatasource = My.Settings.DataSourceBindingSource
         Dim recoverMod As UndoRedo = New UndoRedo
         recoverMod.getDsModified(ds, lv1)

@@ -278,9 +278,8 @@ Public Class frmExportOption
             Exit Sub
         End If
         Dim cols As Int32 = CType(tb.SelectedTab.Controls(0), DataGridView).ColumnCount
-        ' rows holds RowCount - 1, so the loop below writes grid rows 0 to RowCount - 2 and leaves
-        ' the last grid row out; 5 grid rows give 4 data lines.
-        Dim rows As Int32 = CType(tb.SelectedTab.Controls(0), DataGridView).RowCount - 1
+        ' Mono: the grid has no new row, so only a new row, not the last row, is left out.
+        Dim rows As Int32 = CType(tb.SelectedTab.Controls(0), DataGridView).Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
         Dim SFD As New SaveFileDialog()
         SFD.FileName = "ELRANEX SQL"
         SFD.DefaultExt = ".txt"

@@ -16,9 +16,8 @@ Partial Public Class frmSelectionPanel
 
         ' The emptiness test above reads the grid on the first inner tab page, not dgv.
         Dim ColumnCount As Integer = dgv.ColumnCount
-        ' The last grid row is never written, which leaves out the new-row placeholder when the
-        ' grid allows adding rows. For example, a RowCount of 6 writes rows 0 to 4.
-        Dim RowCount As Integer = dgv.RowCount - 1
+        ' Mono: the grid has no new row, so only a new row, not the last row, is left out.
+        Dim RowCount As Integer = dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
 
         'Create new SaveFileDialog
         Dim FileInfo As New SaveFileDialog
@@ -75,7 +74,7 @@ Partial Public Class frmSelectionPanel
         End If
 
         Dim ColumnCount As Integer = dgv.ColumnCount
-        Dim RowCount As Integer = dgv.RowCount - 1
+        Dim RowCount As Integer = dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
 
         'Create new SaveFileDialog
         Dim FileInfo As New SaveFileDialog

@@ -70,4 +70,24 @@ Public Class ExportTests
         Assert.AreEqual("pear", ws.Cell(3, 2).GetString())
         Assert.IsTrue(ws.Cell(4, 2).IsEmpty(), "only the found row")
     End Sub
+
+    ' Job 34: "Export only current worksheet" as TXT writes every row of the page (issue 20.1).
+    <Test>
+    Public Sub ExportsCurrentSheetToTxtWithItsLastRow()
+        TestApp.MakeTable("h20_txt", "apple:3", "pear:5")
+        TestApp.OpenTable("h20_txt")
+        Dim file = Path.Combine(Path.GetTempPath(), "h20_txt.txt")
+        IO.File.Delete(file)
+        TestApp.AnswerFileDialog(file)
+        TestApp.AnswerMessageBoxes(DialogResult.No)
+        TestApp.OnDialog(Of frmExportOption)(Sub(f)
+                                                 f.lv1.Items(1).Focused = True
+                                                 f.BeginInvoke(Sub()
+                                                                   f.btnApply.PerformClick()
+                                                                   f.Close()
+                                                               End Sub)
+                                             End Sub)
+        TestApp.Main.cmsExcel.PerformClick()
+        Assert.AreEqual({"id,name,qty,price", "1,apple,3,3.50", "2,pear,5,5.50"}, IO.File.ReadAllLines(file))
+    End Sub
 End Class

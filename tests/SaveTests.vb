@@ -140,4 +140,22 @@ Public Class SaveTests
         StringAssert.EndsWith("(1 row(s) deleted)", deleted)
         StringAssert.EndsWith("(1 row(s) modified)", modified)
     End Sub
+
+    ' Job 19: "Revert partially > deleted", all items of the removed row ticked, brings the row back with
+    ' each value in its own column, into the grid of this table though the dialog was used on an earlier one
+    ' (issue 20.10).
+    <Test>
+    Public Sub DiscardRevertsDeletedRow()
+        OpenItems()
+        View()(1).Delete()
+        OnDialog(Of frmDiscardOnly)(Sub(f)
+                                        For Each it As ListViewItem In f.lv2.Items
+                                            it.Checked = True
+                                        Next
+                                        f.btnApply.PerformClick()
+                                        f.Close()
+                                    End Sub)
+        TestApp.Main.tsmiRevertDeleted.PerformClick()
+        Assert.AreEqual({"2", "b", "2", "2.50"}, View()(2).Row.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
 End Class
