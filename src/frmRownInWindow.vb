@@ -276,8 +276,10 @@ Public Class frmRownInWindow
                 b.DataSourceUpdateMode = DataSourceUpdateMode.Never
             Next
             txtCellContent.DataBindings.Clear()
-            ' Typing in the box writes to the cell on each change because of OnPropertyChanged.
-            txtCellContent.DataBindings.Add("Text", dgv1.CurrentCell, "Value", True, DataSourceUpdateMode.OnPropertyChanged)
+            ' Typing in the box writes to the cell on each change because of OnPropertyChanged. Mono: the
+            ' box's filling from the cell would be written back too, so it is set only once the binding has
+            ' filled the box.
+            txtCellContent.DataBindings.Add("Text", dgv1.CurrentCell, "Value", True, DataSourceUpdateMode.Never).DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
             txtCellContent.ReadOnly = dgv1.CurrentCell.ReadOnly
 
         Catch ex As Exception
@@ -299,7 +301,7 @@ Public Class frmRownInWindow
     Private Sub CurrentCell_To_TxtContent(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             txtCellContent.DataBindings.Clear()
-            txtCellContent.DataBindings.Add("Text", dgv1.CurrentCell, "Value", True, DataSourceUpdateMode.OnPropertyChanged)
+            txtCellContent.DataBindings.Add("Text", dgv1.CurrentCell, "Value", True, DataSourceUpdateMode.Never).DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
             txtCellContent.ReadOnly = dgv1.CurrentCell.ReadOnly
 
         Catch ex As Exception

@@ -398,7 +398,24 @@ Partial Public Class frmSelectionPanel
         End Try
     End Sub
 
+    ' Mono: its grid writes an editor's text back even when nothing was typed into it (Windows commits
+    ' only a changed cell), so the cell's value is kept here for CellValueChanged to put back.
+    Private untypedValue As Object
+    Private Sub dgv_CellValidating_Untyped(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs)
+        untypedValue = If(TypeOf CType(sender, DataGridView).EditingControl Is IDataGridViewEditingControl AndAlso Not CType(CType(sender, DataGridView).EditingControl, IDataGridViewEditingControl).EditingControlValueChanged, CType(sender, DataGridView).CurrentCell.Value, Nothing)
+    End Sub
+
     Private Sub CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        ' Mono: an untyped editor's write-back is undone, and a row whose values are all as they were
+        ' loaded is unchanged again.
+        Dim untyped As Object = untypedValue
+        untypedValue = Nothing
+        If untyped IsNot Nothing Then
+            Dim row As DataRow = CType(CType(sender, DataGridView).Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+            row(CType(sender, DataGridView).Columns(e.ColumnIndex).DataPropertyName) = untyped
+            If row.HasVersion(DataRowVersion.Original) AndAlso row.ItemArray.SequenceEqual(row.Table.Columns.Cast(Of DataColumn).Select(Function(c) row(c, DataRowVersion.Original))) Then row.RejectChanges()
+        End If
+
         ' GetChanges returns Nothing when no changes are pending. The button is highlighted here
         ' but never reset here.
         Dim insertedDataset As DataSet = ds.GetChanges()

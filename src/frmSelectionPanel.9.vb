@@ -21,6 +21,7 @@ Partial Public Class frmSelectionPanel
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).EditingControlShowing, New DataGridViewEditingControlShowingEventHandler(AddressOf Me.dgv_CustomMenu)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectionChanged, New System.EventHandler(AddressOf Me.dgv_SelectionChanged)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValueChanged, New DataGridViewCellEventHandler(AddressOf Me.CellValueChanged)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValidating, New DataGridViewCellValidatingEventHandler(AddressOf Me.dgv_CellValidating_Untyped)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellContentClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_OpenCalender)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellDoubleClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_doubleClick)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellClick, New DataGridViewCellEventHandler(AddressOf Me.dgv_CloseCalendar)

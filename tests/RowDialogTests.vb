@@ -1,8 +1,9 @@
 ' Job 21: one row in its own window, edited in its input box: apply writes it back to the main
 ' grid; print goes to the preview.
 Public Class RowDialogTests
-    Private Shared Function OpenRowWindow() As frmRownInWindow
+    Private Shared Function OpenRowWindow(Optional extra As String = Nothing) As frmRownInWindow
         MakeTable("h10_row", "a:1", "b:2", "c:3")
+        If extra IsNot Nothing Then Sql("ALTER TABLE public.h10_row ADD COLUMN " & extra)
         OpenTable("h10_row")
         Grid().CurrentCell = Grid().Rows(1).Cells("name")
         Click(TestApp.Main.btnRowInWindow)
@@ -30,6 +31,19 @@ Public Class RowDialogTests
         Assert.AreEqual("win", Grid().Rows(1).Cells("name").Value)
         Assert.AreEqual(42, Grid().Rows(1).Cells("qty").Value)
         Assert.AreEqual("a", Grid().Rows(0).Cells("name").Value)
+    End Sub
+
+    ' Cells only clicked through in the window (a NULL, a time to the millisecond) are applied as they were.
+    <Test>
+    Public Sub CellsOnlyClickedApplyUnchanged()
+        Dim f = OpenRowWindow("note text, ADD COLUMN t timestamp DEFAULT '2021-03-04 10:11:12.345'")
+        For Each c As DataGridViewCell In f.dgv1.Rows(0).Cells
+            f.dgv1.CurrentCell = c
+        Next
+        AnswerMessageBoxes()
+        f.btnApply.PerformClick()
+        Assert.AreEqual(DBNull.Value, Grid().Rows(1).Cells("note").Value)
+        Assert.AreEqual(#3/4/2021 10:11:12 AM#.AddMilliseconds(345), Grid().Rows(1).Cells("t").Value)
     End Sub
 
     ' Keys typed into the box over its text, as Mono delivers them; the first go to the cell current on opening.

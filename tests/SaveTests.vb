@@ -156,4 +156,20 @@ Public Class SaveTests
         Grid().CurrentCell = Grid().Rows(0).Cells("name")
         Assert.AreEqual("typed", View().Table.GetChanges(DataRowState.Modified).Rows.Cast(Of DataRow).Single()("name"))
     End Sub
+
+    ' Job 20: editors opened on every cell of two rows (a date, NULLs, numbers, text) and left untyped leave
+    ' those rows as they were; the row typed into is the one modified.
+    <Test>
+    Public Sub EditorLeftUntypedLeavesRowUnchanged()
+        OpenItems(Sub() Sql("ALTER TABLE public.h10_save ADD COLUMN due date, ADD COLUMN note text; UPDATE public.h10_save SET due = '2021-03-04', note = 'n' WHERE id = 3"))
+        TypeInto(0, "name", "typed", Keys.Enter)
+        For Each r In {1, 2}
+            For Each c As DataGridViewCell In Grid().Rows(r).Cells
+                Grid().CurrentCell = c
+                Grid().BeginEdit(True)
+            Next
+        Next
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Assert.AreEqual("typed", View().Table.GetChanges(DataRowState.Modified).Rows.Cast(Of DataRow).Single()("name"))
+    End Sub
 End Class
