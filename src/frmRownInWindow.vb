@@ -67,8 +67,9 @@ Public Class frmRownInWindow
         ' Import the requested row.
         ' =====================
         Dim row As DataRow
-        ' rowCount is a zero-based index, not a count; an index outside the table throws.
-        row = table.Rows(rowCount)
+        ' rowCount is a zero-based index of the main grid's rows, in their sort order; an index outside
+        ' the grid throws.
+        row = CType(dgvMain.Rows(rowCount).DataBoundItem, DataRowView).Row
         ' The row is copied into the clone, so edits here leave the source table untouched until
         ' Apply.
         Result.ImportRow(row)

@@ -1,10 +1,11 @@
 ' Job 21: one row in its own window, edited in its input box: apply writes it back to the main
 ' grid; print goes to the preview.
 Public Class RowDialogTests
-    Private Shared Function OpenRowWindow(Optional extra As String = Nothing) As frmRownInWindow
-        MakeTable("h10_row", "a:1", "b:2", "c:3")
+    Private Shared Function OpenRowWindow(Optional extra As String = Nothing, Optional rows As String() = Nothing, Optional sortColumn As Integer = -1) As frmRownInWindow
+        MakeTable("h10_row", If(rows, {"a:1", "b:2", "c:3"}))
         If extra IsNot Nothing Then Sql("ALTER TABLE public.h10_row ADD COLUMN " & extra)
         OpenTable("h10_row")
+        If sortColumn >= 0 Then Raise(Grid(), "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(sortColumn, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
         Grid().CurrentCell = Grid().Rows(1).Cells("name")
         Click(TestApp.Main.btnRowInWindow)
         Dim f As frmRownInWindow = Nothing
@@ -31,6 +32,13 @@ Public Class RowDialogTests
         Assert.AreEqual("win", Grid().Rows(1).Cells("name").Value)
         Assert.AreEqual(42, Grid().Rows(1).Cells("qty").Value)
         Assert.AreEqual("a", Grid().Rows(0).Cells("name").Value)
+    End Sub
+
+    ' On a grid sorted by a header click, the window holds the row shown, not the one at that place in the table.
+    <Test>
+    Public Sub SortedGridOpensTheRowShown()
+        Dim f = OpenRowWindow(rows:={"c:1", "a:2", "b:3"}, sortColumn:=1)
+        Assert.AreEqual("b", f.dgv1.Rows(0).Cells("name").Value)
     End Sub
 
     ' Cells only clicked through in the window (a NULL, a time to the millisecond) are applied as they were.
