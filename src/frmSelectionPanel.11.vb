@@ -61,13 +61,13 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     Private Sub SaveCurrentTableToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveCurrentTableToolStripMenuItem.Click
-        ' This menu item and Save Changes both go through btnSave1, so saving has a single code
-        ' path.
-        btnSave1.PerformClick()
+        ' This menu item and Save Changes both go through btnSave1's handler, so saving has a single code
+        ' path; btnSave1.PerformClick did nothing while the ribbon showed another tab than Main.
+        btnSave1_Click(sender, e)
     End Sub
 
     Private Sub SaveChangesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveChangesToolStripMenuItem.Click
-        btnSave1.PerformClick()
+        btnSave1_Click(sender, e)
     End Sub
 
     Private Sub btnHome_Click(sender As System.Object, e As System.EventArgs) Handles btnHome.Click

@@ -622,6 +622,15 @@ Partial Public Class frmSelectionPanel
         End If
 
     End Sub
+    ' Mono: a key typed in the grid's cell editor never reaches the form's KeyDown (Windows' grid lets the
+    ' form preview it), so Ctrl+numpad + / - typed "+" / "-" into the cell: they are taken here first.
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+        If keyData = (Keys.Control Or Keys.Add) OrElse keyData = (Keys.Control Or Keys.Subtract) Then
+            frmCustomerDetails_KeyDown(Me, New KeyEventArgs(keyData))
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
     Private Sub Save_table_Binary()
         ' Stores the selected node's text as the table name. This throws when the active tree has
         ' no selected node.

@@ -320,6 +320,9 @@ Partial Public Class frmSelectionPanel
     ''' is changed.
     ''' </summary>
     Private Sub cTabControl2_Mousedown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+        ' Mono: once the window that had the keys is gone (the filter list, a drop-down, a dialog), a click does
+        ' not give them to the grid, and Alt+Down and the shortcuts went nowhere until a text box was clicked.
+        If Not DirectCast(sender, Control).ContainsFocus Then DirectCast(sender, Control).Focus()
         Try
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 Dim info1 As DataGridView.HitTestInfo = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y)

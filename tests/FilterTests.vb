@@ -20,4 +20,24 @@ Public Class FilterTests
         Assert.AreEqual(3, GridNames().Length)
         Assert.AreEqual("", DataGridViewAutoFilterColumnHeaderCell.GetFilterStatus(g))
     End Sub
+
+    ' Job 25: after a choice in the list, a click on a cell gives the grid the keys again (Mono left them
+    ' nowhere with the list gone), so Alt+Down opens the list once more.
+    <Test>
+    Public Sub AltDownOpensListAgainAfterClick()
+        MakeTable("h6_fruit", "apple:1", "pear:2", "apple:3")
+        OpenTable("h6_fruit")
+        Dim g = Grid()
+        g.CurrentCell = g.Rows(0).Cells("name")
+        Press(g, Keys.Alt Or Keys.Down)
+        Dim list = g.Controls.OfType(Of ListBox)().Single()
+        list.SelectedItem = "pear"
+        Press(list, Keys.Enter)
+        Post(g, &H201, 1) ' mouse down and up
+        Post(g, &H202, 0)
+        Pump(200)
+        Assert.IsTrue(g.Focused, "the clicked grid has the keys")
+        Press(g, Keys.Alt Or Keys.Down)
+        Assert.AreEqual(1, g.Controls.OfType(Of ListBox)().Count())
+    End Sub
 End Class

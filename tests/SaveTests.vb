@@ -124,6 +124,33 @@ Public Class SaveTests
         Assert.AreEqual({"a", "b", "z"}, View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray())
     End Sub
 
+    ' Job 17: Ctrl+S from the grid saves whichever ribbon tab is shown, also after the ribbon's "How many?" box
+    ' was used (Mono left the keys in it; a click on the grid gives them back). Ctrl+S goes as Mono's message
+    ' loop sends it, to the ProcessCmdKey of the control that has the keys; the ribbon shows Main, then Data.
+    <Test>
+    Public Sub CtrlSFromGridSavesOnAnyRibbonTab()
+        OpenItems()
+        SetName(1, "saved")
+        Dim m = TestApp.Main
+        m.tsddbAdd.ShowDropDown()
+        m.ToolStripMenuItem3.ShowDropDown()
+        m.tstxtHowMuch.Focus()
+        m.tstxtHowMuch.Text = "1"
+        Post(m.tstxtHowMuch.TextBox, &H100, Keys.Enter)
+        Pump(100)
+        m.tsddbAdd.HideDropDown() ' as the click on the grid closes it
+        For Each page In {1, 3}
+            m.tbcMenu.SelectedIndex = page
+            Post(Grid(), &H201, 1) ' mouse down and up
+            Post(Grid(), &H202, 0)
+            Pump(300)
+            Assert.IsTrue(Grid().Focused, "the clicked grid has the keys")
+        Next
+        AnswerMessageBoxes()
+        Raise(Grid(), "ProcessCmdKey", Message.Create(Grid().Handle, &H100, New IntPtr(Keys.S), IntPtr.Zero), Keys.Control Or Keys.S)
+        WaitFor(Function() DbNames().Length = 4 AndAlso DbNames()(1) = "saved", 20000)
+    End Sub
+
     ' Job 20: "Overview" counts the deleted and modified rows.
     <Test>
     Public Sub OverviewCountsPendingChanges()
