@@ -340,12 +340,20 @@ Partial Public Class frmSelectionPanel
                     DirectCast(Me.tcTabInsideTables.TabPages(3).Controls(0), DataGridView).ContextMenuStrip = Me.cmsOtherTabs
 
                 End If
-            ElseIf DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).Type = DataGridViewHitTestType.RowHeader Then
-                ' A clicked row header's row becomes current, as in Windows' grid, not Mono's. Mono's
+            End If
+            If DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).Type = DataGridViewHitTestType.RowHeader Then
+                ' A clicked row header's row becomes current, as in Windows' grid, not Mono's; a right-clicked
+                ' one too, as Mono highlights it and the row menu acts on the current row. Mono's
                 ' CurrentCell clears the selected rows, so they are selected again.
                 Dim selected = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows
                 DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Rows(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).RowIndex).Cells(0)
                 For Each r As DataGridViewRow In selected : r.Selected = True : Next
+                ' Mono: its right-click then selects that row alone; a selection holding the row stays, as on Windows.
+                If e.Button = Windows.Forms.MouseButtons.Right AndAlso selected.Contains(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentRow) Then
+                    BeginInvoke(New MethodInvoker(Sub()
+                                                      For Each r As DataGridViewRow In selected : r.Selected = True : Next
+                                                  End Sub))
+                End If
             End If
         Catch ex As Exception
 

@@ -102,29 +102,45 @@ Public Class EditTests
         Assert.AreEqual(2, View().Table.GetChanges(DataRowState.Deleted).Rows.Count)
     End Sub
 
+    ' Job 16: a right-click on b's header makes b current, so the row menu's "Delete only selected row"
+    ' removes b, not a.
+    <Test>
+    Public Sub RowMenuActsOnRightClickedRow()
+        OpenItems()
+        ClickHeader(1, MouseButtons.Right)
+        TestApp.Main.DeleteOnlySelectedRowToolStripMenuItem.PerformClick()
+        CollectionAssert.AreEqual({"a", "c", "d"}, Names())
+    End Sub
+
     ' Job 16: a click on e's header makes e current and selected, so Main "Remove all selected rows"
-    ' removes it; so do b and d selected (d current), and the row menu's "Delete all selected rows"
-    ' a and c; Save deletes them all.
+    ' removes it; so do b and d selected (d current), and the row menu's "Delete all selected rows",
+    ' opened by a right-click on c's header, a and c; Save deletes them all.
     <Test>
     Public Sub RemoveAllSelectedRowsAndSave()
         MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4", "e:5")
         OpenTable("h10_edit")
-        Dim r = Grid().GetRowDisplayRectangle(4, False)
-        Dim click = New MouseEventArgs(MouseButtons.Left, 1, 5, r.Y + 5, 0)
-        For Each m In {"OnMouseDown", "OnMouseUp"}
-            Raise(Grid(), m, click)
-        Next
+        ClickHeader(4, MouseButtons.Left)
         TestApp.Main.RemoveAllSelectedRowsToolStripMenuItem.PerformClick()
         CollectionAssert.AreEqual({"a", "b", "c", "d"}, Names())
         SelectRows(1, 3)
         TestApp.Main.RemoveAllSelectedRowsToolStripMenuItem.PerformClick()
         CollectionAssert.AreEqual({"a", "c"}, Names())
         SelectRows(0, 1)
+        ClickHeader(1, MouseButtons.Right)
         TestApp.Main.DeleteAllSelectedRowsToolStripMenuItem.PerformClick()
         Assert.IsEmpty(Names())
         AnswerMessageBoxes()
         TestApp.Main.btnSave1.PerformClick()
         WaitFor(Function() CInt(Scalar("SELECT count(*) FROM public.h10_edit")) = 0, 20000)
+    End Sub
+
+    ' A click on the row's header, with the events Mono raises for the mouse.
+    Private Shared Sub ClickHeader(row As Integer, button As MouseButtons)
+        Dim r = Grid().GetRowDisplayRectangle(row, False)
+        For Each m In {"OnMouseDown", "OnMouseUp"}
+            Raise(Grid(), m, New MouseEventArgs(button, 1, 5, r.Y + 5, 0))
+        Next
+        Pump(100)
     End Sub
 
     ' Selects the rows in order, the last one current, as clicks on their headers with Ctrl leave them.
