@@ -193,9 +193,12 @@ Partial Public Class frmSelectionPanel
         ' rows again: Mono's grid shows a row a second time when it is committed later.
         Dim bsAdded = TryCast(dgv.DataSource, BindingSource)
         If bsAdded IsNot Nothing AndAlso bsAdded.Count > 0 AndAlso DirectCast(bsAdded(bsAdded.Count - 1), DataRowView).IsNew Then
+            Dim added = bsAdded(bsAdded.Count - 1)
             bsAdded.Position = bsAdded.Count - 1
             bsAdded.EndEdit()
             bsAdded.ResetBindings(False)
+            ' On a sorted grid the committed row takes its sorted place, and stays the current row there.
+            bsAdded.Position = bsAdded.IndexOf(added)
         End If
 
         With dgv

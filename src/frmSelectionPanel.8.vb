@@ -335,6 +335,9 @@ Partial Public Class frmSelectionPanel
 
     Private Sub dgv_CustomMenu(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
         e.Control.ContextMenuStrip = cmsDataCell
+        ' Mono: its binding does not begin the edit of the current row, as Windows' does, so each cell would
+        ' commit its row at once: on a sorted grid the row moved while the user was still in it.
+        TryCast(CType(sender, DataGridView).CurrentRow.DataBoundItem, DataRowView)?.BeginEdit()
     End Sub
 
     Private Sub split1_SplitterMoving(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterCancelEventArgs)
@@ -487,6 +490,23 @@ Partial Public Class frmSelectionPanel
         ' This scrolls so the current cell is the first one shown after the sort has moved its
         ' row.
         dgv.FirstDisplayedCell = dgv.CurrentCell
+    End Sub
+
+    Private Sub dgv_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+        ' Mono: a sorted view moves an edited row when the row is left, and Mono's grid, told so while it went
+        ' to the next cell, threw in OnCellEnter; it is told once it is there.
+        Dim dgv As DataGridView = CType(sender, DataGridView)
+        Dim bs = TryCast(dgv.DataSource, BindingSource)
+        If bs Is Nothing OrElse Not bs.IsSorted OrElse Not DirectCast(bs.Current, DataRowView).Row.HasVersion(DataRowVersion.Proposed) OrElse Type.GetType("Mono.Runtime") Is Nothing Then Return
+        Dim row = bs.Current, index = bs.Position
+        bs.RaiseListChangedEvents = False
+        BeginInvoke(New MethodInvoker(Sub()
+                                          Dim cell = dgv.CurrentCellAddress
+                                          bs.RaiseListChangedEvents = True
+                                          If bs.IndexOf(row) = index Then Return
+                                          bs.ResetBindings(False)
+                                          dgv.CurrentCell = dgv(cell.X, cell.Y)
+                                      End Sub))
     End Sub
 
     Private Sub dgv_doubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)

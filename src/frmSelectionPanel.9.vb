@@ -17,6 +17,7 @@ Partial Public Class frmSelectionPanel
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.MenuCell_Click)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.cTabControl2_Mousedown)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Sorted, New System.EventHandler(AddressOf Me.dgv_Sorted)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowLeave, New DataGridViewCellEventHandler(AddressOf Me.dgv_RowLeave)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataError, New System.Windows.Forms.DataGridViewDataErrorEventHandler(AddressOf Me.dgv_DataError)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).EditingControlShowing, New DataGridViewEditingControlShowingEventHandler(AddressOf Me.dgv_CustomMenu)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectionChanged, New System.EventHandler(AddressOf Me.dgv_SelectionChanged)

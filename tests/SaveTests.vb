@@ -47,6 +47,26 @@ Public Class SaveTests
         Assert.AreEqual(4, Scalar("SELECT qty FROM public.h10_save WHERE name = 'd'"))
     End Sub
 
+    ' Job 15 on a grid sorted by a click on a header: the added row is current where the sort puts it, and
+    ' what is typed into it or into another row stays in that row, which moves when it is left (the text
+    ' went into other rows, and the grid threw).
+    <Test>
+    Public Sub AddedRowTypedIntoOnSortedGrid()
+        OpenItems()
+        Dim h = Grid().GetCellDisplayRectangle(Grid().Columns("name").Index, -1, False)
+        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            Raise(Grid(), m, New MouseEventArgs(MouseButtons.Left, 1, h.X + 5, h.Y + 5, 0))
+        Next
+        Pump(100)
+        TestApp.Main.AddRowToolStripMenuItem.PerformClick()
+        TypeInto(Grid().CurrentCell.RowIndex, "name", "d", Keys.Enter)
+        TypeInto(3, "qty", "4", Keys.Enter)
+        TypeInto(1, "name", "e", Keys.Tab)
+        TypeInto(1, "qty", "5", Keys.Enter)
+        CollectionAssert.AreEqual({"a", "c", "d", "e"}, GridNames())
+        CollectionAssert.AreEqual({1, 3, 4, 5}, View().Cast(Of DataRowView).Select(Function(r) r("qty")))
+    End Sub
+
     ' A click on the cell, the text typed into its editor, then the key that ends the edit.
     Private Shared Sub TypeInto(row As Integer, column As String, text As String, key As Keys)
         Grid().CurrentCell = Grid().Rows(row).Cells(column)
