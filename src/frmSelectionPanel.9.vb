@@ -17,6 +17,7 @@ Partial Public Class frmSelectionPanel
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellMouseClick, New DataGridViewCellMouseEventHandler(AddressOf Me.MenuCell_Click)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).MouseDown, New System.Windows.Forms.MouseEventHandler(AddressOf Me.cTabControl2_Mousedown)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Sorted, New System.EventHandler(AddressOf Me.dgv_Sorted)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowLeave, New DataGridViewCellEventHandler(AddressOf Me.dgv_RowLeave)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataError, New System.Windows.Forms.DataGridViewDataErrorEventHandler(AddressOf Me.dgv_DataError)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).EditingControlShowing, New DataGridViewEditingControlShowingEventHandler(AddressOf Me.dgv_CustomMenu)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectionChanged, New System.EventHandler(AddressOf Me.dgv_SelectionChanged)
@@ -346,12 +347,20 @@ Partial Public Class frmSelectionPanel
                     DirectCast(Me.tcTabInsideTables.TabPages(3).Controls(0), DataGridView).ContextMenuStrip = Me.cmsOtherTabs
 
                 End If
-            ElseIf DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).Type = DataGridViewHitTestType.RowHeader Then
-                ' A clicked row header's row becomes current, as in Windows' grid, not Mono's. Mono's
+            End If
+            If DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).Type = DataGridViewHitTestType.RowHeader Then
+                ' A clicked row header's row becomes current, as in Windows' grid, not Mono's; a right-clicked
+                ' one too, as Mono highlights it and the row menu acts on the current row. Mono's
                 ' CurrentCell clears the selected rows, so they are selected again.
                 Dim selected = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedRows
                 DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Rows(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y).RowIndex).Cells(0)
                 For Each r As DataGridViewRow In selected : r.Selected = True : Next
+                ' Mono: its right-click then selects that row alone; a selection holding the row stays, as on Windows.
+                If e.Button = Windows.Forms.MouseButtons.Right AndAlso selected.Contains(DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentRow) Then
+                    BeginInvoke(New MethodInvoker(Sub()
+                                                      For Each r As DataGridViewRow In selected : r.Selected = True : Next
+                                                  End Sub))
+                End If
             End If
         Catch ex As Exception
 
