@@ -529,10 +529,7 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
-    ''' <summary>
-    ''' This handles CheckedChanged, so checking and unchecking the item each add a row.
-    ''' </summary>
-    Private Sub AddOneRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddOneRowToolStripMenuItem.CheckedChanged
+    Private Sub AddOneRowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddOneRowToolStripMenuItem.Click
 
         Try
             BindingNavigatorAddNewItem.PerformClick()

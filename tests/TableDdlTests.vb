@@ -24,7 +24,8 @@ Public Class TableDdlTests
         Assert.AreEqual(3L, Scalar("SELECT count(*) FROM public.h5_addrow WHERE name LIKE 'n%'"))
     End Sub
 
-    ' Job 15: Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed, on Enter.
+    ' Job 15: Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed, on Enter;
+    ' the row menu's "Add one row" adds one.
     <Test>
     Public Sub HowManyAddsRowsAskedFor()
         MakeTable("h5_many", "a:1", "b:2")
@@ -38,6 +39,8 @@ Public Class TableDdlTests
         Post(m.tstxtHowManyFromMenu.TextBox, &H100, Keys.Enter)
         Pump(300)
         Assert.AreEqual(5, CType(Settings.DataSourceBindingSource.List, DataView).Count)
+        m.AddOneRowToolStripMenuItem.PerformClick()
+        Assert.AreEqual(6, CType(Settings.DataSourceBindingSource.List, DataView).Count)
     End Sub
 
     ' Job 47: table_new builds CREATE TABLE in the current schema from the column grid and runs it.
