@@ -82,6 +82,11 @@ Public Class DataGridViewAutoFilterColumnHeaderCell
         End If
     End Sub
 
+    ' Mono: the grid's ProcessDialogKey takes Enter and Escape from its child list (Enter moved the grid's cell).
+    Private Sub dropDown_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles dropDown.PreviewKeyDown
+        If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then e.IsInputKey = True
+    End Sub
+
     Private Sub dropDown_Click(sender As Object, e As EventArgs) Handles dropDown.Click
         ApplyChoice()
     End Sub

@@ -388,7 +388,9 @@ Partial Public Class frmSelectionPanel
         End If
     End Sub
 
+    Private rightClickedColumn As DataGridViewColumn
     Private Sub dgv_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
+        If rightClickedColumn IsNot Nothing Then rightClickedColumn.SortMode = DataGridViewColumnSortMode.Automatic : rightClickedColumn = Nothing
         Try
             ' Setting ColumnHeaderSelect throws InvalidOperationException while any column has
             ' SortMode Automatic. The empty Catch then leaves the column unselected.

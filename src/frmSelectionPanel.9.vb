@@ -339,6 +339,10 @@ Partial Public Class frmSelectionPanel
                     DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ContextMenuStrip = Me.cmsRowHeader
                 ElseIf (info1.Type = DataGridViewHitTestType.ColumnHeader) Then
                     DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ContextMenuStrip = Me.cmsColumnHeader
+                    ' Mono: its header click sorts an Automatic column on any button, Windows' on the left one only, so
+                    ' the column does not sort until dgv_ColumnHeaderMouseClick.
+                    rightClickedColumn = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Columns(info1.ColumnIndex)
+                    If rightClickedColumn.SortMode = DataGridViewColumnSortMode.Automatic Then rightClickedColumn.SortMode = DataGridViewColumnSortMode.Programmatic Else rightClickedColumn = Nothing
 
                 End If
                 If (((info2.Type = DataGridViewHitTestType.Cell) Or (info3.Type = DataGridViewHitTestType.Cell)) Or (info4.Type = DataGridViewHitTestType.Cell)) Then

@@ -40,4 +40,22 @@ Public Class FilterTests
         Press(g, Keys.Alt Or Keys.Down)
         Assert.AreEqual(1, g.Controls.OfType(Of ListBox)().Count())
     End Sub
+
+    ' Job 25: Down and Enter choose in the open list, not in the grid. The keys go as Mono's message loop sends
+    ' them: PreProcessControlMessage, then the list.
+    <Test>
+    Public Sub ListTakesDownAndEnter()
+        MakeTable("h6_fruit", "apple:1", "pear:2", "apple:3")
+        OpenTable("h6_fruit")
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Press(Grid(), Keys.Alt Or Keys.Down)
+        Dim list = Grid().Controls.OfType(Of ListBox)().Single()
+        list.SelectedItem = "apple"
+        For Each k In {Keys.Down, Keys.Enter}
+            Dim m = Message.Create(list.Handle, &H100, New IntPtr(k), IntPtr.Zero)
+            If list.PreProcessControlMessage(m) <> PreProcessControlState.MessageProcessed Then Raise(list, "WndProc", m)
+        Next
+        Pump(200)
+        Assert.AreEqual({"pear"}, GridNames())
+    End Sub
 End Class

@@ -123,6 +123,23 @@ Public Class GridLayoutTests
                           End Sub, "DialogForm")
     End Sub
 
+    ' Job 27: a right-click on a column header opens its menu and leaves the rows as they are; a left one sorts.
+    <Test>
+    Public Sub HeaderRightClickOpensMenuWithoutSorting()
+        Open()
+        Dim r = Grid().GetCellDisplayRectangle(Grid().Columns("name").Index, -1, False)
+        For Each m In {&H204, &H205, &H201, &H202} ' right down and up, then left
+            Raise(Grid(), "WndProc", Message.Create(Grid().Handle, m, New IntPtr(If(m = &H204, 2, If(m = &H201, 1, 0))), New IntPtr((r.Y + 5) << 16 Or (r.X + 5))))
+            Pump(100)
+            If m = &H205 Then
+                Assert.IsTrue(TestApp.Main.cmsColumnHeader.Visible, "header menu open")
+                Assert.AreEqual({"apple", "pear", "fig"}, GridNames())
+                TestApp.Main.cmsColumnHeader.Close()
+            End If
+        Next
+        Assert.AreEqual({"apple", "fig", "pear"}, GridNames())
+    End Sub
+
     ' A mouse click on the item, with the events Mono raises for it.
     Friend Shared Sub ClickItem(clb As CheckedListBox, item As String)
         Dim r = clb.GetItemRectangle(clb.Items.IndexOf(item))
