@@ -515,7 +515,7 @@ Partial Public Class frmSelectionPanel
         ' to the next cell, threw in OnCellEnter; it is told once it is there.
         Dim dgv As DataGridView = CType(sender, DataGridView)
         Dim bs = TryCast(dgv.DataSource, BindingSource)
-        If bs Is Nothing OrElse Not bs.IsSorted OrElse Not DirectCast(bs.Current, DataRowView).Row.HasVersion(DataRowVersion.Proposed) OrElse Type.GetType("Mono.Runtime") Is Nothing Then Return
+        If bs Is Nothing OrElse Not bs.IsSorted OrElse bs.Current Is Nothing OrElse Not DirectCast(bs.Current, DataRowView).Row.HasVersion(DataRowVersion.Proposed) OrElse Type.GetType("Mono.Runtime") Is Nothing Then Return
         Dim row = bs.Current, index = bs.Position
         bs.RaiseListChangedEvents = False
         BeginInvoke(New MethodInvoker(Sub()

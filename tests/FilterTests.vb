@@ -58,4 +58,18 @@ Public Class FilterTests
         Pump(200)
         Assert.AreEqual({"pear"}, GridNames())
     End Sub
+
+    ' Job 25 on a grid sorted by a header click: "(Blanks)" of a column with none leaves no row, and no error.
+    <Test>
+    Public Sub BlanksOnSortedGridLeavesNoRow()
+        MakeTable("h6_fruit", "apple:1", "pear:2")
+        OpenTable("h6_fruit")
+        Raise(Grid(), "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(1, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        Press(Grid(), Keys.Alt Or Keys.Down)
+        Dim list = Grid().Controls.OfType(Of ListBox)().Single()
+        list.SelectedItem = "(Blanks)"
+        Press(list, Keys.Enter)
+        Assert.AreEqual(0, GridNames().Length)
+    End Sub
 End Class

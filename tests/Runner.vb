@@ -22,6 +22,10 @@ Module Runner
                 TestApp.CloseAll()
             Next
         Next
+        ' Leftover controls are finalized now, while the drawing their Dispose needs is still there: at exit
+        ' Mono's GDI+ is gone and a menu's text box finalized then crashed the run.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Console.WriteLine(passed & " passed, " & failed & " failed")
         Environment.Exit(If(failed = 0, 0, 1))
     End Sub
