@@ -22,11 +22,12 @@ Module Runner
                 TestApp.CloseAll()
             Next
         Next
-        ' Leftover controls are finalized now, while the drawing their Dispose needs is still there: at exit
-        ' Mono's GDI+ is gone and a menu's text box finalized then crashed the run.
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
         Console.WriteLine(passed & " passed, " & failed & " failed")
-        Environment.Exit(If(failed = 0, 0, 1))
+        ' Mono finalizes the tests' leftover controls at exit, after its X and GDI+ connections are gone, and a
+        ' menu's text box then crashed the run after its results: the process ends here without finalizers.
+        Console.Out.Flush()
+        ExitNow(If(failed = 0, 0, 1))
     End Sub
+
+    Private Declare Sub ExitNow Lib "libc" Alias "_exit" (status As Integer)
 End Module
