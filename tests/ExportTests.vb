@@ -2,23 +2,30 @@ Imports ClosedXML.Excel
 
 ' Jobs 34 and 35 (issue 9): exports to .xlsx through the Excel stand-in, read back with ClosedXML.
 Public Class ExportTests
-    <Test>
-    Public Sub ExportsWholeTableToXlsxFromExportOption()
-        TestApp.MakeTable("h9_exp", "apple:3", "pear:5")
-        TestApp.OpenTable("h9_exp")
-        Dim file = Path.Combine(Path.GetTempPath(), "h9_exp.xlsx")
+    ' Opens a two-row table and exports it to file through Data > Export to, with the choices pick makes.
+    Private Shared Sub ExportThroughOption(table As String, file As String, pick As Action(Of frmExportOption))
+        TestApp.MakeTable(table, "apple:3", "pear:5")
+        TestApp.OpenTable(table)
         IO.File.Delete(file)
         TestApp.AnswerFileDialog(file)
         TestApp.AnswerMessageBoxes(DialogResult.No)
         TestApp.OnDialog(Of frmExportOption)(Sub(f)
-                                                 f.lv1.Items(0).Focused = True
-                                                 f.rb2.Checked = True
+                                                 pick(f)
                                                  f.BeginInvoke(Sub()
                                                                    f.btnApply.PerformClick()
                                                                    f.Close()
                                                                End Sub)
                                              End Sub)
         TestApp.Main.cmsExcel.PerformClick()
+    End Sub
+
+    <Test>
+    Public Sub ExportsWholeTableToXlsxFromExportOption()
+        Dim file = Path.Combine(Path.GetTempPath(), "h9_exp.xlsx")
+        ExportThroughOption("h9_exp", file, Sub(f)
+                                                f.lv1.Items(0).Focused = True
+                                                f.rb2.Checked = True
+                                            End Sub)
         Dim ws = New XLWorkbook(file).Worksheet(1)
         Assert.AreEqual("name", ws.Cell(2, 2).GetString())
         Assert.AreEqual("pear", ws.Cell(4, 2).GetString())
@@ -74,20 +81,8 @@ Public Class ExportTests
     ' Job 34: "Export only current worksheet" as TXT writes every row of the page (issue 20.1).
     <Test>
     Public Sub ExportsCurrentSheetToTxtWithItsLastRow()
-        TestApp.MakeTable("h20_txt", "apple:3", "pear:5")
-        TestApp.OpenTable("h20_txt")
         Dim file = Path.Combine(Path.GetTempPath(), "h20_txt.txt")
-        IO.File.Delete(file)
-        TestApp.AnswerFileDialog(file)
-        TestApp.AnswerMessageBoxes(DialogResult.No)
-        TestApp.OnDialog(Of frmExportOption)(Sub(f)
-                                                 f.lv1.Items(1).Focused = True
-                                                 f.BeginInvoke(Sub()
-                                                                   f.btnApply.PerformClick()
-                                                                   f.Close()
-                                                               End Sub)
-                                             End Sub)
-        TestApp.Main.cmsExcel.PerformClick()
+        ExportThroughOption("h20_txt", file, Sub(f) f.lv1.Items(1).Focused = True)
         Assert.AreEqual({"id,name,qty,price", "1,apple,3,3.50", "2,pear,5,5.50"}, IO.File.ReadAllLines(file))
     End Sub
 End Class

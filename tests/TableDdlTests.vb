@@ -97,26 +97,33 @@ Public Class TableDdlTests
         Assert.AreEqual(0L, Scalar("SELECT count(*) FROM information_schema.tables WHERE table_name = 'h5_drop'"))
     End Sub
 
-    ' Job 49: table_update adds a NOT NULL column with a length to the current table.
-    <Test>
-    Public Sub AddColumnThroughTableUpdate()
-        MakeTable("h5_upd")
+    ' Adds column to table through Management's table_update: Add, Select, the column and what choose sets, Add, Execute.
+    Private Shared Sub AddColumn(table As String, column As String, choose As Action(Of table_update))
         Login()
-        Settings.Login_Table_Cnn = "h5_upd"
+        Settings.Login_Table_Cnn = table
         AnswerMessageBoxes()
         OnDialog(Of table_update)(Sub(f) f.BeginInvoke(Sub()
                                                            f.rbAdd.Checked = True
                                                            f.btnSelect.PerformClick()
-                                                           f.txtcolumn.Text = "note"
-                                                           f.cboDataType.SelectedItem = "character varying"
-                                                           f.txtlength.Text = "20"
-                                                           f.cbNotNull.Checked = True
+                                                           f.txtcolumn.Text = column
+                                                           choose(f)
                                                            f.btnAdd.PerformClick()
                                                            f.btnAdd1.PerformClick()
                                                            f.btnExecute.PerformClick()
                                                            f.Close()
                                                        End Sub))
         TestApp.Main.UpdateToolStripMenuItem.PerformClick()
+    End Sub
+
+    ' Job 49: table_update adds a NOT NULL column with a length to the current table.
+    <Test>
+    Public Sub AddColumnThroughTableUpdate()
+        MakeTable("h5_upd")
+        AddColumn("h5_upd", "note", Sub(f)
+                                        f.cboDataType.SelectedItem = "character varying"
+                                        f.txtlength.Text = "20"
+                                        f.cbNotNull.Checked = True
+                                    End Sub)
         Dim col = Table("SELECT data_type, character_maximum_length, is_nullable FROM information_schema.columns WHERE table_name = 'h5_upd' AND column_name = 'note'")
         Assert.AreEqual(1, col.Rows.Count, "column added")
         Assert.AreEqual("character varying|20|NO", col.Rows(0)(0) & "|" & col.Rows(0)(1) & "|" & col.Rows(0)(2))
@@ -127,20 +134,7 @@ Public Class TableDdlTests
     Public Sub AddPrimaryKeyColumnThroughTableUpdate()
         Sql("DROP TABLE IF EXISTS public.h21_nopk")
         Sql("CREATE TABLE public.h21_nopk (name varchar(50))")
-        Login()
-        Settings.Login_Table_Cnn = "h21_nopk"
-        AnswerMessageBoxes()
-        OnDialog(Of table_update)(Sub(f) f.BeginInvoke(Sub()
-                                                           f.rbAdd.Checked = True
-                                                           f.btnSelect.PerformClick()
-                                                           f.txtcolumn.Text = "nr"
-                                                           f.cbPK.Checked = True
-                                                           f.btnAdd.PerformClick()
-                                                           f.btnAdd1.PerformClick()
-                                                           f.btnExecute.PerformClick()
-                                                           f.Close()
-                                                       End Sub))
-        TestApp.Main.UpdateToolStripMenuItem.PerformClick()
+        AddColumn("h21_nopk", "nr", Sub(f) f.cbPK.Checked = True)
         Dim col = Table("SELECT data_type FROM information_schema.columns WHERE table_name = 'h21_nopk' AND column_name = 'nr'")
         Assert.AreEqual(1, col.Rows.Count, "column added")
         Assert.AreEqual("bigint", col.Rows(0)(0))
