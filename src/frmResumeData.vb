@@ -42,7 +42,7 @@ Public Class frmResumeData
                     c.MaxValue = dt.Compute("MAX (" + nameCol + ")", Nothing)
                     c.MinValue = dt.Compute("MIN (" + nameCol + ")", Nothing)
                     c.RowCount = dt.Compute("COUNT (" + nameCol + ")", Nothing)
-                    c.CellValue = My.Settings.Load_Image_Cell
+                    c.CellValue = My.Settings.Load_Image_Cell.ToString()
 
                     'calculation Average value
                     c.Average = dt.Compute("AVG (" + nameCol + ")", Nothing)

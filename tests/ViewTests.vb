@@ -95,6 +95,28 @@ Public Class ViewTests
         Assert.AreEqual(1, opened)
     End Sub
 
+    ' Job 32: an empty number cell opens its column's summary as a filled one does.
+    <Test>
+    Public Sub DoubleClickOnEmptyNumberShowsSummary()
+        TestApp.MakeTable("h9_sum", "a:2", "b:4")
+        TestApp.Sql("UPDATE h9_sum SET qty = NULL WHERE name = 'b'")
+        TestApp.OpenTable("h9_sum")
+        Dim sum As String = Nothing
+        TestApp.OnDialog(Of frmResumeData)(Sub(d)
+                                               sum = CType(d.pg1.SelectedObject, ResumeData)?.Sum
+                                               d.Close()
+                                           End Sub)
+        TestApp.OnDialog(Of frmExceptionMsg)(Sub(f)
+                                                 f.Close()
+                                                 TestApp.OnDialog(Of frmResumeData)(Sub(d) d.Close())
+                                             End Sub)
+        Dim g = TestApp.Grid()
+        g.CurrentCell = g.Rows(1).Cells("qty")
+        TestApp.Raise(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, 1))
+        TestApp.Pump(500)
+        Assert.AreEqual("2", sum)
+    End Sub
+
     <Test>
     Public Sub HidesAndShowsRibbon()
         TestApp.StartMain()
