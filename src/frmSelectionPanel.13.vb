@@ -398,7 +398,8 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
-    Private Sub tstxtHowMuch_Click(sender As Object, e As KeyEventArgs) Handles tstxtHowMuch.KeyDown
+    ' Mono: Enter in an open drop-down clicks its selected box and closes it: the box gets only the key-up.
+    Private Sub tstxtHowMuch_Click(sender As Object, e As KeyEventArgs) Handles tstxtHowMuch.KeyUp
         Try
             If e.KeyCode = Keys.Enter Then
                 Dim X As Integer
@@ -581,7 +582,8 @@ Partial Public Class frmSelectionPanel
         End Try
     End Sub
 
-    Private Sub tstxtHowManyFromMenu_Click(sender As Object, e As KeyEventArgs) Handles tstxtHowManyFromMenu.KeyDown
+    ' Mono: on the key-up, as tstxtHowMuch.
+    Private Sub tstxtHowManyFromMenu_Click(sender As Object, e As KeyEventArgs) Handles tstxtHowManyFromMenu.KeyUp
         Try
             If e.KeyCode = Keys.Enter Then
 

@@ -156,7 +156,7 @@ Public Class SaveTests
         m.ToolStripMenuItem3.ShowDropDown()
         m.tstxtHowMuch.Focus()
         m.tstxtHowMuch.Text = "1"
-        Post(m.tstxtHowMuch.TextBox, &H100, Keys.Enter)
+        Post(m.tstxtHowMuch.TextBox, &H101, Keys.Enter)
         Pump(100)
         m.tsddbAdd.HideDropDown() ' as the click on the grid closes it
         For Each page In {1, 3}

@@ -24,23 +24,28 @@ Public Class TableDdlTests
         Assert.AreEqual(3L, Scalar("SELECT count(*) FROM public.h5_addrow WHERE name LIKE 'n%'"))
     End Sub
 
-    ' Job 15: Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed, on Enter;
-    ' the row menu's "Add one row" adds one.
+    ' Job 15: Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed
+    ' into the box of the open drop-down, on Enter (keypad's too), and say a text is no number; the row menu's
+    ' "Add one row" adds one.
     <Test>
     Public Sub HowManyAddsRowsAskedFor()
         MakeTable("h5_many", "a:1", "b:2")
         OpenTable("h5_many")
         Dim m = TestApp.Main
-        m.tstxtHowMuch.Text = "2"
-        Post(m.tstxtHowMuch.TextBox, &H100, Keys.Enter)
-        Pump(300)
-        Assert.AreEqual(4, CType(Settings.DataSourceBindingSource.List, DataView).Count)
-        m.tstxtHowManyFromMenu.Text = "1"
-        Post(m.tstxtHowManyFromMenu.TextBox, &H100, Keys.Enter)
-        Pump(300)
-        Assert.AreEqual(5, CType(Settings.DataSourceBindingSource.List, DataView).Count)
+        AnswerMessageBoxes()
+        Dim clickItems = Sub(items As ToolStripItem()) Array.ForEach(items, Sub(i) XClick(i.Owner, i.Bounds))
+        clickItems({m.tsddbAdd, m.ToolStripMenuItem3, m.tstxtHowMuch})
+        XDo("type 2") : XDo("key Return")
+        Assert.AreEqual(4, View().Count)
+        clickItems({m.tsddbAdd, m.ToolStripMenuItem3, m.tstxtHowMuch})
+        XDo("key BackSpace") : XDo("type abc") : XDo("key KP_Enter")
+        CollectionAssert.AreEqual({"Please write a positive number"}, Messages)
+        XClick(Grid(), Grid().GetCellDisplayRectangle(-1, 0, False), 3)
+        clickItems({m.ToolStripMenuItem6, m.ToolStripMenuItem11, m.tstxtHowManyFromMenu})
+        XDo("type 1") : XDo("key Return")
+        Assert.AreEqual(5, View().Count)
         m.AddOneRowToolStripMenuItem.PerformClick()
-        Assert.AreEqual(6, CType(Settings.DataSourceBindingSource.List, DataView).Count)
+        Assert.AreEqual(6, View().Count)
     End Sub
 
     ' Job 47: table_new builds CREATE TABLE in the current schema from the column grid and runs it.

@@ -211,6 +211,23 @@ Module TestApp
             Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(5 << 16 Or 5)})
     End Sub
 
+    ' Real X events (xdotool), as the mouse and keyboard send them: a click at the middle of the rectangle
+    ' of c, or the given xdotool command ("type 2", "key Return"). They are then handled for half a second by
+    ' Mono's message loop itself: its DoEvents skips what the loop does first (an open menu takes the keys).
+    Public Sub XClick(c As Control, r As Rectangle, Optional button As Integer = 1)
+        Dim p = c.PointToScreen(New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        XDo("mousemove " & p.X & " " & p.Y & " click " & button)
+    End Sub
+    Public Sub XDo(command As String)
+        Process.Start(New ProcessStartInfo("xdotool", command) With {.UseShellExecute = False}).WaitForExit()
+        Dim quit As New System.Windows.Forms.Timer With {.Interval = 500, .Enabled = True}
+        AddHandler quit.Tick, Sub()
+                                  quit.Dispose()
+                                  GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostQuitMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {0})
+                              End Sub
+        Application.Run(New ApplicationContext)
+    End Sub
+
     ' Answers every message box from now on with the given button, keeping its text in Messages.
     Public Sub AnswerMessageBoxes(Optional answer As DialogResult = DialogResult.OK)
         answerWith = answer
