@@ -157,6 +157,12 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
+    ' Mono: a key pressed in the combo's text, Esc too, drops its selection, and the next table's load then
+    ' selected the row count again and ran the handler below in the middle of that load.
+    Private Sub cboRowPage_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cboRowPage.KeyPress
+        If e.KeyChar = ChrW(Keys.Escape) Then e.Handled = True
+    End Sub
+
     Private Sub cboRowPage_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboRowPage.SelectedIndexChanged
         ' The row count is stored as the chosen item: under Mono the Text is still empty while a bound combo selects.
         My.Settings.Str_Rows_Show = cboRowPage.SelectedItem.ToString

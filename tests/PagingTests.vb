@@ -46,6 +46,31 @@ Public Class PagingTests
         WaitFor(Function() CStr(Grid().Rows(0).Cells("name").Value) = "r21", 20000)
     End Sub
 
+    ' Job 9: 100 picked in "Rows" on a big table, Esc (the combo has the keys, the mouse is over the grid) brings
+    ' the tree back, and a double-click there opens another table: its load ends alone, as the user sees it.
+    <Test>
+    Public Sub OtherTableAfterRowsAndEsc()
+        Settings.Str_Rows_Show = "1000"
+        MakeTable("h24_big")
+        Sql("INSERT INTO public.h24_big (name, qty) SELECT 'b' || g, g FROM generate_series(1, 2500) g")
+        MakeTable("h24_small", Enumerable.Range(1, 10).Select(Function(i) "s" & i & ":" & i).ToArray())
+        OpenTable("h24_big")
+        AnswerMessageBoxes()
+        Dim combo = TestApp.Main.cboRowPage
+        XClick(combo, New Rectangle(combo.Width - 10, 0, 10, combo.Height))
+        XClick(combo, New Rectangle(0, combo.Height + 4 * combo.ItemHeight, combo.Width, combo.ItemHeight))
+        WaitFor(Function() combo.Enabled AndAlso Grid().Rows.Count = 100, 20000)
+        Dim p = Grid().PointToScreen(New Point(Grid().Width \ 2, Grid().Height \ 2))
+        XDo("mousemove " & p.X & " " & p.Y) : XDo("key Escape")
+        Dim node = FindNode(TestApp.Main.TCTreev, "h24_small")
+        XClick(node.TreeView, node.Bounds, "--repeat 2 1")
+        WaitFor(Function() Messages.Count > 0 OrElse TestApp.Main.txttableshow.Text = "h24_small", 20000)
+        Pump(2500)
+        CollectionAssert.IsEmpty(Messages)
+        Assert.AreEqual(Enumerable.Range(1, 10).Select(Function(i) "s" & i).ToArray(), GridNames())
+        Assert.AreEqual("h24_small", TestApp.Main.txthidetable.Text)
+    End Sub
+
     ' Job 10: Main "Reload" reads the table again from the database.
     <Test>
     Public Sub ReloadShowsRowsAddedInDatabase()

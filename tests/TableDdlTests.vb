@@ -40,7 +40,7 @@ Public Class TableDdlTests
         clickItems({m.tsddbAdd, m.ToolStripMenuItem3, m.tstxtHowMuch})
         XDo("key BackSpace") : XDo("type abc") : XDo("key KP_Enter")
         CollectionAssert.AreEqual({"Please write a positive number"}, Messages)
-        XClick(Grid(), Grid().GetCellDisplayRectangle(-1, 0, False), 3)
+        XClick(Grid(), Grid().GetCellDisplayRectangle(-1, 0, False), "3")
         clickItems({m.ToolStripMenuItem6, m.ToolStripMenuItem11, m.tstxtHowManyFromMenu})
         XDo("type 1") : XDo("key Return")
         Assert.AreEqual(5, View().Count)
