@@ -627,14 +627,10 @@ Partial Public Class frmSelectionPanel
         End If
 
     End Sub
-    ' Mono: a key typed in the grid's cell editor never reaches the form's KeyDown (Windows' grid lets the
-    ' form preview it), so Ctrl+numpad + / - typed "+" / "-" into the cell: they are taken here first.
-    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        If keyData = (Keys.Control Or Keys.Add) OrElse keyData = (Keys.Control Or Keys.Subtract) Then
-            frmCustomerDetails_KeyDown(Me, New KeyEventArgs(keyData))
-            Return True
-        End If
-        Return MyBase.ProcessCmdKey(msg, keyData)
+    ' Mono: its grid begins a cell's edit on a key's release too (Windows' on a press only), so a shortcut whose Ctrl
+    ' was let go first opened an editor: the grid is not given the release.
+    Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+        Return MyBase.ProcessKeyPreview(m) OrElse (m.Msg = &H101 AndAlso TypeOf FromHandle(m.HWnd) Is DataGridView)
     End Function
     Private Sub Save_table_Binary()
         ' Stores the selected node's text as the table name. This throws when the active tree has

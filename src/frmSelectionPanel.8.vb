@@ -337,6 +337,16 @@ Partial Public Class frmSelectionPanel
         ' Mono: its binding does not begin the edit of the current row, as Windows' does, so each cell would
         ' commit its row at once: on a sorted grid the row moved while the user was still in it.
         TryCast(CType(sender, DataGridView).CurrentRow.DataBoundItem, DataRowView)?.BeginEdit()
+        ' Mono: its grid keeps the editor's keys from the form's KeyDown (Windows' form previews them), so the
+        ' shortcuts went nowhere while an editor was open.
+        RemoveHandler e.Control.KeyDown, AddressOf frmCustomerDetails_KeyDown
+        AddHandler e.Control.KeyDown, AddressOf frmCustomerDetails_KeyDown
+    End Sub
+
+    ' Mono: its grid begins a cell's edit on a key with Ctrl or Alt too (Windows' does not), so a shortcut left an
+    ' editor open.
+    Private Sub dgv_CellBeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
+        e.Cancel = (ModifierKeys And (Keys.Control Or Keys.Alt)) <> Keys.None
     End Sub
 
     Private Sub split1_SplitterMoving(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterCancelEventArgs)

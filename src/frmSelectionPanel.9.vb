@@ -20,6 +20,7 @@ Partial Public Class frmSelectionPanel
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowLeave, New DataGridViewCellEventHandler(AddressOf Me.dgv_RowLeave)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataError, New System.Windows.Forms.DataGridViewDataErrorEventHandler(AddressOf Me.dgv_DataError)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).EditingControlShowing, New DataGridViewEditingControlShowingEventHandler(AddressOf Me.dgv_CustomMenu)
+            AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellBeginEdit, New DataGridViewCellCancelEventHandler(AddressOf Me.dgv_CellBeginEdit)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectionChanged, New System.EventHandler(AddressOf Me.dgv_SelectionChanged)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValueChanged, New DataGridViewCellEventHandler(AddressOf Me.CellValueChanged)
             AddHandler DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellValidating, New DataGridViewCellValidatingEventHandler(AddressOf Me.dgv_CellValidating_Untyped)
@@ -327,6 +328,9 @@ Partial Public Class frmSelectionPanel
         ' Mono: once the window that had the keys is gone (the filter list, a drop-down, a dialog), a click does
         ' not give them to the grid, and Alt+Down and the shortcuts went nowhere until a text box was clicked.
         If Not DirectCast(sender, Control).ContainsFocus Then DirectCast(sender, Control).Focus()
+        ' Mono: its grid leaves a cell's editor by parsing the text, typed or not (Windows' leaves an untyped one without a
+        ' write), and the "" of an empty number cell kept the current cell: an untyped editor is left here first.
+        If TypeOf DirectCast(sender, DataGridView).EditingControl Is IDataGridViewEditingControl AndAlso Not DirectCast(DirectCast(sender, DataGridView).EditingControl, IDataGridViewEditingControl).EditingControlValueChanged Then DirectCast(sender, DataGridView).CancelEdit()
         Try
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 Dim info1 As DataGridView.HitTestInfo = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y)

@@ -63,15 +63,46 @@ Public Class EditTests
         Assert.AreEqual(DBNull.Value, g.Rows(3).Cells("name").Value)
     End Sub
 
-    ' Job 14: Ctrl+D on a number cell ends as the grid's DataError does: the cell marked, its value kept.
+    ' Job 14: Ctrl+D on a number cell ends as the grid's DataError does: the cell marked, its value kept, also once
+    ' Enter has left it.
     <Test>
     Public Sub ClearNumberCellGoesToDataError()
         OpenItems()
         Dim g = Grid()
-        g.CurrentCell = g.Rows(0).Cells("qty")
-        Press(TestApp.Main, Keys.Control Or Keys.D)
+        ClickCell(g.Rows(0).Cells("qty"))
+        Strike(Keys.Control Or Keys.D)
+        Strike(Keys.Enter)
         StringAssert.StartsWith("Update error", g.Rows(0).Cells("qty").ErrorText)
         Assert.AreEqual(1, g.Rows(0).Cells("qty").Value)
+    End Sub
+
+    ' Jobs 14 and 41: the shortcuts follow one another after a click, and work in a cell's editor: Ctrl+D, Del (the
+    ' name NULL), F2, Ctrl+F opens Find / Replace.
+    <Test>
+    Public Sub ShortcutsFollowOneAnotherAndWorkInEditor()
+        OpenItems()
+        ClickCell(Grid().Rows(1).Cells("name"))
+        Strike(Keys.Control Or Keys.D)
+        Strike(Keys.Delete)
+        Assert.AreEqual(DBNull.Value, View()(1)("name"))
+        Strike(Keys.F2)
+        Strike(Keys.Control Or Keys.F)
+        Assert.IsTrue(Application.OpenForms.OfType(Of frmFindReplace)().Any())
+    End Sub
+
+    ' Job 13: an untyped editor opened by F2 on an empty number cell is left by a click on another cell, without a
+    ' write or a mark.
+    <Test>
+    Public Sub UntypedEditorOfEmptyNumberIsLeftByClick()
+        MakeTable("h10_edit", "a:1", "b:2", "c:3")
+        Sql("UPDATE public.h10_edit SET qty = NULL WHERE name = 'c'")
+        OpenTable("h10_edit")
+        ClickCell(Grid().Rows(2).Cells("qty"))
+        Strike(Keys.F2)
+        ClickCell(Grid().Rows(0).Cells("name"))
+        Assert.AreEqual(0, Grid().CurrentCell.RowIndex)
+        Assert.AreEqual(DBNull.Value, View()(2)("qty"))
+        Assert.AreEqual("", Grid().Rows(2).Cells("qty").ErrorText)
     End Sub
 
     ' Job 14: the cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click.

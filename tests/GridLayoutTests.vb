@@ -70,48 +70,21 @@ Public Class GridLayoutTests
         Assert.AreEqual(6, Grid().Rows(1).Cells("qty").Style.Font.Size)
     End Sub
 
-    ' Job 29: Ctrl+numpad + / - zoom the grid and type nothing into the current cell. The key reaches the grid
-    ' as Mono dispatches a key press, Ctrl held in Mono's X11 key state.
+    ' Job 29: Ctrl+numpad + / - zoom the grid press after press, type nothing and open no editor; with the cell's
+    ' editor open (F2) they zoom too.
     <Test>
     Public Sub CtrlPlusZoomsWithoutTypingIntoCell()
         Open()
-        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        ClickCell(Grid().Rows(0).Cells("name"))
         Dim size = Grid().DefaultCellStyle.Font.Size
-        Dim kb = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim state = DirectCast(kb.GetType().GetField("key_state_table", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(kb), Byte())
-        state(Keys.ControlKey) = &H80
         For Each k In {Keys.Add, Keys.Add, Keys.Subtract}
-            For Each m In {Message.Create(Grid().Handle, &H100, New IntPtr(k), IntPtr.Zero), Message.Create(Grid().Handle, &H102, New IntPtr(If(k = Keys.Add, 43, 45)), IntPtr.Zero)}
-                Raise(Grid(), "WndProc", m)
-            Next
+            Strike(Keys.Control Or k, If(k = Keys.Add, "+"c, "-"c))
         Next
-        state(Keys.ControlKey) = 0
-        Grid().CurrentCell = Grid().Rows(1).Cells("name")
-        Assert.AreEqual(size + 1, Grid().DefaultCellStyle.Font.Size)
-        Assert.AreEqual({"apple", "pear", "fig"}, GridNames())
-    End Sub
-
-    ' Job 29: with the cell's editor open (Mono opens it on a click on the current cell), Ctrl+numpad + / - still
-    ' zoom and type nothing. The keys go as Mono's message loop sends them: PreProcessMessage, then the editor.
-    <Test>
-    Public Sub CtrlPlusInCellEditorZoomsWithoutTyping()
-        Open()
-        Grid().CurrentCell = Grid().Rows(0).Cells("name")
-        Grid().BeginEdit(True)
-        Dim ed = Grid().EditingControl
-        Dim size = Grid().DefaultCellStyle.Font.Size
-        Dim kb = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim state = DirectCast(kb.GetType().GetField("key_state_table", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(kb), Byte())
-        state(Keys.ControlKey) = &H80
-        For Each k In {Keys.Add, Keys.Add, Keys.Subtract}
-            If Not ed.PreProcessMessage(Message.Create(ed.Handle, &H100, New IntPtr(k), IntPtr.Zero)) Then
-                Raise(ed, "WndProc", Message.Create(ed.Handle, &H100, New IntPtr(k), IntPtr.Zero))
-                Raise(ed, "WndProc", Message.Create(ed.Handle, &H102, New IntPtr(If(k = Keys.Add, 43, 45)), IntPtr.Zero))
-            End If
-        Next
-        state(Keys.ControlKey) = 0
-        Assert.AreEqual("apple", ed.Text)
-        Assert.AreEqual(size + 1, Grid().DefaultCellStyle.Font.Size)
+        Assert.IsFalse(Grid().IsCurrentCellInEditMode)
+        Strike(Keys.F2)
+        Strike(Keys.Control Or Keys.Add, "+"c)
+        Assert.AreEqual(size + 2, Grid().DefaultCellStyle.Font.Size)
+        Assert.AreEqual("apple", Grid().EditingControl.Text)
     End Sub
 
     ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.

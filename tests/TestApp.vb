@@ -203,13 +203,44 @@ Module TestApp
         b.PerformClick()
     End Sub
 
-    ' Posts a window message to c, as the window system sends it (at c's point 5,5): a dialog's loop ends
+    ' Posts a window message to c, as the window system sends it (at c's point 5,5 unless given): a dialog's loop ends
     ' after a message it dispatches, not after a timer's tick.
-    Public Sub Post(c As Control, msg As Integer, wParam As Integer)
+    Public Sub Post(c As Control, msg As Integer, wParam As Integer, Optional at As Point = Nothing)
         Dim msgType = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
         GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing).
-            Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(5 << 16 Or 5)})
+            Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msgType, msg), New IntPtr(wParam), New IntPtr(If(at.IsEmpty, 5 << 16 Or 5, at.Y << 16 Or at.X))})
     End Sub
+
+    ' A left click on the grid's cell: mouse down and up posted at it.
+    Public Sub ClickCell(c As DataGridViewCell)
+        Dim r = c.DataGridView.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)
+        Post(c.DataGridView, &H201, 1, New Point(r.X + 5, r.Y + 5))
+        Post(c.DataGridView, &H202, 0, New Point(r.X + 5, r.Y + 5))
+        Pump(200)
+    End Sub
+
+    ' A key struck on the control that has the keys, as Mono's message loop sends it: PreProcessControlMessage, then
+    ' key down and its character (if any), then key up; Ctrl is held in Mono's X11 key state and let go before the up,
+    ' as xdotool strikes Ctrl+key.
+    Public Sub Strike(k As Keys, Optional ch As Char = Nothing)
+        Dim kb = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim state = DirectCast(kb.GetType().GetField("key_state_table", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(kb), Byte())
+        state(Keys.ControlKey) = If((k And Keys.Control) = Keys.Control, &H80, 0)
+        If SendKey(&H100, k And Keys.KeyCode) AndAlso ch <> Nothing Then SendKey(&H102, AscW(ch))
+        state(Keys.ControlKey) = 0
+        SendKey(&H101, k And Keys.KeyCode)
+        Pump(100)
+    End Sub
+
+    ' The message to the focused control of the main window; False if no control there takes it.
+    Private Function SendKey(msg As Integer, wParam As Integer) As Boolean
+        Dim c = AllControls(Main).FirstOrDefault(Function(x) x.Focused)
+        If c Is Nothing Then Return False ' the keys went to another window
+        Dim m = Message.Create(c.Handle, msg, New IntPtr(wParam), IntPtr.Zero)
+        If c.PreProcessControlMessage(m) = PreProcessControlState.MessageProcessed Then Return False
+        Raise(c, "WndProc", m)
+        Return True
+    End Function
 
     ' Answers every message box from now on with the given button, keeping its text in Messages.
     Public Sub AnswerMessageBoxes(Optional answer As DialogResult = DialogResult.OK)
