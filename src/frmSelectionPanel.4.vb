@@ -632,6 +632,17 @@ Partial Public Class frmSelectionPanel
     Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
         Return MyBase.ProcessKeyPreview(m) OrElse (m.Msg = &H101 AndAlso TypeOf FromHandle(m.HWnd) Is DataGridView)
     End Function
+    ' Mono: its grid leaves a cell's editor by parsing the text, typed or not (Windows' leaves an untyped one without a
+    ' write), and Tab, Enter or an arrow kept an empty number cell: an untyped editor is left first, the key given to the grid.
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+        Dim ed = TryCast(FromHandle(msg.HWnd), IDataGridViewEditingControl)
+        If ed Is Nothing OrElse ed.EditingControlValueChanged OrElse Not ((keyData Or Keys.Shift) = (Keys.Shift Or Keys.Tab) OrElse keyData = Keys.Enter OrElse Not ed.EditingControlWantsInputKey(keyData, False)) Then Return MyBase.ProcessCmdKey(msg, keyData)
+        Dim g = ed.EditingControlDataGridView
+        g.CancelEdit()
+        g.Focus()
+        g.WindowTarget.OnMessage(Message.Create(g.Handle, msg.Msg, msg.WParam, msg.LParam))
+        Return True
+    End Function
     Private Sub Save_table_Binary()
         ' Stores the selected node's text as the table name. This throws when the active tree has
         ' no selected node.

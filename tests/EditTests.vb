@@ -90,10 +90,10 @@ Public Class EditTests
         Assert.IsTrue(Application.OpenForms.OfType(Of frmFindReplace)().Any())
     End Sub
 
-    ' Job 13: an untyped editor opened by F2 on an empty number cell is left by a click on another cell, without a
-    ' write or a mark.
+    ' Job 13: an untyped editor opened by F2 on an empty number cell is left by a click on another cell, and by Tab
+    ' (the grid keeps the keys), without a write or a mark.
     <Test>
-    Public Sub UntypedEditorOfEmptyNumberIsLeftByClick()
+    Public Sub UntypedEditorOfEmptyNumberIsLeftByClickOrTab()
         MakeTable("h10_edit", "a:1", "b:2", "c:3")
         Sql("UPDATE public.h10_edit SET qty = NULL WHERE name = 'c'")
         OpenTable("h10_edit")
@@ -101,6 +101,11 @@ Public Class EditTests
         Strike(Keys.F2)
         ClickCell(Grid().Rows(0).Cells("name"))
         Assert.AreEqual(0, Grid().CurrentCell.RowIndex)
+        ClickCell(Grid().Rows(2).Cells("qty"))
+        Strike(Keys.F2)
+        Strike(Keys.Tab)
+        Strike(Keys.Up)
+        Assert.AreSame(Grid().Rows(1).Cells("price"), Grid().CurrentCell)
         Assert.AreEqual(DBNull.Value, View()(2)("qty"))
         Assert.AreEqual("", Grid().Rows(2).Cells("qty").ErrorText)
     End Sub
