@@ -305,6 +305,10 @@ Public Class UndoRedo
                 myList.Items.Remove(lvi)
             End If
         Next
+        ' Mono: Save does not commit the row AddNew left pending (the list's last), as Windows' Save does.
+        ' Its grid shows a row committed later twice, so it reads its rows again.
+        DirectCast(bSource(bSource.Count - 1), DataRowView).EndEdit()
+        bSource.ResetBindings(False)
 
         Return dgv
 

@@ -145,6 +145,9 @@ Partial Public Class frmSelectionPanel
 #Region "--Submit changes-,take back row count of rows and Hide pannel so as user NOT to see data anymore"
     Private Sub update_counter(ByVal e As System.Windows.Forms.FormClosingEventArgs)
         Try
+            ' Mono: closing does not validate the grid, as Windows does, so its editor and row are ended here.
+            TryCast(tcTabInsideTables?.TabPages(0).Controls(0), DataGridView)?.EndEdit()
+            bn1.BindingSource?.EndEdit()
             Dim okm As DataSet = ds.GetChanges()
             If okm IsNot Nothing Then
                 Dim ans As System.Windows.Forms.DialogResult

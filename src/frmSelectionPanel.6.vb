@@ -189,6 +189,8 @@ Partial Public Class frmSelectionPanel
         Dim result As Integer
         Dim changestable As DataSet
         Try
+            ' Mono does not end the row the user is still in as the grid loses the focus, as Windows does.
+            bn1.BindingSource?.EndEdit()
             changestable = ds.GetChanges()
             If changestable IsNot Nothing Then
                 Dim result1 As DialogResult
@@ -240,6 +242,8 @@ Partial Public Class frmSelectionPanel
         Dim result As Integer ' Number of records that changed
         Dim changestable As DataSet
         Try
+            TryCast(tcTabInsideTables?.TabPages(0).Controls(0), DataGridView)?.EndEdit()
+            bn1.BindingSource?.EndEdit()
             changestable = ds.GetChanges()
             ' Unlike the manual save, an auto-save with nothing to save shows no message.
             If changestable Is Nothing Then

@@ -100,6 +100,28 @@ Public Class SaveTests
         StringAssert.Contains("Do you want to save them?", Messages(2))
     End Sub
 
+    ' Jobs 15 and 17: what is typed into the row the user is still in is saved when another table is opened
+    ' (a row added and typed into) and when the window is closed (a cell's editor still open), both asked first.
+    <Test>
+    Public Sub RowStillInEditSavedOnTableChangeAndClose()
+        OpenItems()
+        TestApp.Main.AddRowToolStripMenuItem.PerformClick()
+        TypeInto(3, "name", "d", Keys.Enter)
+        TypeInto(3, "qty", "4", Keys.Enter)
+        AnswerMessageBoxes(DialogResult.Yes)
+        Dim g = Grid()
+        OpenTable("h10_save")
+        WaitFor(Function() Grid() IsNot g, 20000)
+        Assert.AreEqual("Saved records: 1", Messages(1))
+        Assert.AreEqual(4, Scalar("SELECT qty FROM public.h10_save WHERE name = 'd'"))
+        TypeInto(0, "name", "x", Keys.Tab)
+        Grid().BeginEdit(True)
+        Grid().EditingControl.Text = "9"
+        Post(TestApp.Main, &H10, 0) ' the window's close
+        WaitFor(Function() Not TestApp.Main.Visible, 20000)
+        Assert.AreEqual({"x", "9"}, Table("SELECT name, qty FROM public.h10_save WHERE id = 1").Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
     ' Job 18: "Auto-Save" set to 2 minutes arms the timer; its tick saves the pending edit.
     <Test>
     Public Sub AutosaveTimerSavesEdit()
@@ -119,9 +141,12 @@ Public Class SaveTests
         Assert.AreEqual(120000, Settings.AutoSave_Time)
         Assert.IsTrue(TestApp.Main.Timersave.Enabled)
         Assert.AreEqual(120000, TestApp.Main.Timersave.Interval)
-        SetName(2, "auto")
-        TestApp.Main.Timersave.Interval = 200
-        WaitFor(Function() DbNames()(2) = "auto", 20000)
+        ' The row typed into is still the current one, and its next cell's editor is still open.
+        TypeInto(2, "name", "auto", Keys.Tab)
+        Grid().BeginEdit(True)
+        Grid().EditingControl.Text = "9"
+        Raise(TestApp.Main.Timersave, "OnTick", EventArgs.Empty) ' the armed timer's tick, once
+        Assert.AreEqual({"auto", "9"}, Table("SELECT name, qty FROM public.h10_save WHERE id = 3").Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
     ' Job 19: "Revert all changes" (its shortcut Ctrl+R, as the form's key handling gets it) rejects every
@@ -220,6 +245,14 @@ Public Class SaveTests
                                     End Sub)
         TestApp.Main.tsmiRevertDeleted.PerformClick()
         Assert.AreEqual({"2", "b", "2", "2.50"}, View()(2).Row.ItemArray.Select(Function(v) v.ToString()).ToArray())
+        CollectionAssert.AreEqual({"a", "c", "b"}, GridNames())
+        ' Main "Save" then keeps the row in the table (it deleted it); its serial id is a new one.
+        Dim g = Grid()
+        AnswerMessageBoxes()
+        TestApp.Main.btnSave1.PerformClick()
+        WaitFor(Function() Grid() IsNot g, 20000)
+        CollectionAssert.AreEquivalent({"a", "b", "c"}, DbNames())
+        Assert.AreEqual(2.5D, Scalar("SELECT price FROM public.h10_save WHERE name = 'b' AND qty = 2"))
     End Sub
 
     ' Job 20: editors opened on every cell of two rows (a date, NULLs, numbers, text) and left untyped leave
