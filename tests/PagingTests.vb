@@ -63,6 +63,7 @@ Public Class PagingTests
         Dim p = Grid().PointToScreen(New Point(Grid().Width \ 2, Grid().Height \ 2))
         XDo("mousemove " & p.X & " " & p.Y) : XDo("key Escape")
         Dim node = FindNode(TestApp.Main.TCTreev, "h24_small")
+        node.EnsureVisible() ' as the user scrolls the tree to it
         XClick(node.TreeView, node.Bounds, "--repeat 2 1")
         WaitFor(Function() Messages.Count > 0 OrElse TestApp.Main.txttableshow.Text = "h24_small", 20000)
         Pump(2500)
