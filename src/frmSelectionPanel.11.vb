@@ -157,10 +157,10 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
-    ' Mono: a key pressed in the combo's text, Esc too, drops its selection, and the next table's load then
+    ' Mono: a key pressed in the combo's text, Esc or Enter too, drops its selection, and the next table's load then
     ' selected the row count again and ran the handler below in the middle of that load.
     Private Sub cboRowPage_KeyPress(sender As Object, e As KeyPressEventArgs) Handles cboRowPage.KeyPress
-        If e.KeyChar = ChrW(Keys.Escape) Then e.Handled = True
+        If e.KeyChar = ChrW(Keys.Escape) OrElse e.KeyChar = ChrW(Keys.Enter) Then e.Handled = True
     End Sub
 
     Private Sub cboRowPage_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboRowPage.SelectedIndexChanged

@@ -46,7 +46,7 @@ Public Class PagingTests
         WaitFor(Function() CStr(Grid().Rows(0).Cells("name").Value) = "r21", 20000)
     End Sub
 
-    ' Job 9: 100 picked in "Rows" on a big table, Esc (the combo has the keys, the mouse is over the grid) brings
+    ' Job 9: 100 picked in "Rows" on a big table, Enter, Esc (the combo has the keys, the mouse is over the grid) brings
     ' the tree back, and a double-click there opens another table: its load ends alone, as the user sees it.
     <Test>
     Public Sub OtherTableAfterRowsAndEsc()
@@ -61,7 +61,7 @@ Public Class PagingTests
         XClick(combo, New Rectangle(0, combo.Height + 4 * combo.ItemHeight, combo.Width, combo.ItemHeight))
         WaitFor(Function() combo.Enabled AndAlso Grid().Rows.Count = 100, 20000)
         Dim p = Grid().PointToScreen(New Point(Grid().Width \ 2, Grid().Height \ 2))
-        XDo("mousemove " & p.X & " " & p.Y) : XDo("key Escape")
+        XDo("mousemove " & p.X & " " & p.Y) : XDo("key Return Escape")
         Dim node = FindNode(TestApp.Main.TCTreev, "h24_small")
         XClick(node.TreeView, node.Bounds, "--repeat 2 1")
         WaitFor(Function() Messages.Count > 0 OrElse TestApp.Main.txttableshow.Text = "h24_small", 20000)
