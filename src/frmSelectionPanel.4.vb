@@ -632,15 +632,22 @@ Partial Public Class frmSelectionPanel
     Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
         Return MyBase.ProcessKeyPreview(m) OrElse (m.Msg = &H101 AndAlso TypeOf FromHandle(m.HWnd) Is DataGridView)
     End Function
-    ' Mono: its grid leaves a cell's editor by parsing the text, typed or not (Windows' leaves an untyped one without a
-    ' write), and Tab, Enter or an arrow kept an empty number cell: an untyped editor is left first, the key given to the grid.
+    ' Tab, Enter or an arrow from an untyped editor: the editor is left first, then the key is given to the grid.
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
         Dim ed = TryCast(FromHandle(msg.HWnd), IDataGridViewEditingControl)
-        If ed Is Nothing OrElse ed.EditingControlValueChanged OrElse Not ((keyData Or Keys.Shift) = (Keys.Shift Or Keys.Tab) OrElse keyData = Keys.Enter OrElse Not ed.EditingControlWantsInputKey(keyData, False)) Then Return MyBase.ProcessCmdKey(msg, keyData)
+        If ed Is Nothing OrElse Not ((keyData Or Keys.Shift) = (Keys.Shift Or Keys.Tab) OrElse keyData = Keys.Enter OrElse Not ed.EditingControlWantsInputKey(keyData, False)) OrElse Not CancelUntypedEdit(ed.EditingControlDataGridView) Then Return MyBase.ProcessCmdKey(msg, keyData)
         Dim g = ed.EditingControlDataGridView
-        g.CancelEdit()
         g.Focus()
         g.WindowTarget.OnMessage(Message.Create(g.Handle, msg.Msg, msg.WParam, msg.LParam))
+        Return True
+    End Function
+    ' Mono: its grid leaves a cell's editor by parsing the text, typed or not (Windows' leaves an untyped one without a
+    ' write), and the "" of an empty number cell kept the current cell: an untyped editor is cancelled before a click
+    ' or a key leaves it. False when no untyped editor is open.
+    Private Function CancelUntypedEdit(g As DataGridView) As Boolean
+        Dim ed = TryCast(g.EditingControl, IDataGridViewEditingControl)
+        If ed Is Nothing OrElse ed.EditingControlValueChanged Then Return False
+        g.CancelEdit()
         Return True
     End Function
     Private Sub Save_table_Binary()

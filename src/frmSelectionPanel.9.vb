@@ -328,9 +328,7 @@ Partial Public Class frmSelectionPanel
         ' Mono: once the window that had the keys is gone (the filter list, a drop-down, a dialog), a click does
         ' not give them to the grid, and Alt+Down and the shortcuts went nowhere until a text box was clicked.
         If Not DirectCast(sender, Control).ContainsFocus Then DirectCast(sender, Control).Focus()
-        ' Mono: its grid leaves a cell's editor by parsing the text, typed or not (Windows' leaves an untyped one without a
-        ' write), and the "" of an empty number cell kept the current cell: an untyped editor is left here first.
-        If TypeOf DirectCast(sender, DataGridView).EditingControl Is IDataGridViewEditingControl AndAlso Not DirectCast(DirectCast(sender, DataGridView).EditingControl, IDataGridViewEditingControl).EditingControlValueChanged Then DirectCast(sender, DataGridView).CancelEdit()
+        CancelUntypedEdit(DirectCast(sender, DataGridView))
         Try
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 Dim info1 As DataGridView.HitTestInfo = DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).HitTest(e.X, e.Y)
