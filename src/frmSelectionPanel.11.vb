@@ -236,6 +236,7 @@ Partial Public Class frmSelectionPanel
         ' Colour also comes from settings, so zooming keeps the user's font colour while only the
         ' size follows the slider.
         DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.ForeColor = My.Settings.FontColor_User
+        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView))
 
     End Sub
 
@@ -245,10 +246,9 @@ Partial Public Class frmSelectionPanel
         cellSize = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.Font.Size
         DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.Font = _
             New Font("Verdana", cellSize + 1, FontStyle.Regular)
-        ' This saves the size read before the change, so after a step from 10 the grid shows 11
-        ' while the setting holds "10". This menu path always uses Verdana Regular, not the user
-        ' font from settings.
-        My.Settings.Str_Value_Zoom = Convert.ToString(cellSize)
+        ' This menu path always uses Verdana Regular, not the user font from settings.
+        My.Settings.Str_Value_Zoom = Convert.ToString(cellSize + 1)
+        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView))
     End Sub
 
     Private Sub ZoomToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles ZoomToolStripMenuItem2.Click
@@ -257,7 +257,8 @@ Partial Public Class frmSelectionPanel
         cellSize = DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.Font.Size
         DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.Font = _
             New Font("Verdana", cellSize - 1, FontStyle.Regular)
-        My.Settings.Str_Value_Zoom = Convert.ToString(cellSize)
+        My.Settings.Str_Value_Zoom = Convert.ToString(cellSize - 1)
+        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView))
 
     End Sub
 

@@ -398,6 +398,11 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
+    ' Mono: a box the pointer reached over its caption is not selected, and its open drop-down kept Enter's key-up from it.
+    Private Sub tstxtHowMuch_GotFocus(sender As Object, e As EventArgs) Handles tstxtHowMuch.GotFocus, tstxtHowManyFromMenu.GotFocus
+        DirectCast(sender, ToolStripItem).Select()
+    End Sub
+
     ' Mono: Enter in an open drop-down clicks its selected box and closes it: the box gets only the key-up.
     Private Sub tstxtHowMuch_Click(sender As Object, e As KeyEventArgs) Handles tstxtHowMuch.KeyUp
         Try

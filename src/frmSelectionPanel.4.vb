@@ -570,12 +570,7 @@ Partial Public Class frmSelectionPanel
             ' this cast fails.
             Dim dgv As DataGridView = tcTabInsideTables.TabPages(0).Controls.Item(0)
             For Each c As DataGridViewCell In dgv.SelectedCells
-                ' Mono: a value the column refuses is thrown here, not handed to DataError as on Windows.
-                Try
-                    c.Value = String.Empty
-                Catch ex As Exception
-                    dgv_DataError(dgv, New DataGridViewDataErrorEventArgs(ex, c.ColumnIndex, c.RowIndex, DataGridViewDataErrorContexts.Commit))
-                End Try
+                SetCellValue(c, String.Empty)
             Next
 
         ElseIf e.KeyCode = Keys.Delete Then
@@ -584,7 +579,7 @@ Partial Public Class frmSelectionPanel
                 For Each c As DataGridViewCell In dgvR.SelectedCells
                     ' Cells are reset to the default value a new row would get, not cleared to an
                     ' empty string as Ctrl+D does.
-                    c.Value = c.DefaultNewRowValue
+                    SetCellValue(c, c.DefaultNewRowValue)
                 Next
             End If
 
@@ -603,7 +598,8 @@ Partial Public Class frmSelectionPanel
             Dim dgv1 As DataGridView = tcTabInsideTables.TabPages(0).Controls.Item(0)
             Dim f As Single = dgv1.DefaultCellStyle.Font.Size
             dgv1.DefaultCellStyle.Font = New Font("Verdana", f + 1, FontStyle.Regular)
-            My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f))
+            My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f + 1))
+            FitRows(dgv1)
             ' Mono's grid would also take the key, Ctrl or not, and type "+" into the current cell.
             e.SuppressKeyPress = True
 
@@ -612,7 +608,8 @@ Partial Public Class frmSelectionPanel
             Dim f As Single = dgv2.DefaultCellStyle.Font.Size
             ' At font size 1 this asks for a 0 pt font, which the Font constructor rejects.
             dgv2.DefaultCellStyle.Font = New Font("Verdana", f - 1, FontStyle.Regular)
-            My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f))
+            My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f - 1))
+            FitRows(dgv2)
             e.SuppressKeyPress = True
 
         ElseIf e.Shift = True And e.KeyCode = Keys.F7 Then
@@ -626,6 +623,14 @@ Partial Public Class frmSelectionPanel
 
         End If
 
+    End Sub
+    ' Mono: a value the column refuses is thrown here, not handed to DataError as on Windows.
+    Private Sub SetCellValue(ByVal c As DataGridViewCell, ByVal value As Object)
+        Try
+            c.Value = value
+        Catch ex As Exception
+            dgv_DataError(c.DataGridView, New DataGridViewDataErrorEventArgs(ex, c.ColumnIndex, c.RowIndex, DataGridViewDataErrorContexts.Commit))
+        End Try
     End Sub
     ' Mono: its grid begins a cell's edit on a key's release too (Windows' on a press only), so a shortcut whose Ctrl
     ' was let go first opened an editor: the grid is not given the release.

@@ -246,15 +246,14 @@ Partial Public Class frmSelectionPanel
             ' Headers are 1-based: the row at index 0 shows "1".
             row.HeaderCell.Value = (row.Index + 1).ToString()
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString()
-            ' Both heights get the same value, so rows cannot be dragged or auto-sized below the
-            ' stored setting.
+            ' Rows cannot be dragged or auto-sized below the stored setting; FitRows sets their height.
             row.MinimumHeight = CInt(My.Settings.RowHeight)
-            row.Height = CInt(My.Settings.RowHeight)
             If row.Index = rowno Then
                 row.HeaderCell.Value = "New"
                 row.HeaderCell.ToolTipText = "Add New Row"
             End If
         Next
+        FitRows(dgv)
 
         ' Grid columns are paired with dt columns by index, so dt must have at least as many
         ' columns, in the same order. Position is 1-based: the third column shows "Position: 3".
@@ -264,6 +263,15 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
+    ' Rows are at least a line of the cells' font high, with the cell's borders and padding (6 pixels), and drawn again:
+    ' Mono's grid draws no text in a row its whole line does not fit (Windows' draws it clipped), and repaints for no
+    ' change of DefaultCellStyle.
+    Private Sub FitRows(ByVal dgv As DataGridView)
+        For Each row As DataGridViewRow In dgv.Rows
+            row.Height = Math.Max(CInt(My.Settings.RowHeight), dgv.DefaultCellStyle.Font.Height + 6)
+        Next
+        dgv.Invalidate()
+    End Sub
 
 #End Region
 #Region "Tab Functions"

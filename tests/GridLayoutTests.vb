@@ -87,6 +87,50 @@ Public Class GridLayoutTests
         Assert.AreEqual("apple", Grid().EditingControl.Text)
     End Sub
 
+    ' Jobs 7, 13 and 29: at the default row height and zoom every cell's text is drawn. Each zoom step, by Ctrl+numpad
+    ' + / -, the cell menu's "Zoom +" / "Zoom -" or the Table Layout slider, is drawn at once with the text, and a
+    ' reload keeps the size shown.
+    <Test>
+    Public Sub TextDrawnAtDefaultsAndEachZoomStepShownAndKept()
+        Settings.Str_Value_Zoom = 9
+        Dim m = TestApp.Main
+        Dim steps As Action() = {Sub() Strike(Keys.Control Or Keys.Add, "+"c), Sub() Strike(Keys.Control Or Keys.Subtract, "-"c),
+            Sub() m.ZoomToolStripMenuItem1.PerformClick(), Sub() m.ZoomToolStripMenuItem2.PerformClick(),
+            Sub()
+                m.tbZoom.Value += 3
+                Raise(m.tbZoom, "OnScroll", EventArgs.Empty)
+            End Sub}
+        For Each height In {17, 40} ' no step changes the height of rows of 40
+            Settings.RowHeight = height
+            Open()
+            For Each zoom In steps
+                ClickCell(Grid().Rows(0).Cells("name"))
+                Dim before = Ink(Grid().Rows(1).Cells("name"))
+                Assert.IsNotEmpty(before)
+                zoom()
+                Pump(200)
+                CollectionAssert.AreNotEqual(before, Ink(Grid().Rows(1).Cells("name")))
+                Dim size = Grid().DefaultCellStyle.Font.Size
+                m.btnReload.PerformClick()
+                Assert.AreEqual(size, Grid().DefaultCellStyle.Font.Size)
+            Next
+        Next
+    End Sub
+
+    ' The dark pixels (the text) that the screen shows inside the cell.
+    Private Function Ink(c As DataGridViewCell) As List(Of Integer)
+        Dim r = c.DataGridView.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)
+        r.Inflate(-2, -2)
+        Dim dark As New List(Of Integer)
+        Using b As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(b)
+            g.CopyFromScreen(c.DataGridView.PointToScreen(r.Location), Point.Empty, r.Size)
+            For i = 0 To r.Width * r.Height - 1
+                If b.GetPixel(i Mod r.Width, i \ r.Width).GetBrightness() < 0.3 Then dark.Add(i)
+            Next
+        End Using
+        Return dark
+    End Function
+
     ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
     Private Sub AnswerFontDialog(size As String)
         OnDialog(Of Form)(Sub(f)

@@ -212,12 +212,12 @@ Module TestApp
     End Sub
 
     ' Real X events (xdotool), as the mouse and keyboard send them: a click at the middle of the rectangle
-    ' of c (xdotool's click arguments: "3" right, "--repeat 2 1" double), or the given xdotool command. They
+    ' of c (xdotool's click arguments: "3" right, "--repeat 2 1" double, "" none), or the given xdotool command. They
     ' are then handled for half a second by Mono's message loop itself: its DoEvents skips what the loop does
     ' first (an open menu takes the keys).
     Public Sub XClick(c As Control, r As Rectangle, Optional click As String = "1")
         Dim p = c.PointToScreen(New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
-        XDo("mousemove " & p.X & " " & p.Y & " click " & click)
+        XDo("mousemove " & p.X & " " & p.Y & If(click = "", "", " click " & click))
     End Sub
     Public Sub XDo(command As String)
         Process.Start(New ProcessStartInfo("xdotool", command) With {.UseShellExecute = False}).WaitForExit()
