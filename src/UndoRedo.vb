@@ -325,6 +325,9 @@ Public Class UndoRedo
         Dim rowNumber As Integer
         Dim originalRowPosition As Integer = 0
         rowNumber = 0
+        ' The list has a line per column of each row: each ticked row is removed once, the last first, so the
+        ' positions still to remove hold.
+        Dim rows As New List(Of Integer)
         ' A failure stops the remaining removals; the Finally block still takes every checked item
         ' off the list.
         Try
@@ -334,8 +337,13 @@ Public Class UndoRedo
                     ' The listed 1-based table index is shifted down by the number of deleted rows
                     ' to give the binding-source position.
                     rowNumber = originalRowPosition - 1 - numberDeleted
-                    bSource.RemoveAt(rowNumber)
+                    If Not rows.Contains(rowNumber) Then rows.Add(rowNumber)
                 End If
+            Next
+            rows.Sort()
+            rows.Reverse()
+            For Each rowNumber In rows
+                bSource.RemoveAt(rowNumber)
             Next
 
         Catch ex As Exception

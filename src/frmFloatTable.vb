@@ -71,8 +71,8 @@ Public Class frmFloatTable
             Row.HeaderCell.Value = (Row.Index + 1).ToString()
             Row.HeaderCell.ToolTipText = (Row.Index + 1).ToString
             Row.MinimumHeight = 20
-            Row.Height = 30
         Next Row
+        frmSelectionPanel.FitRows(dgv, 30)
     End Sub
 
 #End Region

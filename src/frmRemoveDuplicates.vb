@@ -156,6 +156,7 @@ Public Class frmRemoveDuplicates
             row.HeaderCell.Value = (row.Index + 1).ToString
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString
         Next
+        frmSelectionPanel.FitRows(dgv)
     End Sub
 
     ''' <summary>

@@ -30,7 +30,6 @@ Public Class frmRowHeight
             table.AllowUserToResizeRows = False
             ' Only rows already in the grid are changed here.
             For Each row As DataGridViewRow In table.Rows
-                row.Height = txtHeight.Text
                 row.MinimumHeight = txtHeight.Text
             Next
 
@@ -38,6 +37,8 @@ Public Class frmRowHeight
             ' message is shown.
             My.Settings.RowHeight = Single.Parse(txtHeight.Text, NumberStyles.Float, CultureInfo.InvariantCulture)
             My.Settings.Save()
+            ' The rows take the height the next load gives them.
+            frmSelectionPanel.FitRows(table, My.Settings.RowHeight)
         Catch ex As Exception
             MessageBox.Show("Error parsing value" & vbCrLf & ex.Message, "Row Height", _
             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -124,6 +124,7 @@ Public Class frmRownInWindow
             row.HeaderCell.Value = (row.Index + 1).ToString()
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString
         Next
+        frmSelectionPanel.FitRows(dgv)
 
     End Sub
 

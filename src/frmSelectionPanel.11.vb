@@ -236,7 +236,7 @@ Partial Public Class frmSelectionPanel
         ' Colour also comes from settings, so zooming keeps the user's font colour while only the
         ' size follows the slider.
         DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.ForeColor = My.Settings.FontColor_User
-        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView))
+        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView), My.Settings.RowHeight)
 
     End Sub
 
@@ -248,7 +248,7 @@ Partial Public Class frmSelectionPanel
             New Font("Verdana", cellSize + 1, FontStyle.Regular)
         ' This menu path always uses Verdana Regular, not the user font from settings.
         My.Settings.Str_Value_Zoom = Convert.ToString(cellSize + 1)
-        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView))
+        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView), My.Settings.RowHeight)
     End Sub
 
     Private Sub ZoomToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles ZoomToolStripMenuItem2.Click
@@ -258,7 +258,7 @@ Partial Public Class frmSelectionPanel
         DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView).DefaultCellStyle.Font = _
             New Font("Verdana", cellSize - 1, FontStyle.Regular)
         My.Settings.Str_Value_Zoom = Convert.ToString(cellSize - 1)
-        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView))
+        FitRows(DirectCast(tcTabInsideTables.TabPages(0).Controls.Item(0), DataGridView), My.Settings.RowHeight)
 
     End Sub
 

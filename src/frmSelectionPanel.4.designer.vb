@@ -883,6 +883,8 @@ Partial Class frmSelectionPanel
         '
         'tsTablesOpen
         '
+        ' Both keep their designed size: Mono measures their text across again when the strip lays them out.
+        Me.tsTablesOpen.AutoSize = False
         Me.tsTablesOpen.AutoToolTip = True
         Me.tsTablesOpen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
         Me.tsTablesOpen.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte), True)
@@ -895,6 +897,7 @@ Partial Class frmSelectionPanel
         '
         'tsTablesClose
         '
+        Me.tsTablesClose.AutoSize = False
         Me.tsTablesClose.AutoToolTip = True
         Me.tsTablesClose.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.tsTablesClose.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text

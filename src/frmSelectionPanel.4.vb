@@ -599,7 +599,7 @@ Partial Public Class frmSelectionPanel
             Dim f As Single = dgv1.DefaultCellStyle.Font.Size
             dgv1.DefaultCellStyle.Font = New Font("Verdana", f + 1, FontStyle.Regular)
             My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f + 1))
-            FitRows(dgv1)
+            FitRows(dgv1, My.Settings.RowHeight)
             ' Mono's grid would also take the key, Ctrl or not, and type "+" into the current cell.
             e.SuppressKeyPress = True
 
@@ -609,7 +609,7 @@ Partial Public Class frmSelectionPanel
             ' At font size 1 this asks for a 0 pt font, which the Font constructor rejects.
             dgv2.DefaultCellStyle.Font = New Font("Verdana", f - 1, FontStyle.Regular)
             My.Settings.Str_Value_Zoom = CInt(Convert.ToSingle(f - 1))
-            FitRows(dgv2)
+            FitRows(dgv2, My.Settings.RowHeight)
             e.SuppressKeyPress = True
 
         ElseIf e.Shift = True And e.KeyCode = Keys.F7 Then
@@ -624,12 +624,14 @@ Partial Public Class frmSelectionPanel
         End If
 
     End Sub
-    ' Mono: a value the column refuses is thrown here, not handed to DataError as on Windows.
+    ' Mono: a value the column refuses is thrown here, not handed to DataError as on Windows, and its grid does not
+    ' draw the cell again for the error text DataError sets.
     Private Sub SetCellValue(ByVal c As DataGridViewCell, ByVal value As Object)
         Try
             c.Value = value
         Catch ex As Exception
             dgv_DataError(c.DataGridView, New DataGridViewDataErrorEventArgs(ex, c.ColumnIndex, c.RowIndex, DataGridViewDataErrorContexts.Commit))
+            c.DataGridView.InvalidateCell(c)
         End Try
     End Sub
     ' Mono: its grid begins a cell's edit on a key's release too (Windows' on a press only), so a shortcut whose Ctrl

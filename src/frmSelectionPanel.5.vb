@@ -219,6 +219,8 @@ Partial Public Class frmSelectionPanel
             .ColumnHeadersDefaultCellStyle.BackColor = Color.Black
             .RowHeadersDefaultCellStyle.BackColor = Color.Black
             .RowHeadersDefaultCellStyle.SelectionBackColor = Color.Empty
+            ' Where no theme draws the headers (Mono), their black back color is drawn: the numbers are white on it.
+            If Not Application.RenderWithVisualStyles Then .RowHeadersDefaultCellStyle.ForeColor = Color.White
 
             ' A fixed 70-pixel header leaves room for row numbers and the "New" label. Resizing is
             ' disabled so users cannot narrow it.
@@ -253,7 +255,7 @@ Partial Public Class frmSelectionPanel
                 row.HeaderCell.ToolTipText = "Add New Row"
             End If
         Next
-        FitRows(dgv)
+        FitRows(dgv, My.Settings.RowHeight)
 
         ' Grid columns are paired with dt columns by index, so dt must have at least as many
         ' columns, in the same order. Position is 1-based: the third column shows "Position: 3".
@@ -263,12 +265,14 @@ Partial Public Class frmSelectionPanel
 
     End Sub
 
-    ' Rows are at least a line of the cells' font high, with the cell's borders and padding (6 pixels), and drawn again:
-    ' Mono's grid draws no text in a row its whole line does not fit (Windows' draws it clipped), and repaints for no
-    ' change of DefaultCellStyle.
-    Private Sub FitRows(ByVal dgv As DataGridView)
+    ' Rows are the given height (a row's default of 22 where none is given) or, where more, a line of the cells' font
+    ' with the cell's borders and padding (6 pixels), rows bound later too, and are drawn again: Mono's grid draws no
+    ' text in a row its whole line does not fit (Windows' draws it clipped), and repaints for no change of
+    ' DefaultCellStyle.
+    Friend Shared Sub FitRows(ByVal dgv As DataGridView, Optional ByVal height As Integer = 22)
+        dgv.RowTemplate.Height = Math.Max(height, dgv.DefaultCellStyle.Font.Height + 6)
         For Each row As DataGridViewRow In dgv.Rows
-            row.Height = Math.Max(CInt(My.Settings.RowHeight), dgv.DefaultCellStyle.Font.Height + 6)
+            row.Height = dgv.RowTemplate.Height
         Next
         dgv.Invalidate()
     End Sub

@@ -349,6 +349,8 @@ Partial Public Class frmSelectionPanel
             .ColumnHeadersDefaultCellStyle.BackColor = Color.Black
             .RowHeadersDefaultCellStyle.BackColor = Color.Black
             .RowHeadersDefaultCellStyle.SelectionBackColor = Color.Empty
+            ' Where no theme draws the headers (Mono), their black back color is drawn: the numbers are white on it.
+            If Not Application.RenderWithVisualStyles Then .RowHeadersDefaultCellStyle.ForeColor = Color.White
             'Change the Width of RowHeadars
             .RowHeadersWidth = 30
             .RowHeadersWidthSizeMode = DataGridViewRowHeadersWidthSizeMode.DisableResizing
@@ -374,6 +376,7 @@ Partial Public Class frmSelectionPanel
             row.HeaderCell.Value = (row.Index + 1).ToString
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString
         Next
+        FitRows(dgv)
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr2.Tick

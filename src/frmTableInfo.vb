@@ -101,6 +101,7 @@ Public Class frmTableInfo
             row.HeaderCell.Value = (row.Index + 1).ToString()
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString()
         Next
+        frmSelectionPanel.FitRows(dgv)
 
     End Sub
 End Class

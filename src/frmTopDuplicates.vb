@@ -161,6 +161,7 @@ Public Class frmTopDuplicates
             row.HeaderCell.Value = (row.Index + 1).ToString
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString
         Next
+        frmSelectionPanel.FitRows(dgv)
     End Sub
 
     ''' <summary>

@@ -64,7 +64,7 @@ Public Class EditTests
     End Sub
 
     ' Job 14: Ctrl+D on a number cell ends as the grid's DataError does: the cell marked, its value kept, also once
-    ' Enter has left it. Del there ends the same way.
+    ' Enter has left it. Del on another one (real click and key) ends the same way, its red mark seen at once.
     <Test>
     Public Sub ClearNumberCellGoesToDataError()
         OpenItems()
@@ -74,10 +74,11 @@ Public Class EditTests
         Strike(Keys.Enter)
         StringAssert.StartsWith("Update error", g.Rows(0).Cells("qty").ErrorText)
         Assert.AreEqual(1, g.Rows(0).Cells("qty").Value)
-        ClickCell(g.Rows(1).Cells("qty"))
-        Strike(Keys.Delete)
-        StringAssert.StartsWith("Update error", g.Rows(1).Cells("qty").ErrorText)
-        Assert.AreEqual(2, g.Rows(1).Cells("qty").Value)
+        XClick(g, g.GetCellDisplayRectangle(g.Columns("qty").Index, 2, False))
+        XDo("key Delete")
+        StringAssert.StartsWith("Update error", g.Rows(2).Cells("qty").ErrorText)
+        Assert.AreEqual(3, g.Rows(2).Cells("qty").Value)
+        Assert.IsNotEmpty(Ink(g.Rows(2).Cells("qty"), Function(p) p.ToArgb() = Color.Red.ToArgb()))
     End Sub
 
     ' Jobs 14 and 41: the shortcuts follow one another after a click, and work in a cell's editor: Ctrl+D, Del (the

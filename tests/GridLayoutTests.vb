@@ -35,18 +35,28 @@ Public Class GridLayoutTests
         Assert.IsTrue(Grid().Columns("name").Visible)
     End Sub
 
+    ' Job 28: "Row Height" sets the rows at once, a smaller height after a larger one too, but not below a line of
+    ' the font (Mono draws no text there).
     <Test>
     Public Sub RowHeightSetsRowsAndIsSaved()
+        Settings.Str_Value_Zoom = 9
         Open()
+        Dim first As Integer
         OnDialog(Of frmRowHeight)(Sub(d)
                                       d.txtHeight.Text = "40"
+                                      d.btnOK.PerformClick()
+                                      first = Grid().Rows(0).Height
+                                      d.txtHeight.Text = "10"
                                       d.btnOK.PerformClick()
                                       d.Close()
                                   End Sub)
         TestApp.Main.RowHeightToolStripMenuItem.PerformClick()
-        Assert.AreEqual(40, Grid().Rows(0).Height)
+        Assert.AreEqual(40, first)
+        Assert.AreEqual(Grid().DefaultCellStyle.Font.Height + 6, Grid().Rows(0).Height)
+        Pump(200)
+        Assert.IsNotEmpty(Ink(Grid().Rows(0).Cells("name")))
         Settings.Reload()
-        Assert.AreEqual(40, CInt(Settings.RowHeight))
+        Assert.AreEqual(10, CInt(Settings.RowHeight))
     End Sub
 
     ' Job 30: "Word cell font", "Word row font", "Word cell font", each with another size: all are drawn.
@@ -117,19 +127,61 @@ Public Class GridLayoutTests
         Next
     End Sub
 
-    ' The dark pixels (the text) that the screen shows inside the cell.
-    Private Function Ink(c As DataGridViewCell) As List(Of Integer)
-        Dim r = c.DataGridView.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)
-        r.Inflate(-2, -2)
-        Dim dark As New List(Of Integer)
-        Using b As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(b)
-            g.CopyFromScreen(c.DataGridView.PointToScreen(r.Location), Point.Empty, r.Size)
-            For i = 0 To r.Width * r.Height - 1
-                If b.GetPixel(i Mod r.Width, i \ r.Width).GetBrightness() < 0.3 Then dark.Add(i)
-            Next
-        End Using
-        Return dark
+    ' Jobs 7, 11, 12, 21, 29, 31 and 42: at a zoom of 14 the other grids draw their text too: the Columns tab, Row in
+    ' Window, the rows shown vertically, Preview Table, the floating table's Columns tab and the duplicates search.
+    ' The main grid's row numbers are seen on their black headers.
+    <Test>
+    Public Sub OtherGridsDrawTextAtLargeZoomAndRowNumbersAreSeen()
+        Settings.Str_Value_Zoom = 14
+        Open()
+        Dim m = TestApp.Main
+        m.Left = 0 ' wider than the screen, it starts left of it
+        Pump(200)
+        Assert.IsNotEmpty(Ink(Grid().Rows(1).HeaderCell, Function(p) p.GetBrightness() > 0.7), "row number")
+        m.tcTabInsideTables.SelectedIndex = 1
+        Drawn(DirectCast(m.tcTabInsideTables.TabPages(1).Controls(0), DataGridView), "Columns tab")
+        m.tcTabInsideTables.SelectedIndex = 0
+        Grid().CurrentCell = Grid().Rows(1).Cells("name")
+        Click(m.btnRowInWindow)
+        Drawn(Opened(Of frmRownInWindow)().dgv1, "Row in Window")
+        m.InConfrontedTabToolStripMenuItem.PerformClick()
+        Drawn(m.dgv1, "vertical rows")
+        m.InConfrontedTabToolStripMenuItem.PerformClick()
+        m.TableInfoToolStripMenuItem.PerformClick()
+        Drawn(Opened(Of frmTableInfo)().dgv1, "Preview Table")
+        m.InFloatingTabToolStripMenuItem.PerformClick()
+        Dim float = Opened(Of frmFloatTable)()
+        float.tcTables.SelectedTab = float.tb2
+        Drawn(float.dgv2, "floating Columns tab")
+        Dim dup As New List(Of Integer)
+        OnDialog(Of frmDuplicatesDGV)(Sub(d)
+                                          d.dgv.ClearSelection()
+                                          Pump(300)
+                                          dup = Ink(d.dgv.Rows(0).Cells(0))
+                                          d.Close()
+                                      End Sub)
+        Click(m.btnRemoveDuplicates)
+        Dim f = Opened(Of frmRemoveDuplicates)()
+        f.rb2.Checked = True
+        ClickItem(f.clb1, "name")
+        Click(f.btnApply)
+        f.Close()
+        Assert.IsNotEmpty(dup, "duplicates")
+    End Sub
+
+    Private Function Opened(Of T As Form)() As T
+        WaitFor(Function() Application.OpenForms.OfType(Of T)().Any(Function(f) f.Visible), 10000)
+        Return Application.OpenForms.OfType(Of T)().First()
     End Function
+
+    ' The grid's first cell shows text; a window of its own is closed then.
+    Private Sub Drawn(g As DataGridView, what As String)
+        WaitFor(Function() g.Rows.Count > 0, 10000)
+        g.ClearSelection() ' white on Sienna is not dark
+        Pump(300)
+        Assert.IsNotEmpty(Ink(g.Rows(0).Cells(0)), what)
+        If g.FindForm() IsNot TestApp.Main Then g.FindForm().Close()
+    End Sub
 
     ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
     Private Sub AnswerFontDialog(size As String)

@@ -255,6 +255,36 @@ Public Class SaveTests
         Assert.AreEqual(2.5D, Scalar("SELECT price FROM public.h10_save WHERE name = 'b' AND qty = 2"))
     End Sub
 
+    ' Job 19: "Revert only added" removes the rows whose lines (one per column) are ticked, each once, and only
+    ' those: first two of four added rows, then one more of those the list still shows. Save writes the fourth.
+    <Test>
+    Public Sub RevertOnlyAddedRemovesTickedRowsOnce()
+        OpenItems()
+        For Each n In {"A", "B", "C", "D"}
+            TestApp.Main.AddRowToolStripMenuItem.PerformClick()
+            TypeInto(Grid().CurrentCell.RowIndex, "name", n, Keys.Enter)
+        Next
+        Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        AnswerMessageBoxes()
+        ' Clicked after the dialog handler returns, so a message box gets answered.
+        OnDialog(Of frmDiscardOnly)(Sub(f) f.BeginInvoke(Sub()
+                                                             f.tc1.SelectedIndex = 2
+                                                             For Each name In {"A C", "D"}
+                                                                 Dim rows = f.lv3.Items.Cast(Of ListViewItem).Where(Function(i) name.Split(" "c).Contains(i.SubItems(2).Text)).Select(Function(i) i.Text).ToList()
+                                                                 For Each it As ListViewItem In f.lv3.Items
+                                                                     it.Checked = rows.Contains(it.Text)
+                                                                 Next
+                                                                 f.btnApply.PerformClick()
+                                                             Next
+                                                             f.Close()
+                                                         End Sub))
+        TestApp.Main.RevertOnlyAddedRowsToolStripMenuItem.PerformClick()
+        CollectionAssert.AreEqual({"a", "b", "c", "B"}, GridNames())
+        TestApp.Main.btnSave1.PerformClick()
+        WaitFor(Function() DbNames().Length = 4, 20000)
+        CollectionAssert.AreEqual({"a", "b", "c", "B"}, DbNames())
+    End Sub
+
     ' Job 20: editors opened on every cell of two rows (a date, NULLs, numbers, text) and left untyped leave
     ' those rows as they were; the row typed into is the one modified.
     <Test>

@@ -229,6 +229,20 @@ Module TestApp
         Application.Run(New ApplicationContext)
     End Sub
 
+    ' The dark pixels (the text), or those that match, that the screen shows inside the cell.
+    Public Function Ink(c As DataGridViewCell, Optional match As Func(Of Color, Boolean) = Nothing) As List(Of Integer)
+        Dim r = c.DataGridView.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)
+        r.Inflate(-2, -2)
+        Dim dark As New List(Of Integer)
+        Using b As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(b)
+            g.CopyFromScreen(c.DataGridView.PointToScreen(r.Location), Point.Empty, r.Size)
+            For i = 0 To r.Width * r.Height - 1
+                If If(match, Function(p) p.GetBrightness() < 0.3)(b.GetPixel(i Mod r.Width, i \ r.Width)) Then dark.Add(i)
+            Next
+        End Using
+        Return dark
+    End Function
+
     ' A left click on the grid's cell: mouse down and up posted at it.
     Public Sub ClickCell(c As DataGridViewCell)
         Dim r = c.DataGridView.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, False)

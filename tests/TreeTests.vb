@@ -58,6 +58,29 @@ Public Class TreeTests
         Assert.AreEqual(4, cols.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
     End Sub
 
+    ' Job 8: with a table open, the tree panel's strip covers none of the Columns grid's cells (Mono laid it out 92
+    ' pixels wide); a click on it shows the tree, another hides it.
+    <Test>
+    Public Sub TreeStripCoversNoCellAndShowsAndHidesTree()
+        TestApp.MakeTable("h3_wide", "a:1")
+        TestApp.Sql("ALTER TABLE public.h3_wide ADD COLUMN c1 text, ADD COLUMN c2 text, ADD COLUMN c3 text, ADD COLUMN c4 text")
+        StartOnPublic()
+        OpenWith(TestApp.Main.InCurrentTabToolStripMenuItem, "h3_wide")
+        Dim m = TestApp.Main
+        m.Left = 0 ' wider than the screen, it starts left of it
+        m.tcTabInsideTables.SelectedIndex = 1
+        TestApp.Pump(300)
+        Dim g = DirectCast(m.tcTabInsideTables.TabPages(1).Controls(0), DataGridView)
+        Dim strip = m.ToolStrip8.RectangleToScreen(m.ToolStrip8.ClientRectangle)
+        For Each r As DataGridViewRow In g.Rows
+            Assert.IsFalse(strip.IntersectsWith(g.RectangleToScreen(g.GetCellDisplayRectangle(0, r.Index, False))), "row " & r.Index)
+        Next
+        For Each shown In {True, False}
+            TestApp.XClick(m.ToolStrip8, m.ToolStrip8.Items.Cast(Of ToolStripItem)().First(Function(i) i.Visible).Bounds)
+            Assert.AreEqual(shown, Not m.spc1.Panel1Collapsed)
+        Next
+    End Sub
+
     <Test>
     Public Sub OpenInNewTabMarksOldTabReadOnlyAndTabMenuAddsRenamesRemoves()
         StartOnPublic()
