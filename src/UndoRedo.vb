@@ -328,8 +328,8 @@ Public Class UndoRedo
         ' The list has a line per column of each row: each ticked row is removed once, the last first, so the
         ' positions still to remove hold.
         Dim rows As New List(Of Integer)
-        ' A failure stops the remaining removals; the Finally block still takes every checked item
-        ' off the list.
+        ' A failure stops the remaining removals; the Finally block still reads the list again, as the rows
+        ' after a removed one move up.
         Try
             For Each lvi As ListViewItem In myList.CheckedItems
                 If lvi.Checked Then
@@ -349,11 +349,7 @@ Public Class UndoRedo
         Catch ex As Exception
 
         Finally
-            For Each lvi As ListViewItem In myList.CheckedItems
-                If lvi.Checked Then
-                    myList.Items.Remove(lvi)
-                End If
-            Next
+            getDsAdded(myDs, myList)
 
         End Try
 

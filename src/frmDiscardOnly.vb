@@ -62,8 +62,6 @@ Public Class frmDiscardOnly
             'UndoRedo Addition
             Dim RevertAdd As UndoRedo = New UndoRedo
             RevertAdd.revertAdded(Me.dgv, lv3, ds)
-            ' The rows after a removed one move up: the list is read again.
-            RevertAdd.getDsAdded(ds, lv3)
         Else
             MessageBox.Show("Check at least an item to continue", "Revert Changes", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
