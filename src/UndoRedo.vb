@@ -8,7 +8,7 @@ Public Class UndoRedo
     Dim addNumber As Integer = 0
     ''' <summary>
     ''' These counters live on the instance between calls. numberDeleted is set only by
-    ''' revertDeleted and revertAdded, and each counter keeps its old value when no row has that
+    ''' revertDeleted, and each counter keeps its old value when no row has that
     ''' state.
     ''' </summary>
     Dim numberDeleted As Integer = 0
@@ -317,33 +317,23 @@ Public Class UndoRedo
     Public Function revertAdded(ByVal dgv As DataGridView, ByVal myList As ListView, ByVal myDs As DataSet)
 
         dt = myDs.Tables(0)
-        Dim d As DataSet = myDs.GetChanges(DataRowState.Deleted)
-        If d IsNot Nothing Then
-            numberDeleted = myDs.GetChanges(DataRowState.Deleted).Tables(0).Rows.Count
-        End If
 
-        Dim rowNumber As Integer
         Dim originalRowPosition As Integer = 0
-        rowNumber = 0
-        ' The list has a line per column of each row: each ticked row is removed once, the last first, so the
-        ' positions still to remove hold.
-        Dim rows As New List(Of Integer)
+        ' The list has a line per column of each row, numbered by the row's 1-based index in the table,
+        ' which holds whatever the grid's sort or filter: the ticked rows are gathered once each, then
+        ' deleted, which takes an added row out of the table.
+        Dim rows As New List(Of DataRow)
         ' A failure stops the remaining removals; the Finally block still reads the list again, as the rows
         ' after a removed one move up.
         Try
             For Each lvi As ListViewItem In myList.CheckedItems
                 If lvi.Checked Then
                     originalRowPosition = CType(lvi.SubItems(0).Text, Integer)
-                    ' The listed 1-based table index is shifted down by the number of deleted rows
-                    ' to give the binding-source position.
-                    rowNumber = originalRowPosition - 1 - numberDeleted
-                    If Not rows.Contains(rowNumber) Then rows.Add(rowNumber)
+                    If Not rows.Contains(dt.Rows(originalRowPosition - 1)) Then rows.Add(dt.Rows(originalRowPosition - 1))
                 End If
             Next
-            rows.Sort()
-            rows.Reverse()
-            For Each rowNumber In rows
-                bSource.RemoveAt(rowNumber)
+            For Each row As DataRow In rows
+                row.Delete()
             Next
 
         Catch ex As Exception

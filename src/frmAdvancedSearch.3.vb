@@ -144,8 +144,8 @@ Partial Public Class frmAdvancedSearch
             rows.HeaderCell.Value = (rows.Index + 1).ToString
             rows.HeaderCell.ToolTipText = (rows.Index + 1).ToString
             rows.MinimumHeight = 20
-            rows.Height = 30
         Next
+        frmSelectionPanel.FitRows(dgv, 30)
     End Sub
 #Region "Hide Controls"
     ''' <summary>

@@ -44,6 +44,10 @@ Public Class frmDiscardOnly
 
         Dim recoverAdd As UndoRedo = New UndoRedo
         recoverAdd.getDsAdded(ds, lv3)
+        ' Mono: the page shown when the dialog last closed stays over the one chosen before ShowDialog.
+        For Each page As TabPage In tc1.TabPages
+            If page IsNot tc1.SelectedTab Then page.Hide()
+        Next
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnApply.Click

@@ -132,6 +132,10 @@ Public Class frmFindReplace
     End Sub
 
     Private Sub btnReplaceAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReplaceAll.Click
+        ' A change moves its row on a grid sorted or filtered on that column, so the matching cells are
+        ' gathered by their rows' bound items first, and each row is looked up again when its cell is set.
+        ' The walk ends at the new row, whose cells hold Nothing, and a value a column refuses ends the replacing.
+        Dim hits As New List(Of Tuple(Of Object, Integer))
         Try
             If (cboReplace1.Text <> "" AndAlso cbMCase2.Checked = True) Then
                 ' Terms typed on the Replace tab go only into its own find list, never into
@@ -151,7 +155,7 @@ Public Class frmFindReplace
                         If l_FndRoll.Value.ToString().ToLower().Contains(l_FndStrng.ToLower()) = True Then
                             ' As with single replace, the whole cell becomes the Replace with
                             ' text. An empty Replace with text sets matching cells to "".
-                            l_FndRoll.Value = cboReplace2.Text
+                            hits.Add(Tuple.Create(row.DataBoundItem, c_col))
                         End If
                         c_col += 1
                     Next
@@ -172,7 +176,7 @@ Public Class frmFindReplace
                     For Each col As DataGridViewColumn In l_FndRept.Columns
                         l_FndRoll = l_FndRept.Rows(c_row).Cells(c_col)
                         If l_FndRoll.Value.ToString().ToLower().Equals(l_FndStrng.ToLower()) = True Then
-                            l_FndRoll.Value = cboReplace2.Text
+                            hits.Add(Tuple.Create(row.DataBoundItem, c_col))
                         End If
                         c_col += 1
                     Next
@@ -180,6 +184,17 @@ Public Class frmFindReplace
                     c_row += 1
                 Next
             End If
+        Catch ex As Exception
+
+        End Try
+        Try
+            ' Mono: the edit its binding begins on the first row at load is left open when a sort moves that row, and
+            ' would hold the row's new value back from Save, so each changed row's edit is ended.
+            For Each hit In hits
+                For Each row As DataGridViewRow In frmSelectionPanel.FndRep.Rows
+                    If row.DataBoundItem Is hit.Item1 Then row.Cells(hit.Item2).Value = cboReplace2.Text : hit.Item1.EndEdit() : Exit For
+                Next
+            Next
         Catch ex As Exception
 
         End Try

@@ -91,11 +91,11 @@ Public Class frmVerticalRow
             row.HeaderCell.Value = (row.Index + 1).ToString
             row.HeaderCell.ToolTipText = (row.Index + 1).ToString
             row.MinimumHeight = 20
-            row.Height = 30
             If row.Index = max AndAlso row.IsNewRow Then
                 row.HeaderCell.Value = ""
                 row.HeaderCell.ToolTipText = "(New)"
             End If
         Next
+        frmSelectionPanel.FitRows(dgv, 30)
     End Sub
 End Class

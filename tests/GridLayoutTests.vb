@@ -127,12 +127,13 @@ Public Class GridLayoutTests
         Next
     End Sub
 
-    ' Jobs 7, 11, 12, 21, 29, 31 and 42: at a zoom of 14 the other grids draw their text too: the Columns tab, Row in
-    ' Window, the rows shown vertically, Preview Table, the floating table's Columns tab and the duplicates search.
-    ' The main grid's row numbers are seen on their black headers.
+    ' Jobs 7, 11, 12, 21, 29, 31, 39 and 42: at a zoom of 16 the other grids draw their text too: the Columns tab, Row
+    ' in Window, the rows shown vertically in the panel and in their window, Preview Table, the floating table's
+    ' Columns tab, the duplicates search and Advanced Search's results. The main grid's row numbers are seen on their
+    ' black headers.
     <Test>
     Public Sub OtherGridsDrawTextAtLargeZoomAndRowNumbersAreSeen()
-        Settings.Str_Value_Zoom = 14
+        Settings.Str_Value_Zoom = 16
         Open()
         Dim m = TestApp.Main
         m.Left = 0 ' wider than the screen, it starts left of it
@@ -147,6 +148,21 @@ Public Class GridLayoutTests
         m.InConfrontedTabToolStripMenuItem.PerformClick()
         Drawn(m.dgv1, "vertical rows")
         m.InConfrontedTabToolStripMenuItem.PerformClick()
+        m.ToolStripMenuItem9.PerformClick()
+        Drawn(Opened(Of frmVerticalRow)().dgv1, "vertical rows' window")
+        Dim found As New List(Of Integer)
+        OnDialog(Of frmAdvancedSearch)(Sub(search) search.BeginInvoke(Sub()
+                                                                          search.cbo1.SelectedItem = "name"
+                                                                          search.cboFilter1.SelectedItem = "like"
+                                                                          search.txtValue1.Text = "a"
+                                                                          search.btnAvSearch.PerformClick()
+                                                                          search.dgv1.ClearSelection()
+                                                                          Pump(300)
+                                                                          found = Ink(search.dgv1.Rows(0).Cells(0))
+                                                                          search.Close()
+                                                                      End Sub))
+        Click(m.btnOpenAdSearch)
+        Assert.IsNotEmpty(found, "Advanced Search")
         m.TableInfoToolStripMenuItem.PerformClick()
         Drawn(Opened(Of frmTableInfo)().dgv1, "Preview Table")
         m.InFloatingTabToolStripMenuItem.PerformClick()

@@ -255,21 +255,26 @@ Public Class SaveTests
         Assert.AreEqual(2.5D, Scalar("SELECT price FROM public.h10_save WHERE name = 'b' AND qty = 2"))
     End Sub
 
-    ' Job 19: "Revert only added" removes the rows whose lines (one per column) are ticked, each once, and only
-    ' those: first two of four added rows, then one more of those the list still shows. Save writes the fourth.
+    ' Job 19: "Revert only added", on a grid sorted by name, removes the rows whose lines (one per column) are ticked,
+    ' each once, and only those: first two of four added rows, then one more of those the list still shows. Save
+    ' writes the fourth. The dialog, last closed on its Deleted page, opens on its Added page.
     <Test>
     Public Sub RevertOnlyAddedRemovesTickedRowsOnce()
         OpenItems()
-        For Each n In {"A", "B", "C", "D"}
+        XClick(Grid(), Grid().GetCellDisplayRectangle(Grid().Columns("name").Index, -1, False))
+        For Each n In {"a2", "b2", "c2", "d2"}
             TestApp.Main.AddRowToolStripMenuItem.PerformClick()
             TypeInto(Grid().CurrentCell.RowIndex, "name", n, Keys.Enter)
         Next
         Grid().CurrentCell = Grid().Rows(0).Cells("name")
+        OnDialog(Of frmDiscardOnly)(Sub(f) f.BeginInvoke(Sub() f.Close()))
+        TestApp.Main.tsmiRevertDeleted.PerformClick()
         AnswerMessageBoxes()
+        Dim shown As String() = Nothing
         ' Clicked after the dialog handler returns, so a message box gets answered.
         OnDialog(Of frmDiscardOnly)(Sub(f) f.BeginInvoke(Sub()
-                                                             f.tc1.SelectedIndex = 2
-                                                             For Each name In {"A C", "D"}
+                                                             shown = f.tc1.TabPages.Cast(Of TabPage).Where(Function(p) p.Visible).Select(Function(p) p.Text).ToArray()
+                                                             For Each name In {"a2 c2", "d2"}
                                                                  Dim rows = f.lv3.Items.Cast(Of ListViewItem).Where(Function(i) name.Split(" "c).Contains(i.SubItems(2).Text)).Select(Function(i) i.Text).ToList()
                                                                  For Each it As ListViewItem In f.lv3.Items
                                                                      it.Checked = rows.Contains(it.Text)
@@ -279,10 +284,11 @@ Public Class SaveTests
                                                              f.Close()
                                                          End Sub))
         TestApp.Main.RevertOnlyAddedRowsToolStripMenuItem.PerformClick()
-        CollectionAssert.AreEqual({"a", "b", "c", "B"}, GridNames())
+        CollectionAssert.AreEqual({"Added Row(s)"}, shown)
+        CollectionAssert.AreEqual({"a", "b", "b2", "c"}, GridNames())
         TestApp.Main.btnSave1.PerformClick()
         WaitFor(Function() DbNames().Length = 4, 20000)
-        CollectionAssert.AreEqual({"a", "b", "c", "B"}, DbNames())
+        CollectionAssert.AreEqual({"a", "b", "c", "b2"}, DbNames())
     End Sub
 
     ' Job 20: editors opened on every cell of two rows (a date, NULLs, numbers, text) and left untyped leave

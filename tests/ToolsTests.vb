@@ -49,17 +49,23 @@ Public Class ToolsTests
         StringAssert.Contains(",a,1,", text)
     End Sub
 
+    ' Replace All on a grid sorted on that column changes every matching cell, the first row's too, and Save writes them.
     <Test>
     Public Sub FindAndReplaceAllChangesMatchingCells()
-        Dim g = OpenItems()
+        TestApp.MakeTable("h16_tools", "b:1", "a:2", "b:2", "b:2")
+        TestApp.OpenTable("h16_tools")
+        Dim g = TestApp.Grid()
+        TestApp.XClick(g, g.GetCellDisplayRectangle(g.Columns("name").Index, -1, False))
         Click(TestApp.Main.btnFindReplace)
         Dim f = Application.OpenForms.OfType(Of frmFindReplace)().Single()
         f.cboReplace1.Text = "b"
         f.cboReplace2.Text = "z"
         Click(f.btnReplaceAll)
-        Assert.AreEqual({"a", "z", "z"}, TestApp.GridNames(g))
-        ' Find Next and Replace, on part of a cell and on the whole cell, say when the word is nowhere.
+        Assert.AreEqual({"a", "z", "z", "z"}, TestApp.GridNames(g))
         TestApp.AnswerMessageBoxes()
+        Click(TestApp.Main.btnSave1)
+        TestApp.WaitFor(Function() TestApp.Scalar("SELECT string_agg(name, '' ORDER BY id) FROM public.h16_tools").ToString() = "zazz", 20000)
+        ' Find Next and Replace, on part of a cell and on the whole cell, say when the word is nowhere.
         f.cboFind.Text = "zz"
         Click(f.btnFindNext)
         f.cb1MCase.Checked = False
