@@ -156,9 +156,7 @@ Public Class GridLayoutTests
                                                                           search.cboFilter1.SelectedItem = "like"
                                                                           search.txtValue1.Text = "a"
                                                                           search.btnAvSearch.PerformClick()
-                                                                          search.dgv1.ClearSelection()
-                                                                          Pump(300)
-                                                                          found = Ink(search.dgv1.Rows(0).Cells(0))
+                                                                          found = FirstCellInk(search.dgv1)
                                                                           search.Close()
                                                                       End Sub))
         Click(m.btnOpenAdSearch)
@@ -171,9 +169,7 @@ Public Class GridLayoutTests
         Drawn(float.dgv2, "floating Columns tab")
         Dim dup As New List(Of Integer)
         OnDialog(Of frmDuplicatesDGV)(Sub(d)
-                                          d.dgv.ClearSelection()
-                                          Pump(300)
-                                          dup = Ink(d.dgv.Rows(0).Cells(0))
+                                          dup = FirstCellInk(d.dgv)
                                           d.Close()
                                       End Sub)
         Click(m.btnRemoveDuplicates)
@@ -192,12 +188,18 @@ Public Class GridLayoutTests
 
     ' The grid's first cell shows text; a window of its own is closed then.
     Private Sub Drawn(g As DataGridView, what As String)
+        Assert.IsNotEmpty(FirstCellInk(g), what)
+        If g.FindForm() IsNot TestApp.Main Then g.FindForm().Close()
+    End Sub
+
+    ' The text pixels of the grid's first cell, read once the grid has rows; a modal dialog's handler keeps them to
+    ' assert after the dialog has closed.
+    Private Function FirstCellInk(g As DataGridView) As List(Of Integer)
         WaitFor(Function() g.Rows.Count > 0, 10000)
         g.ClearSelection() ' white on Sienna is not dark
         Pump(300)
-        Assert.IsNotEmpty(Ink(g.Rows(0).Cells(0)), what)
-        If g.FindForm() IsNot TestApp.Main Then g.FindForm().Close()
-    End Sub
+        Return Ink(g.Rows(0).Cells(0))
+    End Function
 
     ' Answers the next font dialog (Mono's DialogForm): picks the size in its list, then OK.
     Private Sub AnswerFontDialog(size As String)
