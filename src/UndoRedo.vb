@@ -257,9 +257,11 @@ Public Class UndoRedo
             unchangedNumber = myDs.GetChanges(DataRowState.Unchanged).Tables(0).Rows.Count
         End If
 
-        ' These are the rows still present in the table; restored rows are appended after them, so
-        ' j starts here.
+        ' These are the rows still present in the table; j counts on from here through the restored rows,
+        ' which are filled through the row views AddNew gives: on a sorted or filtered grid a row's place
+        ' in the grid is not its place in the table.
         TotalRowInDt = addNumber + unchangedNumber + modifiedNumber
+        Dim added As New List(Of DataRowView)
 
         ' Each deleted row was listed once per column, so checked items over columns gives the
         ' number of rows to add. "#" rounds, e.g. 7 items over 3 columns gives 2, while 0 formats
@@ -268,12 +270,12 @@ Public Class UndoRedo
         If Not Integer.TryParse(countToAdd.ToString("#"), i) Then i = 0
         ' Up to one row's worth of checked items adds exactly one row.
         If myList.CheckedItems.Count <= dt.Columns.Count Then
-            bSource.AddNew()
+            added.Add(bSource.AddNew())
             j = TotalRowInDt
             i = 0
         Else
             For row As Integer = 0 To i - 1
-                bSource.AddNew()
+                added.Add(bSource.AddNew())
             Next
 
             j = TotalRowInDt
@@ -290,9 +292,7 @@ Public Class UndoRedo
                 ' columns fill rows j and j+1.
                 Do While j <= TotalRowInDt + i
                     Do While col <= (dt.Columns.Count - 1)
-                        Dim cell As DataGridViewCell
-                        cell = dgv.Rows(j).Cells(col)
-                        cell.Value = element
+                        added(j - TotalRowInDt)(col) = element
                         col += 1
                         If col = dt.Columns.Count Then
                             j += 1

@@ -229,13 +229,17 @@ Public Class SaveTests
         Assert.AreEqual("typed", View().Table.GetChanges(DataRowState.Modified).Rows.Cast(Of DataRow).Single()("name"))
     End Sub
 
-    ' Job 19: "Revert partially > deleted", all items of the removed row ticked, brings the row back with
-    ' each value in its own column, into the grid of this table though the dialog was used on an earlier one
-    ' (issue 20.10).
+    ' Job 19: "Revert partially > deleted", on a grid sorted by name, all items of the two removed rows ticked, brings
+    ' each row back with each value in its own column, and changes no other row, into the grid of this table though
+    ' the dialog was used on an earlier one (issue 20.10).
     <Test>
     Public Sub DiscardRevertsDeletedRow()
         OpenItems()
-        View()(1).Delete()
+        XClick(Grid(), Grid().GetCellDisplayRectangle(Grid().Columns("name").Index, -1, False))
+        For Each r In {1, 0}
+            XClick(Grid(), Grid().GetCellDisplayRectangle(Grid().Columns("name").Index, r, False))
+            TestApp.Main.DeleteOnlySelectedRowToolStripMenuItem.PerformClick()
+        Next
         OnDialog(Of frmDiscardOnly)(Sub(f)
                                         For Each it As ListViewItem In f.lv2.Items
                                             it.Checked = True
@@ -244,15 +248,14 @@ Public Class SaveTests
                                         f.Close()
                                     End Sub)
         TestApp.Main.tsmiRevertDeleted.PerformClick()
-        Assert.AreEqual({"2", "b", "2", "2.50"}, View()(2).Row.ItemArray.Select(Function(v) v.ToString()).ToArray())
-        CollectionAssert.AreEqual({"a", "c", "b"}, GridNames())
-        ' Main "Save" then keeps the row in the table (it deleted it); its serial id is a new one.
+        Assert.AreEqual({"2", "b", "2", "2.50"}, View()(1).Row.ItemArray.Select(Function(v) v.ToString()).ToArray())
+        CollectionAssert.AreEqual({"a", "b", "c"}, GridNames())
+        ' Main "Save" then keeps the rows in the table (it deleted them); their serial ids are new ones.
         Dim g = Grid()
         AnswerMessageBoxes()
         TestApp.Main.btnSave1.PerformClick()
         WaitFor(Function() Grid() IsNot g, 20000)
-        CollectionAssert.AreEquivalent({"a", "b", "c"}, DbNames())
-        Assert.AreEqual(2.5D, Scalar("SELECT price FROM public.h10_save WHERE name = 'b' AND qty = 2"))
+        Assert.AreEqual("c33.50 a11.50 b22.50", Scalar("SELECT string_agg(name || qty || price, ' ' ORDER BY id) FROM public.h10_save"))
     End Sub
 
     ' Job 19: "Revert only added", on a grid sorted by name, removes the rows whose lines (one per column) are ticked,
