@@ -5,15 +5,11 @@ Public Class UndoRedo
     ''' the DataSet.
     ''' </summary>
     Dim bSource As BindingSource = My.Settings.DataSourceBindingSource
-    Dim addNumber As Integer = 0
     ''' <summary>
-    ''' These counters live on the instance between calls. numberDeleted is set only by
-    ''' revertDeleted, and each counter keeps its old value when no row has that
-    ''' state.
+    ''' This counter lives on the instance between calls. It is set only by revertDeleted, and
+    ''' keeps its old value when no row is deleted.
     ''' </summary>
     Dim numberDeleted As Integer = 0
-    Dim modifiedNumber As Integer = 0
-    Dim unchangedNumber As Integer = 0
 
     Public Function getDsDeleted(ByVal myDs As DataSet, ByVal myList As ListView)
         dt = myDs.Tables(0)
@@ -236,7 +232,6 @@ Public Class UndoRedo
         Dim element As String = String.Empty
         Dim i As Integer
         Dim j As Integer = 0
-        Dim TotalRowInDt As Integer = 0
         Dim col As Integer = 0
 
         dt = myDs.Tables(0)
@@ -244,23 +239,9 @@ Public Class UndoRedo
         If d IsNot Nothing Then
             numberDeleted = myDs.GetChanges(DataRowState.Deleted).Tables(0).Rows.Count
         End If
-        Dim a As DataSet = myDs.GetChanges(DataRowState.Added)
-        If a IsNot Nothing Then
-            addNumber = myDs.GetChanges(DataRowState.Added).Tables(0).Rows.Count
-        End If
-        Dim u As DataSet = myDs.GetChanges(DataRowState.Modified)
-        If u IsNot Nothing Then
-            modifiedNumber = myDs.GetChanges(DataRowState.Modified).Tables(0).Rows.Count
-        End If
-        Dim t As DataSet = myDs.GetChanges(DataRowState.Unchanged)
-        If t IsNot Nothing Then
-            unchangedNumber = myDs.GetChanges(DataRowState.Unchanged).Tables(0).Rows.Count
-        End If
 
-        ' These are the rows still present in the table; j counts on from here through the restored rows,
-        ' which are filled through the row views AddNew gives: on a sorted or filtered grid a row's place
-        ' in the grid is not its place in the table.
-        TotalRowInDt = addNumber + unchangedNumber + modifiedNumber
+        ' The restored rows are filled through the row views AddNew gives, j counting them: on a sorted
+        ' or filtered grid a row's place in the grid is not its place in the table.
         Dim added As New List(Of DataRowView)
 
         ' Each deleted row was listed once per column, so checked items over columns gives the
@@ -271,15 +252,11 @@ Public Class UndoRedo
         ' Up to one row's worth of checked items adds exactly one row.
         If myList.CheckedItems.Count <= dt.Columns.Count Then
             added.Add(bSource.AddNew())
-            j = TotalRowInDt
             i = 0
         Else
             For row As Integer = 0 To i - 1
                 added.Add(bSource.AddNew())
             Next
-
-            j = TotalRowInDt
-
         End If
 
         ' Mono: the items' own enumerator skips the item after a removed one, so a copy is walked.
@@ -290,9 +267,9 @@ Public Class UndoRedo
                 ' Both loops exit after one cell, so each checked item fills one cell. After the
                 ' last column, col wraps to 0 and j moves to the next row, e.g. 6 items over 3
                 ' columns fill rows j and j+1.
-                Do While j <= TotalRowInDt + i
+                Do While j <= i
                     Do While col <= (dt.Columns.Count - 1)
-                        added(j - TotalRowInDt)(col) = element
+                        added(j)(col) = element
                         col += 1
                         If col = dt.Columns.Count Then
                             j += 1
