@@ -406,6 +406,14 @@ Partial Public Class frmSelectionPanel
             AddHandler DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).DataBindingComplete, AddressOf dataGridView1_DataBindingComplete
             ' Mono raises DataBindingComplete only when the source is set, not when a filter resets the list.
             AddHandler bs.ListChanged, Sub(s, ev) If ev.ListChangedType = System.ComponentModel.ListChangedType.Reset Then dataGridView1_DataBindingComplete(s, Nothing)
+            ' Mono's grid, when its current row is deleted, leaves its current cell's address and the binding a row
+            ' past the row it then shows current: that row is made current again.
+            AddHandler bs.ListChanged, Sub(s, ev)
+                                           Dim c = DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CurrentCell
+                                           If ev.ListChangedType <> System.ComponentModel.ListChangedType.ItemDeleted OrElse c Is Nothing OrElse c.DataGridView.CurrentCellAddress.Y = c.RowIndex Then Return
+                                           c.DataGridView.CurrentCell = Nothing
+                                           c.DataGridView.CurrentCell = c
+                                       End Sub
 
             AddHandler DirectCast(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).KeyDown, AddressOf dataGridView1_KeyDown
 

@@ -155,13 +155,19 @@ Public Class EditTests
     End Sub
 
     ' Job 16: a right-click on b's header makes b current, so the row menu's "Delete only selected row"
-    ' removes b, not a.
+    ' removes b, not a; then c (id 3), shown current in b's place and named by the address and input boxes, goes
+    ' the same way (Mono's grid had left d current behind it).
     <Test>
     Public Sub RowMenuActsOnRightClickedRow()
         OpenItems()
-        ClickHeader(1, MouseButtons.Right)
-        TestApp.Main.DeleteOnlySelectedRowToolStripMenuItem.PerformClick()
+        Dim m = TestApp.Main
+        XClick(Grid(), Grid().GetCellDisplayRectangle(-1, 1, False), "3")
+        For Each i As ToolStripItem In {m.ToolStripMenuItem13, m.DeleteOnlySelectedRowToolStripMenuItem} : XClick(i.Owner, i.Bounds) : Next
         CollectionAssert.AreEqual({"a", "c", "d"}, Names())
+        Assert.AreEqual({"C1R2", "3"}, {m.txtColRow.Text, m.txtCellContent.Text})
+        XClick(Grid(), Grid().GetCellDisplayRectangle(-1, 1, False), "3")
+        For Each i As ToolStripItem In {m.ToolStripMenuItem13, m.DeleteOnlySelectedRowToolStripMenuItem} : XClick(i.Owner, i.Bounds) : Next
+        CollectionAssert.AreEqual({"a", "d"}, Names())
     End Sub
 
     ' Job 16: a click on e's header makes e current and selected, so Main "Remove all selected rows"
