@@ -547,9 +547,7 @@ Partial Public Class frmSelectionPanel
     Private Sub RemoveRowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveRowsToolStripMenuItem.Click
         Try
             BindingNavigatorDeleteItem.PerformClick()
-            ' This only works where the selected tab's first control is the grid itself. Otherwise
-            ' the cast fails and the exception is swallowed.
-            setrownumber(CType(tcTables.SelectedTab.Controls(0), DataGridView))
+            setrownumber(CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView))
         Catch ex As Exception
 
         End Try

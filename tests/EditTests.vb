@@ -137,8 +137,9 @@ Public Class EditTests
         Pump(100)
     End Sub
 
-    ' Job 16: Main "Remove only selected row" removes the current row (it used to add one), as the
-    ' row menu's "Delete only selected row" does; the row stays in the DataSet as deleted until saved.
+    ' Job 16: Main "Remove only selected row" removes the current row (it used to add one) and numbers
+    ' the headers again, as the row menu's "Delete only selected row" does; the row stays in the DataSet
+    ' as deleted until saved.
     <Test>
     Public Sub RemoveOnlySelectedRowDeletesCurrentRow()
         OpenItems()
@@ -147,6 +148,7 @@ Public Class EditTests
         TestApp.Main.RemoveRowsToolStripMenuItem.PerformClick()
         Pump(100)
         CollectionAssert.AreEqual({"a", "c", "d"}, Names())
+        CollectionAssert.AreEqual({"1", "2", "3"}, g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.HeaderCell.Value).ToArray())
         g.CurrentCell = g.Rows(0).Cells("name")
         TestApp.Main.DeleteOnlySelectedRowToolStripMenuItem.PerformClick()
         Pump(100)
