@@ -108,7 +108,7 @@ Module TestApp
         node.TreeView.SelectedNode = node
         Main.txttableshow.Text = name
         Main.tmr2.Start()
-        WaitFor(Function() Main.txthidetable.Text = name AndAlso Grid() IsNot Nothing AndAlso Grid().Rows.Count > 0, 20000)
+        WaitFor(Function() Not Main.tmr2.Enabled AndAlso Main.txthidetable.Text = name AndAlso Grid() IsNot Nothing AndAlso Grid().Rows.Count > 0, 20000)
         Pump(300)
     End Sub
 
