@@ -24,18 +24,23 @@ Module ACCESSCNN
 
         cn.ConnectionString = "Data source= " + sv + "; Integrated Security=TRUE"
         cn.Open()
-        cm = New OleDbCommand(st, cn)
-        Dim rd As OleDbDataReader = cm.ExecuteReader()
+        Try
+            cm = New OleDbCommand(st, cn)
+            Dim rd As OleDbDataReader = cm.ExecuteReader()
 
-        If rd.HasRows Then
-            While rd.Read()
-                cbo.Items.Add(rd.Item(0))
-            End While
+            If rd.HasRows Then
+                While rd.Read()
+                    cbo.Items.Add(rd.Item(0))
+                End While
+                cn.Close()
+                Return (True)
+            Else
+                rd.Close()
+                Return (False)
+            End If
+        Finally
             cn.Close()
-            Return (True)
-        Else
-            Return (False)
-        End If
+        End Try
 
     End Function
 
@@ -56,8 +61,11 @@ Module ACCESSCNN
                 cbo.Items.Add(rd.Item(0))
             End While
             rd.Close()
+            cn.Close()
             Return (True)
         Else
+            rd.Close()
+            cn.Close()
             Return (False)
         End If
 
@@ -74,6 +82,7 @@ Module ACCESSCNN
         ' The result is stored as "Customtable" and returned through Tables(0).
         da.Fill(dataSet, "Customtable")
         toDataTable = dataSet.Tables(0)
+        cn.Close()
 
         Return toDataTable
 
@@ -154,15 +163,19 @@ Module ACCESSCNN
         Dim toDataTable As DataTable = New DataTable With {.Locale = System.Globalization.CultureInfo.InvariantCulture}
         Dim da = New OleDbDataAdapter(st, cn)
 
-        da.Fill(dataSet)
-        toDataTable = dataSet.Tables(0)
+        Try
+            da.Fill(dataSet)
+            toDataTable = dataSet.Tables(0)
 
-        ' The result must have at least one row with the columns ServerName, Version, Edition and
-        ' LoggedUser; an empty result throws here.
-        txtsv = dataSet.Tables(0).Rows(0)("ServerName")
-        txtversion = dataSet.Tables(0).Rows(0)("Version")
-        txtedition = dataSet.Tables(0).Rows(0)("Edition")
-        txtuser = dataSet.Tables(0).Rows(0)("LoggedUser")
+            ' The result must have at least one row with the columns ServerName, Version, Edition and
+            ' LoggedUser; an empty result throws here.
+            txtsv = dataSet.Tables(0).Rows(0)("ServerName")
+            txtversion = dataSet.Tables(0).Rows(0)("Version")
+            txtedition = dataSet.Tables(0).Rows(0)("Edition")
+            txtuser = dataSet.Tables(0).Rows(0)("LoggedUser")
+        Finally
+            cn.Close()
+        End Try
 
         Return toDataTable
 
