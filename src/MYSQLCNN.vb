@@ -16,20 +16,25 @@ Module MYSQLCNN
 
         cnn.ConnectionString = "Server= " & sv & "; IntegratedSecurity=yes; Uid=auth_windows"
         cnn.Open()
-        cmd = New MySqlCommand(st, cnn)
-        dr = cmd.ExecuteReader
+        Try
+            cmd = New MySqlCommand(st, cnn)
+            dr = cmd.ExecuteReader
 
-        If dr.HasRows Then
+            If dr.HasRows Then
 
-            While dr.Read
-                cbo.Items.Add(dr(0))
+                While dr.Read
+                    cbo.Items.Add(dr(0))
 
-            End While
+                End While
 
-            Return True
-        Else
-            Return False
-        End If
+                Return True
+            Else
+                Return False
+            End If
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -45,21 +50,26 @@ Module MYSQLCNN
 
         cnn.ConnectionString = "Server= " & sv & "; UiD= " & user & "; Pwd= " & pw & "; IntegratedSecurity=no"
         cnn.Open()
-        cmd = New MySqlCommand(st, cnn)
-        dr = cmd.ExecuteReader
+        Try
+            cmd = New MySqlCommand(st, cnn)
+            dr = cmd.ExecuteReader
 
-        If dr.HasRows Then
+            If dr.HasRows Then
 
-            While dr.Read
-                cbo.Items.Add(dr.GetString(0))
-            End While
+                While dr.Read
+                    cbo.Items.Add(dr.GetString(0))
+                End While
 
-            dr.Close()
+                dr.Close()
 
-            Return True
-        Else
-            Return False
-        End If
+                Return True
+            Else
+                Return False
+            End If
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -72,13 +82,17 @@ Module MYSQLCNN
         Dim da As MySqlDataAdapter
 
         cnn.Open()
-        da = New MySqlDataAdapter(st, cnn)
-        Dim ds As New DataSet
-        da.Fill(ds, "Customtable")
-        Dim dt As New DataTable
-        dt.Locale() = Globalization.CultureInfo.InvariantCulture()
-        dt = ds.Tables(0)
-        Return (dt)
+        Try
+            da = New MySqlDataAdapter(st, cnn)
+            Dim ds As New DataSet
+            da.Fill(ds, "Customtable")
+            Dim dt As New DataTable
+            dt = ds.Tables(0)
+            dt.Locale() = Globalization.CultureInfo.InvariantCulture()
+            Return (dt)
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -92,20 +106,23 @@ Module MYSQLCNN
         Dim da As MySqlDataAdapter
 
         cnn.Open()
-        da = New MySqlDataAdapter(st, cnn)
-        Dim ds As New DataSet
-        da.Fill(ds, "Customtable")
-        Dim dt As New DataTable
-        dt.Locale() = Globalization.CultureInfo.InvariantCulture()
-        dt = ds.Tables(0)
-        dgv.DataSource = dt
-        ' The navigator needs this same bds, not the DataTable, to stay in step with the grid.
-        Dim bds As New BindingSource
-        bds.DataSource = dt
-        bn.BindingSource = bds
-        dgv.DataSource = bds
-        cnn.Close()
-        Return (dgv)
+        Try
+            da = New MySqlDataAdapter(st, cnn)
+            Dim ds As New DataSet
+            da.Fill(ds, "Customtable")
+            Dim dt As New DataTable
+            dt = ds.Tables(0)
+            dt.Locale() = Globalization.CultureInfo.InvariantCulture()
+            dgv.DataSource = dt
+            ' The navigator needs this same bds, not the DataTable, to stay in step with the grid.
+            Dim bds As New BindingSource
+            bds.DataSource = dt
+            bn.BindingSource = bds
+            dgv.DataSource = bds
+            Return (dgv)
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -118,17 +135,20 @@ Module MYSQLCNN
         Dim cnn As New MySqlConnection(cnnSt)
         Dim da As MySqlDataAdapter
         cnn.Open()
-        da = New MySqlDataAdapter(st, cnn)
-        Dim ds As New DataSet
-        da.Fill(ds, "Customtable")
-        Dim dt As New DataTable
-        dt = ds.Tables(0)
-        For Each c As DataRow In dt.Rows
+        Try
+            da = New MySqlDataAdapter(st, cnn)
+            Dim ds As New DataSet
+            da.Fill(ds, "Customtable")
+            Dim dt As New DataTable
+            dt = ds.Tables(0)
+            For Each c As DataRow In dt.Rows
 
-            tree.Nodes(0).Nodes(0).Nodes.Add(c.Item(0))
-        Next
-        cnn.Close()
-        Return (tree)
+                tree.Nodes(0).Nodes(0).Nodes.Add(c.Item(0))
+            Next
+            Return (tree)
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -158,17 +178,21 @@ Module MYSQLCNN
         Dim da As MySqlDataAdapter
 
         cnn.Open()
-        da = New MySqlDataAdapter(st, cnn)
-        Dim ds As New DataSet
-        da.Fill(ds)
-        Dim dt As New DataTable
-        dt.Locale() = Globalization.CultureInfo.InvariantCulture()
-        dt = ds.Tables(0)
-        txtsv = ds.Tables(0).Rows(0).Item("ServerName")
-        txtversion = ds.Tables(0).Rows(0).Item("Version")
-        txtedition = ds.Tables(0).Rows(0).Item("Edition")
-        txtuser = ds.Tables(0).Rows(0).Item("LoggedUser")
-        Return (dt)
+        Try
+            da = New MySqlDataAdapter(st, cnn)
+            Dim ds As New DataSet
+            da.Fill(ds)
+            Dim dt As New DataTable
+            dt = ds.Tables(0)
+            dt.Locale() = Globalization.CultureInfo.InvariantCulture()
+            txtsv = ds.Tables(0).Rows(0).Item("ServerName")
+            txtversion = ds.Tables(0).Rows(0).Item("Version")
+            txtedition = ds.Tables(0).Rows(0).Item("Edition")
+            txtuser = ds.Tables(0).Rows(0).Item("LoggedUser")
+            Return (dt)
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
