@@ -23,13 +23,15 @@ Public Class SQL
         cmd = New SqlCommand(st, cn)
         dataread = cmd.ExecuteReader
         If dataread.Read Then
-            While dataread.Read
+            Do
                 cbo.Items.Add(dataread(0))
-            End While
+            Loop While dataread.Read
             result = True
         Else
             result = False
         End If
+        dataread.Close()
+        cn.Close()
         Return result
     End Function
     ''' <summary>
@@ -42,19 +44,21 @@ Public Class SQL
         Dim result As Boolean
         Dim dataread As SqlDataReader
         cn = New SqlConnection
-        cn.ConnectionString = "Data source= " & cbo.Text & "; user id= " & user & "; password= " & pw & "; Integrated Security=FALSE"
+        cn.ConnectionString = "Data source= " & sv & "; user id= " & user & "; password= " & pw & "; Integrated Security=FALSE"
         cn.Open()
         cmd = New SqlCommand(st, cn)
         dataread = cmd.ExecuteReader
         If dataread.Read Then
-            While dataread.Read
+            Do
                 cbo.Items.Add(dataread(0))
-            End While
+            Loop While dataread.Read
             dataread.Close()
             result = True
         Else
             result = False
         End If
+        dataread.Close()
+        cn.Close()
         Return result
     End Function
     ''' <summary>
@@ -75,8 +79,8 @@ Public Class SQL
         cnn.Close()
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dgv.DataSource = (dt)
         Dim bsource As BindingSource
         bsource = New BindingSource()
@@ -97,10 +101,11 @@ Public Class SQL
         Dim ds As DataSet
         ds = New DataSet()
         da.Fill(ds, "Customtable")
+        cnn.Close()
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         Return dt
     End Function
     Function sql_chart(ByVal cnnSt As String, ByVal st As String, ByVal chart As Chart) As Chart
@@ -114,8 +119,8 @@ Public Class SQL
         da.Fill(ds, "Customtable")
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         chart.DataSource = (dt)
         cnn.Close()
         Return chart
@@ -193,10 +198,11 @@ Public Class SQL
         Dim ds As DataSet
         ds = New DataSet()
         da.Fill(ds, "Customtable")
+        cnn.Close()
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         txtsv = ds.Tables(0).Rows(0)("ServerName")
         txtversion = ds.Tables(0).Rows(0)("Version")
         txtedition = ds.Tables(0).Rows(0)("Edition")
@@ -247,13 +253,15 @@ Module SQLCNN
         cmd = New SqlCommand(st, cn)
         dataread = cmd.ExecuteReader
         If dataread.Read Then
-            While dataread.Read
+            Do
                 cbo.Items.Add(dataread(0))
-            End While
+            Loop While dataread.Read
             result = True
         Else
             result = False
         End If
+        dataread.Close()
+        cn.Close()
         Return result
     End Function
     Public Function cnn_ini_sql(ByVal sv As String, ByVal st As String, ByVal user As String, ByVal pw As String, ByVal cbo As ComboBox) As Boolean
@@ -262,19 +270,20 @@ Module SQLCNN
         Dim result As Boolean
         Dim dataread As SqlDataReader
         cn = New SqlConnection
-        cn.ConnectionString = "Data source= " & cbo.Text & "; user id= " & user & "; password= " & pw & "; Integrated Security=FALSE"
+        cn.ConnectionString = "Data source= " & sv & "; user id= " & user & "; password= " & pw & "; Integrated Security=FALSE"
         cn.Open()
         cmd = New SqlCommand(st, cn)
         dataread = cmd.ExecuteReader
         If dataread.Read Then
-            While dataread.Read
+            Do
                 cbo.Items.Add(dataread(0))
-            End While
+            Loop While dataread.Read
             dataread.Close()
             result = True
         Else
             result = False
         End If
+        cn.Close()
         Return result
     End Function
     Public Function sql_dgv(ByVal cnnSt As String, ByVal st As String, ByVal dgv As DataGridView, ByVal bn As BindingNavigator) As DataGridView
@@ -291,8 +300,8 @@ Module SQLCNN
         cnn.Close()
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dgv.DataSource = (dt)
         Dim bsource As BindingSource
         bsource = New BindingSource()
@@ -309,10 +318,11 @@ Module SQLCNN
         Dim ds As DataSet
         ds = New DataSet()
         da.Fill(ds, "Customtable")
+        cnn.Close()
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         Return dt
     End Function
     Public Function sql_chart(ByVal cnnSt As String, ByVal st As String, ByVal chart As Chart) As Chart
@@ -326,8 +336,8 @@ Module SQLCNN
         da.Fill(ds, "Customtable")
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         chart.DataSource = (dt)
         cnn.Close()
         Return chart
@@ -392,10 +402,11 @@ Module SQLCNN
         Dim ds As DataSet
         ds = New DataSet()
         da.Fill(ds, "Customtable")
+        cnn.Close()
         Dim dt As DataTable
         dt = New DataTable()
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         dt = ds.Tables(0)
+        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
         txtsv = ds.Tables(0).Rows(0)("ServerName")
         txtversion = ds.Tables(0).Rows(0)("Version")
         txtedition = ds.Tables(0).Rows(0)("Edition")
