@@ -28,10 +28,10 @@ Public Class ShowHideColumn
                         clb1.SetItemChecked(i, False)
                     End If
                 Next
-                clb1.CheckOnClick = True
             Catch ex As Exception
 
             End Try
+            clb1.CheckOnClick = True
         End With
     End Sub
 
@@ -67,7 +67,7 @@ Public Class ShowHideColumn
                     End If
                 Next
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End With
     End Sub
