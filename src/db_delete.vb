@@ -62,6 +62,7 @@ Public Class db_delete
             Next
 
         Catch ex As Exception
+            MsgBox("Error loading schemas" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Delete schema info")
         End Try
     End Sub
     Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
@@ -107,6 +108,7 @@ Public Class db_delete
                 End If
             End If
         Catch ex As Exception
+            If con IsNot Nothing Then con.Close()
             MsgBox("Error deleting a database" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Delete schema info")
             txtdatabase.Clear()
         End Try
@@ -136,7 +138,7 @@ Public Class db_delete
             load_tree()
             btnClearSearch.Visible = False
         Catch ex As Exception
-
+            MsgBox("Error loading settings" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Delete schema info")
         End Try
     End Sub
     Private Sub Esc_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -150,7 +152,7 @@ Public Class db_delete
     End Sub
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txtSearchTree.TextChanged
         If txtSearchTree.TextLength > 0 Then
-            FindInTreeView(TreeView1.Nodes(0).Nodes, txtSearchTree.Text)
+            If TreeView1.Nodes.Count > 0 Then FindInTreeView(TreeView1.Nodes(0).Nodes, txtSearchTree.Text)
             btnClearSearch.Visible = True
             btnSearchTree.Visible = False
         ElseIf txtSearchTree.TextLength = 0 Then
