@@ -30,6 +30,7 @@ Public Class frmAdSearchExport
         lv1.HideSelection = False
     End Sub
     Private Sub Excel_all()
+        Dim apps As Microsoft.Office.Interop.Excel.Application = Nothing
         Try
             Dim ObjFile As New SaveFileDialog
             ObjFile.FileName = "ELRANEX SQL"
@@ -44,7 +45,7 @@ Public Class frmAdSearchExport
             ' exit after this point restores it.
             Me.Cursor = Cursors.WaitCursor
 
-            Dim apps = New Microsoft.Office.Interop.Excel.Application()
+            apps = New Microsoft.Office.Interop.Excel.Application()
             Dim work = apps.Workbooks.Add
             Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = work.ActiveSheet
 
@@ -62,9 +63,9 @@ Public Class frmAdSearchExport
                 apps.Cells(2, colIndex).Style = "NewStyle"
                 apps.Cells(2, colIndex).Font.Size = 12
                 apps.Cells(2, colIndex).Font.Bold = True
-                apps.Cells(2, colIndex).Borders.Color = Color.Blue
+                apps.Cells(2, colIndex).Borders.Color = System.Drawing.ColorTranslator.ToOle(Color.Blue)
 
-                apps.Cells(1, 15).Font.Color = Color.Chocolate
+                apps.Cells(1, 15).Font.Color = System.Drawing.ColorTranslator.ToOle(Color.Chocolate)
                 apps.Cells(1, 15).Font.Bold = True
                 apps.Cells(1, 15).Font.Size = 20
                 apps.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
@@ -94,8 +95,10 @@ Public Class frmAdSearchExport
             work.SaveAs(ObjFile.FileName)
             work.Close(True)
             apps.Quit()
+            releaseObject(sheet)
             releaseObject(work)
-            releaseObject(work)
+            releaseObject(apps)
+            apps = Nothing
 
             GC.Collect()
 
@@ -108,6 +111,12 @@ Public Class frmAdSearchExport
         Catch ex As Exception
             MsgBox("Error exporting to Excel" & vbNewLine & "Cause : " & ex.Message, MsgBoxStyle.Critical, "Export info")
             Me.Cursor = Cursors.Default
+            If apps IsNot Nothing Then
+                apps.DisplayAlerts = False
+                apps.Quit()
+                releaseObject(apps)
+                apps = Nothing
+            End If
         End Try
     End Sub
     ''' <summary>
@@ -243,9 +252,10 @@ Public Class frmAdSearchExport
             Exit Sub
         End If
 
+        Dim writer As TextWriter = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim writer As TextWriter = New StreamWriter(ObjFile.FileName)
+            writer = New StreamWriter(ObjFile.FileName)
             Dim iColCount As Integer = dt.Columns.Count
             Dim iRowCount As Integer = dt.Rows.Count
             ' Commas go between names only, with none after the last column.
@@ -280,6 +290,10 @@ Public Class frmAdSearchExport
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MessageBox.Show("Error exporting to txt file", "Export Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If writer IsNot Nothing Then
+                writer.Close()
+            End If
+            Exit Sub
         End Try
 
         Me.Cursor = Cursors.Default

@@ -6,6 +6,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         Public ReadOnly Workbooks As New Workbooks(Me)
         Public ActiveWorkbook As Workbook
+        Public DisplayAlerts As Boolean = True
 
         ' Cells(r, c) of the active sheet; assigning to it sets the cell's value.
         Public Property Cells(r As Object, c As Object) As Object
