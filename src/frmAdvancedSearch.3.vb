@@ -74,13 +74,11 @@ Partial Public Class frmAdvancedSearch
                     ' load searches corresponding to the current table into combobox
                     cboView.Items.Add(xmlNode.GetAttribute("viewName"))
 
-                    lv1.Items.Add(xmlNode.GetAttribute("viewName"))
+                    Dim item As ListViewItem = lv1.Items.Add(xmlNode.GetAttribute("viewName"))
 
 
-                    For Each item As ListViewItem In lv1.Items
-                        item.SubItems.Add(xmlNode.GetAttribute("tableName"))
-                        item.SubItems.Add(xmlNode.GetAttribute("createdOn"))
-                    Next
+                    item.SubItems.Add(xmlNode.GetAttribute("tableName"))
+                    item.SubItems.Add(xmlNode.GetAttribute("createdOn"))
                 End If
             Next
         Else
