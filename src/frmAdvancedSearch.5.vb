@@ -352,7 +352,7 @@ Partial Public Class frmAdvancedSearch
                 Dim lista As New List(Of String) From {"", "like", "not like", "is blank", "is not blank"}
                 cboFilter1.DataSource = lista
                 btndtp1.Enabled = False
-            ElseIf coluna.ColumnName = cbo1.SelectedItem AndAlso (coluna.DataType.FullName = "System.Decimal" Or coluna.DataType.FullName = "System.Single" Or coluna.DataType.FullName = "System.Int32" Or coluna.DataType.FullName = "System.UInt32" Or coluna.DataType.FullName = "System.Int64" Or coluna.DataType.FullName = "System.UInt64" Or coluna.DataType.FullName = "System.Double" Or coluna.DataType.FullName = "System.GUID") Then
+            ElseIf coluna.ColumnName = cbo1.SelectedItem AndAlso (coluna.DataType.FullName = "System.Decimal" Or coluna.DataType.FullName = "System.Single" Or coluna.DataType.FullName = "System.Int32" Or coluna.DataType.FullName = "System.UInt32" Or coluna.DataType.FullName = "System.Int64" Or coluna.DataType.FullName = "System.UInt64" Or coluna.DataType.FullName = "System.Double" Or coluna.DataType.FullName = "System.Guid") Then
                 Dim lista As New List(Of String) From {"", "equals", "does not equal", "is less than", "is less than or equal to", "is greater than", "is greater than or equal to"}
                 cboFilter1.DataSource = lista
                 btndtp1.Enabled = False
@@ -386,7 +386,7 @@ Partial Public Class frmAdvancedSearch
                 Dim lista As New List(Of String) From {"", "like", "not like", "is blank", "is not blank"}
                 cboFilter2.DataSource = lista
                 btndtp2.Enabled = False
-            ElseIf coluna.ColumnName = cbo2.SelectedItem AndAlso (coluna.DataType.FullName = "System.Decimal" Or coluna.DataType.FullName = "System.Single" Or coluna.DataType.FullName = "System.Int32" Or coluna.DataType.FullName = "System.UInt32" Or coluna.DataType.FullName = "System.Int64" Or coluna.DataType.FullName = "System.UInt64" Or coluna.DataType.FullName = "System.Double" Or coluna.DataType.FullName = "System.GUID") Then
+            ElseIf coluna.ColumnName = cbo2.SelectedItem AndAlso (coluna.DataType.FullName = "System.Decimal" Or coluna.DataType.FullName = "System.Single" Or coluna.DataType.FullName = "System.Int32" Or coluna.DataType.FullName = "System.UInt32" Or coluna.DataType.FullName = "System.Int64" Or coluna.DataType.FullName = "System.UInt64" Or coluna.DataType.FullName = "System.Double" Or coluna.DataType.FullName = "System.Guid") Then
                 Dim lista As New List(Of String) From {"", "equals", "does not equal", "is less than", "is less than or equal to", "is greater than", "is greater than or equal to"}
                 cboFilter2.DataSource = lista
                 btndtp2.Enabled = False
