@@ -48,7 +48,7 @@ Partial Public Class frmAdvancedSearch
 
                 Case dtcol.ColumnName = cbo3.SelectedItem AndAlso (dtcol.DataType.FullName = "System.Decimal" OrElse dtcol.DataType.FullName = "System.Single" OrElse _
                       dtcol.DataType.FullName = "System.Int32" OrElse dtcol.DataType.FullName = "System.UInt32" OrElse dtcol.DataType.FullName = "System.Int64" OrElse _
-                      dtcol.DataType.FullName = "System.UInt64" OrElse dtcol.DataType.FullName = "System.Double" OrElse dtcol.DataType.FullName = "System.GUID")
+                      dtcol.DataType.FullName = "System.UInt64" OrElse dtcol.DataType.FullName = "System.Double" OrElse dtcol.DataType.FullName = "System.Guid")
 
                     Dim filters() As String = {"", "equals", "does not equal", "is less than", "is less than or equal to", _
                                                "is greater than", "is greater than or equal to"}
@@ -183,6 +183,7 @@ Partial Public Class frmAdvancedSearch
 
         Dim export As New frmAdSearchExport
         export.ShowDialog()
+        export.Dispose()
     End Sub
 
 #Region "SAVE View"
@@ -232,6 +233,7 @@ Partial Public Class frmAdvancedSearch
 
         Catch ex As UnauthorizedAccessException
             MsgBox("Unauthorized Access for saving settings")
+            Return
 
         End Try
 
@@ -289,7 +291,7 @@ Partial Public Class frmAdvancedSearch
                 cboView.Items.Insert(1, My.Settings.ViewName)
                 lv1.Items.Insert(0, My.Settings.ViewName)
 
-                For Each lvi As ListViewItem In lv1.Items
+                For Each lvi As ListViewItem In {lv1.Items(0)}
                     lvi.SubItems.Add(My.Settings.Login_Table_Cnn)
                     lvi.SubItems.Add(DateTime.Now)
                 Next
