@@ -1,5 +1,6 @@
 Imports System.Xml
 Imports System.IO
+Imports System.Linq
 
 Partial Public Class frmAdvancedSearch
     Inherits System.Windows.Forms.Form
@@ -28,8 +29,9 @@ Partial Public Class frmAdvancedSearch
             End If
         Catch dirError As UnauthorizedAccessException
             ' Only UnauthorizedAccessException is caught here. After the message the method
-            ' carries on to the load and save steps.
+            ' returns without loading or saving.
             MsgBox("Unauthorized Access for saving settings")
+            Exit Sub
         End Try
 
         ' check if it is a new view
@@ -66,16 +68,13 @@ Partial Public Class frmAdvancedSearch
 
 
                 root.AppendChild(parentNode)
-                ' Index 0 puts the new name ahead of every entry in cboView, including the one
-                ' that was selected.
-                cboView.Items.Insert(0, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
-                ' This runs over every row of lv1, not just the inserted one. Each row gains two
-                ' more sub-items, the table and the current time, on every save.
-                For Each selectedLV As ListViewItem In lv1.Items
-                    selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    selectedLV.SubItems.Add(Date.Now)
-                Next
+                ' Index 1 leaves the entry at index 0 first. cboView holds at least the selected
+                ' entry, so the index is in range.
+                cboView.Items.Insert(1, My.Settings.ViewName)
+                Dim selectedLV As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
+                ' Only the inserted row gains the two sub-items, the table and the current time.
+                selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
+                selectedLV.SubItems.Add(Date.Now)
             Else
                 'loads file
                 myDoc.Load(fileName)
@@ -99,11 +98,9 @@ Partial Public Class frmAdvancedSearch
                 ' cboView holds at least the selected entry here, so index 1 is in range. The
                 ' entry at index 0 stays first.
                 cboView.Items.Insert(1, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
-                For Each selectedLV As ListViewItem In lv1.Items
-                    selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    selectedLV.SubItems.Add(Date.Now)
-                Next
+                Dim selectedLV As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
+                selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
+                selectedLV.SubItems.Add(Date.Now)
             End If
         Else
             ' modify
@@ -115,7 +112,7 @@ Partial Public Class frmAdvancedSearch
             Dim selRoot As XmlElement = myDoc.DocumentElement
             ' A view matches only when both tableName and viewName are equal. A view with the same
             ' name under another table stays in the file.
-            For Each selectedXml As XmlElement In selRoot.ChildNodes
+            For Each selectedXml As XmlElement In selRoot.ChildNodes.Cast(Of XmlElement)().ToList()
                 If selectedXml.GetAttribute("tableName").Equals(My.Settings.Login_Table_Cnn) AndAlso selectedXml.GetAttribute("viewName").Equals(cboView.SelectedItem.ToString) Then
                     selRoot.RemoveChild(selectedXml)
                 End If
