@@ -13,13 +13,14 @@ Partial Public Class frmAdvancedSearch
     ''' </summary>
     Private Sub save_column5()
         Try
-            ' The directory must exist before xDoc.Save at the end. If access is denied, only a
-            ' message is shown here.
+            ' The directory must exist before xDoc.Save at the end. If access is denied, a
+            ' message is shown and nothing is saved.
             If Not System.IO.Directory.Exists(pathName) Then
                 My.Computer.FileSystem.CreateDirectory(pathName)
             End If
         Catch ex As UnauthorizedAccessException
             MsgBox("Unauthorized Access for saving settings")
+            Exit Sub
         End Try
 
         Dim xDoc As New XmlDocument
@@ -91,11 +92,12 @@ Partial Public Class frmAdvancedSearch
 
                 xDoc.Load(Me.fileName)
                 Dim xElement As XmlElement = xDoc.DocumentElement
-                For Each xEle As XmlElement In xElement.ChildNodes
+                For i As Integer = xElement.ChildNodes.Count - 1 To 0 Step -1
+                    Dim xEle As XmlElement = CType(xElement.ChildNodes(i), XmlElement)
                     ' An entry for the same table and view name is removed before the new one is
                     ' added, so that pair appears only once.
                     If xEle.GetAttribute("tableName").Equals(My.Settings.Login_Table_Cnn) AndAlso _
-                        xEle.GetAttribute("viewName").Equals(Me.cboView.SelectedItem.ToString) Then
+                        xEle.GetAttribute("viewName").Equals(My.Settings.ViewName) Then
                         xElement.RemoveChild(xEle)
                     End If
                 Next
@@ -138,8 +140,10 @@ Partial Public Class frmAdvancedSearch
                 Me.cboView.Items.Insert(1, My.Settings.ViewName)
                 Me.lv1.Items.Insert(0, My.Settings.ViewName)
                 For Each item As ListViewItem In Me.lv1.Items
-                    item.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    item.SubItems.Add(DateTime.Now)
+                    If item.Index = 0 Then
+                        item.SubItems.Add(My.Settings.Login_Table_Cnn)
+                        item.SubItems.Add(DateTime.Now)
+                    End If
                 Next
             End If
 
@@ -151,7 +155,8 @@ Partial Public Class frmAdvancedSearch
 
             Dim xElement As XmlElement = xDoc.DocumentElement
 
-            For Each xEle As XmlElement In xElement.ChildNodes
+            For i As Integer = xElement.ChildNodes.Count - 1 To 0 Step -1
+                Dim xEle As XmlElement = CType(xElement.ChildNodes(i), XmlElement)
                 If xEle.GetAttribute("tableName").Equals(My.Settings.Login_Table_Cnn) AndAlso _
                     xEle.GetAttribute("viewName").Equals(Me.cboView.SelectedItem.ToString) Then
                     xElement.RemoveChild(xEle)
@@ -441,6 +446,7 @@ Partial Public Class frmAdvancedSearch
         For Each c As Control In Me.pnlFilters.Controls
             If c.Name = "dtp1" Then
                 Me.pnlFilters.Controls.Remove(c)
+                c.Dispose()
                 Me.btnClosedtp1.Visible = False
                 Me.btndtp1.Visible = True
             End If
@@ -469,6 +475,7 @@ Partial Public Class frmAdvancedSearch
         For Each c As Control In Me.pnlFilters.Controls
             If c.Name = "dtp2" Then
                 Me.pnlFilters.Controls.Remove(c)
+                c.Dispose()
                 Me.btnClosedtp2.Visible = False
                 Me.btndtp2.Visible = True
             End If
@@ -501,6 +508,7 @@ Partial Public Class frmAdvancedSearch
         For Each c As Control In Me.pnlFilters.Controls
             If c.Name = "dtp3" Then
                 Me.pnlFilters.Controls.Remove(c)
+                c.Dispose()
                 Me.btnClosedtp3.Visible = False
                 Me.btndtp3.Visible = True
             End If
@@ -533,6 +541,7 @@ Partial Public Class frmAdvancedSearch
         For Each c As Control In Me.pnlFilters.Controls
             If c.Name = "dtp4" Then
                 Me.pnlFilters.Controls.Remove(c)
+                c.Dispose()
                 Me.btnClosedtp4.Visible = False
                 Me.btndtp4.Visible = True
             End If
@@ -556,8 +565,8 @@ Partial Public Class frmAdvancedSearch
             .Show()
         End With
         Me.pnlFilters.Controls.Add(mc5)
-        Me.btnClosedtp4.Visible = True
-        Me.btndtp4.Visible = False
+        Me.btnClosedtp5.Visible = True
+        Me.btndtp5.Visible = False
         AddHandler mc5.DateSelected, AddressOf mc5_DateSelected
     End Sub
 
