@@ -13,6 +13,7 @@ Partial Public Class frmAdvancedSearch
         For Each controls In Me.pnlFilters.Controls
             If controls.Name = "dtp5" Then
                 pnlFilters.Controls.Remove(controls)
+                controls.Dispose()
                 btnClosedtp5.Visible = False
                 btndtp5.Visible = True
             End If
