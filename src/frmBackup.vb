@@ -167,7 +167,7 @@ Public Class frmBackup
         Dim itm As DataRow
         ' The file is created or overwritten here, before any check, so it is left empty when
         ' nothing matches.
-        Dim writer As TextWriter = New StreamWriter(fileName)
+        Using writer As TextWriter = New StreamWriter(fileName)
         ' Get the array of deleted rows.
         Dim rowDeleted() As System.Data.DataRow
         ' Deleted rows only expose their Original version, which is why each value below is read
@@ -204,6 +204,7 @@ Public Class frmBackup
             writer.Close()
             MessageBox.Show("No deleted row(s) found")
         End If
+        End Using
     End Sub
 
     Private Sub ModifiedRows(ByVal fileName As String)
@@ -246,10 +247,9 @@ Public Class frmBackup
         ' last AcceptChanges; added rows have no original version and are left out.
         originalRow = dt.Select(Nothing, Nothing, DataViewRowState.OriginalRows)
 
-        ' The body is written only when at least one unchanged row exists, even if modified or
-        ' deleted rows were selected above.
+        ' The body is written when at least one row with an original version was selected above.
         Dim rowModif As DataSet = ds.GetChanges(DataRowState.Unchanged)
-        If Not (rowModif Is Nothing) Then
+        If originalRow.Length > 0 Then
             For k As Integer = 0 To (dt.Columns.Count - 1)
                 writer.Write(dt.Columns(k).ColumnName)
                 If Not (k = dt.Columns.Count - 1) Then
