@@ -63,10 +63,10 @@ Public Class frmCalculation
                     ElseIf col.ColumnName = lvi.Text And col.DataType.Name = "TimeSpan" Then
                         dDateTime = {"None", "Maximum", "Minimum", "Count"}
                         cboOperationType.DataSource = dDateTime.ToList
-                    ElseIf col.ColumnName = lvi.Text And (col.DataType.Name = "String" Or col.DataType.Name = "Char") Then
+                    ElseIf col.ColumnName = lvi.Text And (col.DataType.Name = "String" Or col.DataType.Name = "Char" Or col.DataType.Name = "Guid") Then
                         dString = {"None", "Count"}
                         cboOperationType.DataSource = dString.ToList
-                    ElseIf col.ColumnName = lvi.Text And (col.DataType.Name = "Decimal" Or col.DataType.Name = "Single" Or col.DataType.Name = "Int32" Or col.DataType.Name = "UInt32" Or col.DataType.Name = "Int64" Or col.DataType.Name = "UInt64" Or col.DataType.Name = "Double" Or col.DataType.Name = "GUID") Then
+                    ElseIf col.ColumnName = lvi.Text And (col.DataType.Name = "Decimal" Or col.DataType.Name = "Single" Or col.DataType.Name = "Int32" Or col.DataType.Name = "UInt32" Or col.DataType.Name = "Int64" Or col.DataType.Name = "UInt64" Or col.DataType.Name = "Double" Or col.DataType.Name = "Int16" Or col.DataType.Name = "Byte") Then
                         dNumber = {"None", "Sum", "Average", "Maximum", "Minimum", "Count", "Standard Deviation", "Variance"}
                         cboOperationType.DataSource = dNumber.ToList
                     ElseIf col.ColumnName = lvi.Text And col.DataType.Name = "Boolean" Then
@@ -115,7 +115,7 @@ Public Class frmCalculation
 
                 ' Builds an expression such as "SUM(Price)"; a Nothing filter aggregates every row
                 ' in the table.
-                sum = dt.Compute("" & txthidetype.Text & "(" & col & ")", Nothing)
+                sum = dt.Compute("" & txthidetype.Text & "([" & col.Replace("\", "\\").Replace("]", "\]") & "])", Nothing)
 
                 txtValue.Text = sum.ToString()
 
@@ -123,8 +123,10 @@ Public Class frmCalculation
         Catch ex As Exception
             MsgBox("Error calculating values", , "Custom Calculation")
             lblStatus.Text = ""
+            txtValue.Text = ""
+            Exit Sub
         End Try
-        ' Runs after the Catch as well, so the status shows whatever txtValue holds.
+        ' Runs only after a successful calculation, so the status shows what txtValue holds.
         lblStatus.ForeColor = Color.Maroon
         lblStatus.Text = cboOperationType.Text & " for '" & col & "' is " & txtValue.Text
     End Sub
