@@ -52,7 +52,7 @@ Public Class frmColFilter
                 My.Settings.Col_DataType_Filter = "System.Int64" Xor
                 My.Settings.Col_DataType_Filter = "System.UInt64" Xor
                 My.Settings.Col_DataType_Filter = "System.Double" Xor
-                My.Settings.Col_DataType_Filter = "System.GUID" Then
+                My.Settings.Col_DataType_Filter = "System.Guid" Then
             Dim numberFilter() As String _
                 = {"", "equals", "does not equal", "is less than", "is less than or equal to", "is greater than", "is greater than or equal to"}
             cbofilter1.DataSource = numberFilter.ToList
@@ -114,7 +114,9 @@ Public Class frmColFilter
                 Exit Sub
             End If
 
-            If cbofilter1.Text = "like" Or cbofilter1.Text = "not like" Then
+            If cbofilter1.Text = "" Then
+                txthidequery.Text = ""
+            ElseIf cbofilter1.Text = "like" Or cbofilter1.Text = "not like" Then
                 txthidequery.Text = "[" & txthidecol.Text & "] " & txthideValue.Text & " '%" & txtValue1.Text.Replace("'", "''") & "%'"
             ElseIf cbofilter1.Text = "is blank" Or cbofilter1.Text = "is not blank" Then
                 ' For blank tests the hidden operator field already holds the whole predicate, so
