@@ -126,8 +126,8 @@ Public Class frmComparisonChanges
                                     If d2(col, DataRowVersion.Original) Is d2(col, DataRowVersion.Current) Then
                                         'nothing
                                     Else
-                                        Me.lvModifiedRows.Items.Add(String.Format("{0}", col), 3)
-                                        For Each lv As ListViewItem In Me.lvModifiedRows.Items
+                                        Dim newItem As ListViewItem = Me.lvModifiedRows.Items.Add(String.Format("{0}", col), 3)
+                                        For Each lv As ListViewItem In New ListViewItem() {newItem}
                                             ' This is the 1-based position of the row in
                                             ' table.Rows.
                                             lv.SubItems.Add(String.Format(table.Rows.IndexOf(d2) + 1))
@@ -136,8 +136,8 @@ Public Class frmComparisonChanges
                                         Next
                                     End If
                                 ElseIf CStr(d2(col, DataRowVersion.Original)) <> CStr(d2(col, DataRowVersion.Current)) Then
-                                    Me.lvModifiedRows.Items.Add(String.Format("{0}", col), 3)
-                                    For Each lv As ListViewItem In Me.lvModifiedRows.Items
+                                    Dim newItem As ListViewItem = Me.lvModifiedRows.Items.Add(String.Format("{0}", col), 3)
+                                    For Each lv As ListViewItem In New ListViewItem() {newItem}
                                         lv.SubItems.Add(String.Format(table.Rows.IndexOf(d2) + 1))
                                         lv.SubItems.Add(String.Format("{0}", d2(col, DataRowVersion.Original)))
                                         lv.SubItems.Add(String.Format("{0}", d2(col, DataRowVersion.Current)))
@@ -175,8 +175,8 @@ Public Class frmComparisonChanges
                 If hasDeletedRows IsNot Nothing Then
                     For Each d As DataRow In deletedRows
                         For Each col As DataColumn In table.Columns
-                            Me.lvDeletedRows.Items.Add(String.Format("{0}", table.Rows.IndexOf(d) + 1), 5)
-                            For Each lv As ListViewItem In Me.lvDeletedRows.Items
+                            Dim newItem As ListViewItem = Me.lvDeletedRows.Items.Add(String.Format("{0}", table.Rows.IndexOf(d) + 1), 5)
+                            For Each lv As ListViewItem In New ListViewItem() {newItem}
                                 lv.SubItems.Add(String.Format("{0}", col))
                                 ' A deleted row has no Current version, so only its Original
                                 ' values can be read. The row still sits in table.Rows until
@@ -210,8 +210,8 @@ Public Class frmComparisonChanges
                 If hasaddedRows IsNot Nothing Then
                     For Each d As DataRow In addedRows
                         For Each col As DataColumn In table.Columns
-                            Me.lvAddedRows.Items.Add(String.Format("{0}", table.Rows.IndexOf(d) + 1), 0)
-                            For Each lv As ListViewItem In Me.lvAddedRows.Items
+                            Dim newItem As ListViewItem = Me.lvAddedRows.Items.Add(String.Format("{0}", table.Rows.IndexOf(d) + 1), 0)
+                            For Each lv As ListViewItem In New ListViewItem() {newItem}
                                 lv.SubItems.Add(String.Format("{0}", col))
                                 ' An added row has no Original version, so the Current values are
                                 ' shown.
