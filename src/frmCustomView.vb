@@ -231,6 +231,9 @@ Public Class frmCustomView
                 txthidecustom.Text = tabla.ToString
             End If
         Catch exp As Exception
+            MsgBox("Avdanced search cannot be performed" + vbNewLine + "Cause :" & exp.Message, MsgBoxStyle.Exclamation, "Advanced Search info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
     End Sub
@@ -307,8 +310,8 @@ Public Class frmCustomView
                         oXL.Cells(2, ColumnIndex).Style = "NewStyle"
                         oXL.Cells(2, ColumnIndex).Font.Size = 12
                         oXL.Cells(2, ColumnIndex).Font.Bold = True
-                        oXL.Cells(2, ColumnIndex).Borders.Color = Color.Blue
-                        oXL.Cells(1, 15).Font.Color = Color.Chocolate
+                        oXL.Cells(2, ColumnIndex).Borders.Color = ColorTranslator.ToOle(Color.Blue)
+                        oXL.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                         oXL.Cells(1, 15).Font.Bold = True
                         oXL.Cells(1, 15).Font.Size = 20
                         oXL.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
@@ -401,6 +404,9 @@ Public Class frmCustomView
                 cboCol3.Items.Add(r(0))
             Next
         Catch ex As Exception
+            MsgBox("Column names cannot be loaded" + vbNewLine + "Cause :" & ex.Message, MsgBoxStyle.Exclamation, "Advanced Search info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
@@ -447,6 +453,8 @@ Public Class frmCustomView
                     setrownumber(Me.dgv1)
                 Catch exp As Exception
                     MsgBox("Avdanced search cannot be performed" + vbNewLine + "Cause :" & exp.Message, MsgBoxStyle.Exclamation, "Advanced Search info")
+                Finally
+                    If con IsNot Nothing Then con.Close()
                 End Try
             End If
         Catch ex As Exception
