@@ -49,7 +49,11 @@ Public Class frmEmail
                     attachment = New System.Net.Mail.Attachment(Attach)
                     mail.Attachments.Add(attachment)
                 End If
-                sendMail.Send(mail)
+                Try
+                    sendMail.Send(mail)
+                Finally
+                    mail.Dispose()
+                End Try
 
                 MessageBox.Show("The mail has been sent successfully", "Send e-mail", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
