@@ -46,7 +46,7 @@ Public Class frmExceptionMsg
         Try
             Dim txt1 As String = "https://www.google.com/?hl=en#hl=en&q="
             Dim txt2 As String = My.Settings.ErrorEvent_Log
-            Dim SearchKeyWord As String = txt1 & txt2
+            Dim SearchKeyWord As String = txt1 & Uri.EscapeDataString(If(txt2, ""))
             ' Process.Start opens the URL through the shell's default browser; any failure is
             ' swallowed.
             System.Diagnostics.Process.Start(SearchKeyWord)
