@@ -327,7 +327,13 @@ Public Class frmExportOption
         End If
         Me.Cursor = Cursors.WaitCursor
         ' Writes only this table's rows and no schema.
-        Me.dt.WriteXml(SFD.FileName)
+        Try
+            Me.dt.WriteXml(SFD.FileName)
+        Catch ex As Exception
+            MsgBox("Error exporting to XML" & vbNewLine & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Export info")
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
         Me.Cursor = Cursors.Default
         Dim reply As DialogResult = MessageBox.Show("Saved at " & SFD.FileName & vbNewLine & "Do you want to open it?", "Export to XML", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If reply = Windows.Forms.DialogResult.Yes Then
@@ -360,7 +366,13 @@ Public Class frmExportOption
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        ConvertToHtmlFile(Me.dt, SFD.FileName)
+        Try
+            ConvertToHtmlFile(Me.dt, SFD.FileName)
+        Catch ex As Exception
+            MsgBox("Error exporting to HTML" & vbNewLine & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Export info")
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
         Me.Cursor = Cursors.Default
         Dim reply As DialogResult = MessageBox.Show("Saved at " & SFD.FileName & vbNewLine & "Do you want to open it?", "Export to HTML", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If reply = Windows.Forms.DialogResult.Yes Then
