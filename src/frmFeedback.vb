@@ -67,7 +67,6 @@ Public Class frmFeedback
             smtp.Send(mail)
             MessageBox.Show("The feedback has been sent successfully", "Send feedback", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-            mail.Dispose()
             Me.Cursor = System.Windows.Forms.Cursors.Default
             ' The dialog closes only after a successful send; on failure it stays open and the
             ' text is kept.
@@ -75,6 +74,9 @@ Public Class frmFeedback
         Catch Ex
             MsgBox(Ex.Message.ToString)
             Me.Cursor = System.Windows.Forms.Cursors.Default
+        Finally
+            If mail IsNot Nothing Then mail.Dispose()
+            If smtp IsNot Nothing Then smtp.Dispose()
         End Try
 
     End Sub
