@@ -99,8 +99,7 @@ Public Class frmFloatTable
     Private Sub Load_Column_tab()
         Try
             con = New NpgsqlConnection(txthidecnn.Text)
-            ' The filter matches on table name only, so a table with the same name in another
-            ' schema adds rows too.
+            ' The filter matches on table name and the configured schema.
             Dim Query As String = "Select " _
             & " COLUMN_NAME AS NAME," _
             & " DATA_TYPE AS DATA_TYPE," _
@@ -111,11 +110,13 @@ Public Class frmFloatTable
             & " IS_NULLABLE AS NULLABLE," _
             & " IS_UPDATABLE AS UPDATABLE" _
             & " from INFORMATION_SCHEMA.COLUMNS " _
-            & " Where TABLE_NAME = @table"
+            & " Where TABLE_NAME = @table" _
+            & " AND TABLE_SCHEMA = @schema"
             con.Open()
             ds = New DataSet
             adap = New NpgsqlDataAdapter(Query, con)
             adap.SelectCommand.Parameters.AddWithValue("@table", txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
             adap.Fill(ds)
             Dim dt1 As DataTable = New DataTable("CustomColumn")
             dt1.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -123,6 +124,8 @@ Public Class frmFloatTable
             dgv2.DataSource = dt1
             setrownumber_ro(dgv2)
         Catch ex As Exception
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
@@ -142,11 +145,12 @@ Public Class frmFloatTable
            & " IS_GRANTABLE AS GRANTABLE," _
            & " with_hierarchy as HIERARCHY" _
            & " FROM information_schema.role_table_grants" _
-           & " WHERE Table_Name = @table"
+           & " WHERE Table_Name = @table AND Table_Schema = @schema"
             con.Open()
             ds = New DataSet
             adap = New NpgsqlDataAdapter(Query, con)
             adap.SelectCommand.Parameters.AddWithValue("@table", txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
             adap.Fill(ds)
             Dim dt1 As DataTable = New DataTable("CustomPrivileges")
             dt1.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -154,6 +158,8 @@ Public Class frmFloatTable
             dgv4.DataSource = dt1
             setrownumber_ro(dgv4)
         Catch ex As Exception
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
@@ -171,11 +177,12 @@ Public Class frmFloatTable
         & " CONSTRAINT_TYPE AS TYPE," _
         & " IS_DEFERRABLE AS DEFERRABLE" _
         & " FROM information_schema.table_constraints" _
-        & " Where TABLE_NAME = @table"
+        & " Where TABLE_NAME = @table AND TABLE_SCHEMA = @schema"
             con.Open()
             ds = New DataSet
             adap = New NpgsqlDataAdapter(Query, con)
             adap.SelectCommand.Parameters.AddWithValue("@table", txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
             adap.Fill(ds)
             Dim dt1 As DataTable = New DataTable("CustomContraints")
             dt1.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -184,6 +191,8 @@ Public Class frmFloatTable
             setrownumber_ro(dgv3)
         Catch ex As Exception
 
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
@@ -193,8 +202,8 @@ Public Class frmFloatTable
 
     Private Sub Load_data_tab()
         con = New NpgsqlConnection(txthidecnn.Text)
-        ' Schema and table are joined without quotes, so PostgreSQL folds them to lower case.
-        Dim Query As String = "Select * from " & My.Settings.NoLogin_Schema & "." & txthidetable.Text
+        ' The schema is joined without quotes, so PostgreSQL folds it to lower case; the table name is quoted so its case is kept.
+        Dim Query As String = "Select * from " & My.Settings.NoLogin_Schema & ".""" & txthidetable.Text.Replace("""", """""") & """"
         adap = New NpgsqlDataAdapter(Query, con)
         ds = New DataSet
         con.Open()
@@ -284,6 +293,7 @@ Public Class frmFloatTable
         Catch ex As Exception
             MsgBox("Error loading table : " & ex.Message)
         Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
