@@ -106,7 +106,7 @@ Public Class frmImportData
             MsgBox("Select at least one delimiter", MsgBoxStyle.Exclamation, "Import info")
             Exit Sub
         Catch ex As Exception
-            MsgBox("Import cannot be performed" & (Chr(13) & Chr(10)) & "Cause : " & ex.Message & 3, "Import info")
+            MsgBox("Import cannot be performed" & (Chr(13) & Chr(10)) & "Cause : " & ex.Message, MsgBoxStyle.Critical, "Import info")
         End Try
     End Sub
 
@@ -142,7 +142,7 @@ Public Class frmImportData
             MsgBox("Select at least one delimiter", MsgBoxStyle.Exclamation, "Import info")
             Exit Sub
         Catch ex As Exception
-            MsgBox("Import cannot be performed" & (Chr(13) & Chr(10)) & "Cause : " & ex.Message & 3, "Import info")
+            MsgBox("Import cannot be performed" & (Chr(13) & Chr(10)) & "Cause : " & ex.Message, MsgBoxStyle.Critical, "Import info")
         End Try
     End Sub
 #End Region
@@ -229,7 +229,7 @@ Public Class frmImportData
             If ofd.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
             Me.Cursor = Cursors.AppStarting
-            Dim data As DataTable = import_data(ofd.FileName, True, " ", Convert.ToInt32(NumericUpDown1.Value.ToString))
+            Dim data As DataTable = import_data(ofd.FileName, True, If(cbDelTab.Checked, vbTab, " "), Convert.ToInt32(NumericUpDown1.Value.ToString))
             dgv1Import.DataSource = data
             For Each dgvr As DataGridViewRow In dgv1Import.Rows
                 If dgv1Import.RowCount > 0 Then
@@ -373,7 +373,7 @@ Public Class frmImportData
             If ofd.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
             Me.Cursor = Cursors.AppStarting
-            Dim data As DataTable = import_data(ofd.FileName, True, " ", Convert.ToInt32(NumericUpDown1.Value.ToString))
+            Dim data As DataTable = import_data(ofd.FileName, True, If(cbDelTab.Checked, vbTab, " "), Convert.ToInt32(NumericUpDown1.Value.ToString))
             dgv1Import.DataSource = data
             For Each dgvr As DataGridViewRow In Me.dgv1Import.Rows
                 If dgv1Import.RowCount > 0 Then
@@ -436,9 +436,11 @@ Public Class frmImportData
     Public Shared Function import_data(filename As String, header As Boolean, delimiter As String, rowmber As Integer) As DataTable
         Dim res As DataTable = New DataTable()
         Dim cnt As Integer
-        Dim reader As StreamReader = New StreamReader(filename)
-        Dim strFullFile As String = reader.ReadToEnd()
-        Dim rowsAll() As String = strFullFile.Split(New String() {Environment.NewLine}, System.StringSplitOptions.None)
+        Dim strFullFile As String
+        Using reader As StreamReader = New StreamReader(filename)
+            strFullFile = reader.ReadToEnd()
+        End Using
+        Dim rowsAll() As String = strFullFile.Split(New String() {vbCrLf, vbLf}, System.StringSplitOptions.None)
         If rowsAll.Count = -1 Then
             Return Nothing
         End If
@@ -457,7 +459,7 @@ Public Class frmImportData
         Next
 
         If (header) Then
-            For r As Integer = rowmber To rowsAll.Count - 2 Step 1
+            For r As Integer = rowmber To rowsAll.Count - If(rowsAll(rowsAll.Count - 1) = "", 2, 1) Step 1
                 Dim row As DataRow = res.NewRow()
                 cnt = 0
                 For Each item As String In rowsAll(r).Split(New String() {delimiter}, System.StringSplitOptions.None)
@@ -468,7 +470,7 @@ Public Class frmImportData
             Next
 
         Else
-            For r2 As Integer = rowmber To rowsAll.Count - 2 Step 1
+            For r2 As Integer = rowmber To rowsAll.Count - If(rowsAll(rowsAll.Count - 1) = "", 2, 1) Step 1
                 Dim row2 As DataRow = res.NewRow()
                 cnt = 0
                 For Each item As String In rowsAll(r2).Split(New String() {delimiter}, System.StringSplitOptions.None)
@@ -483,13 +485,13 @@ Public Class frmImportData
         Return res
     End Function
 
-    Private Sub cbCommaImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbCommaImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelComma.CheckedChanged
         If cbDelComma.Checked = True Then
             cbDelPoint.Checked = False
         End If
     End Sub
 
-    Private Sub cbPointImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbPointImport_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDelPoint.CheckedChanged
 
         If cbDelPoint.Checked = True Then
             cbDelComma.Checked = False
@@ -707,12 +709,16 @@ Public Class frmImportData
             Me.lblPbCreateTable.Visible = False
             Me.pbLoad.Visible = False
             MsgBox("Error importing table, please check this error: " & (Chr(13) & Chr(10)) & ex.Message.ToString, MsgBoxStyle.Critical, "Data import")
-            Using connect As NpgsqlConnection = New NpgsqlConnection(Me.txthidecnn.Text)
-                connect.Open()
-                Me.cmd = New NpgsqlCommand("Drop table " + Me.txtTableName.Text, connect)
-                Me.cmd.ExecuteNonQuery()
-                MsgBox("Dropping created table, rolling back process", MsgBoxStyle.Critical, "Data import")
-            End Using
+            Try
+                Using connect As NpgsqlConnection = New NpgsqlConnection(Me.txthidecnn.Text)
+                    connect.Open()
+                    Me.cmd = New NpgsqlCommand("Drop table " + Me.txtTableName.Text, connect)
+                    Me.cmd.ExecuteNonQuery()
+                    MsgBox("Dropping created table, rolling back process", MsgBoxStyle.Critical, "Data import")
+                End Using
+            Catch ex2 As Exception
+                MsgBox("The created table could not be dropped: " & (Chr(13) & Chr(10)) & ex2.Message, MsgBoxStyle.Critical, "Data import")
+            End Try
             Me.Cursor = Cursors.Default
         End Try
     End Sub
