@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Drawing.Drawing2D
+Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
 Imports Microsoft.Office.Interop
 
@@ -43,8 +44,17 @@ Public Class frmLoadPictureFromCell
         Dim pData As Byte() = blob
         mStream.Write(pData, 0, Convert.ToInt32(pData.Length))
         Dim bm As Bitmap = New Bitmap(mStream, False)
-        mStream.Dispose()
         Return bm
+    End Function
+
+    Private Shared Function SaveFormat(ByVal filePath As String, ByVal fallback As ImageFormat) As ImageFormat
+        Select Case Path.GetExtension(filePath).ToLowerInvariant()
+            Case ".png" : Return ImageFormat.Png
+            Case ".jpg", ".jpeg" : Return ImageFormat.Jpeg
+            Case ".bmp" : Return ImageFormat.Bmp
+            Case ".gif" : Return ImageFormat.Gif
+            Case Else : Return fallback
+        End Select
     End Function
 
     Private Sub btnDownload_Click(sender As Object, e As EventArgs) Handles btnDownload.Click
@@ -73,8 +83,10 @@ Public Class frmLoadPictureFromCell
         End With
 
         If opf.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim theImage As Image = Image.FromFile(opf.FileName)
+            Dim theImage As Image = ByteToImage(File.ReadAllBytes(opf.FileName))
+            Dim oldImage As Image = pbImageCell.Image
             pbImageCell.Image = theImage
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             btnDownload.Enabled = True
 
             Dim resultHeight As Integer = pbImageCell.Image.Size.Height
@@ -111,6 +123,8 @@ Public Class frmLoadPictureFromCell
 
     Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
 
+        If pbImageCell.Image Is Nothing Then Exit Sub
+
         Dim save_file As New SaveFileDialog
         With save_file
             .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyPictures
@@ -124,7 +138,7 @@ Public Class frmLoadPictureFromCell
             Exit Sub
         Else
 
-            pbImageCell.Image.Save(save_file.FileName)
+            pbImageCell.Image.Save(save_file.FileName, SaveFormat(save_file.FileName, pbImageCell.Image.RawFormat))
             MsgBox("Save at " & save_file.FileName, MsgBoxStyle.Information, "Download Picture")
         End If
 
