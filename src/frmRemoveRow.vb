@@ -73,7 +73,7 @@ Public Class frmRemoveRow
                     ' Rows are removed from the highest position down so each removal never shifts
                     ' the rows still to go. Positions are 1-based: from 2 to 4 removes indices 3,
                     ' 2, then 1.
-                    For i As Integer = nudTo.Value - 1 To nudFrom.Value - 1 Step -1
+                    For i As Integer = Math.Min(nudTo.Value, s.Count) - 1 To nudFrom.Value - 1 Step -1
                         s.RemoveAt(i)
                     Next
                 Finally
@@ -131,6 +131,9 @@ Public Class frmRemoveRow
     End Sub
 
     Private Sub nudFrom_ValueChanged(sender As Object, e As EventArgs) Handles nudFrom.ValueChanged
+        If nudFrom.Value > nudTo.Value Then
+            nudTo.Value = nudFrom.Value
+        End If
         lblStatus.Text = "Action: Remove row between " & nudFrom.Value & " and " & nudTo.Value
     End Sub
 
