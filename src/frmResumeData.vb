@@ -36,16 +36,17 @@ Public Class frmResumeData
 
                     Dim c As New ResumeData
 
-                    ' The column name is placed into the expression as is, so it must be a plain
-                    ' identifier for Compute to parse it.
-                    c.Sum = dt.Compute("SUM (" + nameCol + ")", Nothing)
-                    c.MaxValue = dt.Compute("MAX (" + nameCol + ")", Nothing)
-                    c.MinValue = dt.Compute("MIN (" + nameCol + ")", Nothing)
-                    c.RowCount = dt.Compute("COUNT (" + nameCol + ")", Nothing)
+                    ' The column name is bracketed and escaped in the expression, so Compute can
+                    ' parse any name.
+                    Dim expCol As String = "[" + nameCol.Replace("\", "\\").Replace("]", "\]") + "]"
+                    c.Sum = dt.Compute("SUM (" + expCol + ")", Nothing)
+                    c.MaxValue = dt.Compute("MAX (" + expCol + ")", Nothing)
+                    c.MinValue = dt.Compute("MIN (" + expCol + ")", Nothing)
+                    c.RowCount = dt.Compute("COUNT (" + expCol + ")", Nothing)
                     c.CellValue = My.Settings.Load_Image_Cell.ToString()
 
                     'calculation Average value
-                    c.Average = dt.Compute("AVG (" + nameCol + ")", Nothing)
+                    c.Average = dt.Compute("AVG (" + expCol + ")", Nothing)
 
                     pg1.SelectedObject = c
 
