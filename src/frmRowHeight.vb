@@ -14,7 +14,7 @@ Public Class frmRowHeight
     End Sub
 
     Private Sub frmRowHeight_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        txtHeight.Text = Single.Parse(My.Settings.RowHeight, NumberStyles.Float, CultureInfo.InvariantCulture)
+        txtHeight.Text = My.Settings.RowHeight.ToString(CultureInfo.InvariantCulture)
         ' This check must follow setting the text, because that text change clears the checkbox.
         If My.Settings.RowHeight = CDbl(parse) Then
             cb1.Checked = True
@@ -48,6 +48,8 @@ Public Class frmRowHeight
     Private Sub cb1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles cb1.CheckedChanged
         If cb1.Checked = True Then
             txtHeight.Text = Single.Parse(parse, NumberStyles.Float, CultureInfo.InvariantCulture)
+            ' Setting the text clears the checkbox, so it is checked again here.
+            cb1.Checked = True
         End If
     End Sub
 
