@@ -38,7 +38,8 @@ Public Class frmRownInWindow
         Try
             dgv1.DataSource = GetRows(dt, i)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Edit Row")
+            btnApply.Enabled = False
         End Try
 
         ' Added only after binding, so selection events raised while binding do not open the
@@ -135,9 +136,9 @@ Public Class frmRownInWindow
     Private Sub dgv_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
         Try
 
-            ' Context is a flags value; each test below matches only when exactly that one flag is
-            ' set.
-            If e.Context = DataGridViewDataErrorContexts.Commit Then
+            ' Context is a flags value; each test below matches when its flag is set, alone or
+            ' with others.
+            If (e.Context And DataGridViewDataErrorContexts.Commit) = DataGridViewDataErrorContexts.Commit Then
                 ' e.Context & " - " & ToString gives the numeric value and then the name, for
                 ' example "1 - Formatting".
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be added to this column" + _
@@ -145,86 +146,94 @@ Public Class frmRownInWindow
                 e.Context & " - " & _
                 e.Context.ToString()
                 ' CellEndEdit clears this text once the edit ends.
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
 
 
-            If (e.Context = DataGridViewDataErrorContexts.ClipboardContent) Then
+            If (e.Context And DataGridViewDataErrorContexts.ClipboardContent) = DataGridViewDataErrorContexts.ClipboardContent Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: he value cannot be converted to a string" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
 
 
-            If (e.Context = DataGridViewDataErrorContexts.Display) Then
+            If (e.Context And DataGridViewDataErrorContexts.Display) = DataGridViewDataErrorContexts.Display Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be displayed or is missing" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
 
-            If (e.Context = DataGridViewDataErrorContexts.Formatting) Then
+            If (e.Context And DataGridViewDataErrorContexts.Formatting) = DataGridViewDataErrorContexts.Formatting Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: the value needs to be updated o changed" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
 
-            If (e.Context = DataGridViewDataErrorContexts.CurrentCellChange) Then
+            If (e.Context And DataGridViewDataErrorContexts.CurrentCellChange) = DataGridViewDataErrorContexts.CurrentCellChange Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: current cell change" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
 
 
-            If (e.Context = DataGridViewDataErrorContexts.InitialValueRestoration) Then
+            If (e.Context And DataGridViewDataErrorContexts.InitialValueRestoration) = DataGridViewDataErrorContexts.InitialValueRestoration Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: the initial value is missing or deleted" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
 
 
-            If (e.Context = DataGridViewDataErrorContexts.Parsing) Then
+            If (e.Context And DataGridViewDataErrorContexts.Parsing) = DataGridViewDataErrorContexts.Parsing Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be parsed" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
-            If (e.Context = DataGridViewDataErrorContexts.LeaveControl) Then
+            If (e.Context And DataGridViewDataErrorContexts.LeaveControl) = DataGridViewDataErrorContexts.LeaveControl Then
 
 
                 dgv1(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: leave control" + _
                 vbCrLf + "Additional information: " & _
                 e.Context & " - " & _
                 e.Context.ToString()
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
             End If
@@ -236,6 +245,7 @@ Public Class frmRownInWindow
                 ' Only constraint errors set ThrowException to False here; the other branches only
                 ' set error text.
                 e.ThrowException = False
+                RemoveHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler dgv1.CellEndEdit, AddressOf dgv_CellEndEdit
 
 
@@ -268,7 +278,11 @@ Public Class frmRownInWindow
                         .Filter = "PNG (*.png)|*.png|JPG (*.jpg)|*.jpg|BMP (*.bmp)|*.bmp|GIF (*.gif)|*.gif|All files (*.*)|*.*"
                     End With
                     If fd.ShowDialog = DialogResult.OK Then
-                        dgv1.CurrentCell.Value = GetPhoto(fd.FileName)
+                        Try
+                            dgv1.CurrentCell.Value = GetPhoto(fd.FileName)
+                        Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Edit Row")
+                        End Try
                     End If
                 End If
             Next
@@ -330,9 +344,10 @@ Public Class frmRownInWindow
     Private Sub pd1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' The grid is drawn at its on-screen size in pixels with no scaling, so parts wider than
         ' the page are cut off.
-        Dim notepage As New Bitmap(dgv1.Width, dgv1.Height)
-        dgv1.DrawToBitmap(notepage, New Rectangle(0, 0, dgv1.Width, dgv1.Height))
-        e.Graphics.DrawImage(notepage, 0, 0)
+        Using notepage As New Bitmap(dgv1.Width, dgv1.Height)
+            dgv1.DrawToBitmap(notepage, New Rectangle(0, 0, dgv1.Width, dgv1.Height))
+            e.Graphics.DrawImage(notepage, 0, 0)
+        End Using
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
@@ -347,6 +362,8 @@ Public Class frmRownInWindow
             .Document.DocumentName = "Edit Row in Window"
             .ShowDialog()
         End With
+        ppvd.Dispose()
+        pd1.Dispose()
 
     End Sub
 
