@@ -601,10 +601,11 @@ Public Class frmSelectedChart
             e.Graphics.DrawImage(imgList.Images(0), e.Bounds.Left, e.Bounds.Top)
 
             Dim sCompanyName As String = CType(sender, ComboBox).Items(e.Index).ToString()
-            Dim font As New System.Drawing.Font("Arial", 8, FontStyle.Regular)
+            Using font As New System.Drawing.Font("Arial", 8, FontStyle.Regular)
 
-            ' The text starts 20 pixels in so it clears the icon drawn at the left edge.
-            e.Graphics.DrawString(sCompanyName, font, Brushes.Black, e.Bounds.X + 20, e.Bounds.Top)
+                ' The text starts 20 pixels in so it clears the icon drawn at the left edge.
+                e.Graphics.DrawString(sCompanyName, font, Brushes.Black, e.Bounds.X + 20, e.Bounds.Top)
+            End Using
 
         End If
 
@@ -627,9 +628,10 @@ Public Class frmSelectedChart
             e.Graphics.DrawImage(imgList.Images(1), e.Bounds.Left, e.Bounds.Top)
 
             Dim sCompanyName As String = CType(sender, ComboBox).Items(e.Index).ToString()
-            Dim font As New System.Drawing.Font("Arial", 8, FontStyle.Regular)
+            Using font As New System.Drawing.Font("Arial", 8, FontStyle.Regular)
 
-            e.Graphics.DrawString(sCompanyName, font, Brushes.Black, e.Bounds.X + 20, e.Bounds.Top)
+                e.Graphics.DrawString(sCompanyName, font, Brushes.Black, e.Bounds.X + 20, e.Bounds.Top)
+            End Using
 
         End If
 
@@ -675,9 +677,10 @@ Public Class frmSelectedChart
     Public Sub ControlBmpToFile(ByVal control As Control, ByVal file As String)
         ' The bitmap takes the control's current size, so the PNG matches what the window shows.
         ' The file is written as PNG whatever extension is typed.
-        Dim bmp As New Bitmap(control.Width, control.Height)
-        control.DrawToBitmap(bmp, control.DisplayRectangle)
-        bmp.Save(file, Imaging.ImageFormat.Png)
+        Using bmp As New Bitmap(control.Width, control.Height)
+            control.DrawToBitmap(bmp, control.DisplayRectangle)
+            bmp.Save(file, Imaging.ImageFormat.Png)
+        End Using
     End Sub
 
 
