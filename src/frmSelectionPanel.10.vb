@@ -15,17 +15,18 @@ Partial Public Class frmSelectionPanel
 
     ''' <summary>
     ''' Each cell is divided by the selection count before it is added, so the running sum ends as
-    ''' the mean. For example, cells 2, 4 and 9 give 2/3 + 4/3 + 9/3 = 5. Avg is reset to 0 at the
-    ''' start of every column pass.
+    ''' the mean. For example, cells 2, 4 and 9 give 2/3 + 4/3 + 9/3 = 5. Avg is reset to 0 once
+    ''' before the columns are read, and the loop stops after the first numeric column's pass.
     ''' </summary>
     Private Function Calculate_Average(ByVal Avg As Double)
         Try
+            Avg = 0
             For Each col As DataColumn In dt.Columns
 
-                Avg = 0
+                If Avg <> 0 Then Exit For
 
-                ' Only the listed numeric type names add to Avg. A column of any other type leaves
-                ' Avg at 0 for that pass.
+                ' Only the listed numeric type names add to Avg. A column of any other type adds
+                ' nothing to Avg.
                 Select Case col.DataType.Name
 
 
@@ -79,12 +80,12 @@ Partial Public Class frmSelectionPanel
 
             Next col
         Catch ex As Exception
-
+            Avg = 0
         End Try
 
         ' "#.##" keeps at most two decimals, so 5.678 becomes "5.68". A result of zero formats as
         ' an empty string, because "#" shows no digit for zero. If a cell value cannot be
-        ' converted, the exception is caught and the sum reached so far is returned.
+        ' converted, the exception is caught and Avg is set to 0, so an empty string is returned.
         Return Avg.ToString("#.##")
 
     End Function
@@ -133,9 +134,8 @@ Partial Public Class frmSelectionPanel
                 For Each dc As DataGridViewColumn In CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Columns
                     Dim cell As DataGridViewCell = CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Rows(rowdex).Cells(colex)
                     ' The match is a case-insensitive substring test. A cell whose Value is
-                    ' Nothing throws on ToString, and the Catch stops the search with the earlier
-                    ' highlights kept.
-                    If cell.Value.ToString.ToLower.Contains(pattern.ToLower) Then
+                    ' Nothing is skipped.
+                    If cell.Value IsNot Nothing AndAlso cell.Value.ToString.ToLower.Contains(pattern.ToLower) Then
                         cell.Style.BackColor = Color.Orange
                     End If
                     colex += 1
@@ -197,8 +197,9 @@ Partial Public Class frmSelectionPanel
 
 
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click
-        ' Each click adds another FormClosing subscription, so the handler runs once for every
-        ' click made before closing.
+        ' Any earlier FormClosing subscription is removed first, so the handler runs once when
+        ' the form closes.
+        RemoveHandler FormClosing, AddressOf _myCoolForms_FormClosing
         AddHandler FormClosing, AddressOf _myCoolForms_FormClosing
     End Sub
 
@@ -297,7 +298,7 @@ Partial Public Class frmSelectionPanel
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ScrollBars = ScrollBars.Both
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Dock = DockStyle.Fill
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).BackgroundColor = Color.WhiteSmoke
-                ToolStrip1.Size = New Size(220, ToolStrip1.Location.Y)
+                ToolStrip1.Size = New Size(220, ToolStrip1.Height)
                 TCTreev.Visible = True
 
 
@@ -308,7 +309,7 @@ Partial Public Class frmSelectionPanel
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).ScrollBars = ScrollBars.Both
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Dock = DockStyle.Fill
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).BackgroundColor = Color.WhiteSmoke
-                ToolStrip1.Size = New Size(220, ToolStrip1.Location.Y)
+                ToolStrip1.Size = New Size(220, ToolStrip1.Height)
                 pnlCount.Location = New Point(260, pnlCount.Location.Y)
                 TCTreev.Visible = True
                 btnOpenTSQL.Visible = True
@@ -317,14 +318,14 @@ Partial Public Class frmSelectionPanel
                 tcTables.Location = New Point(260, tcTables.Location.Y)
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).Width = tcTables.Width - 10
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).Dock = DockStyle.Fill
-                ToolStrip1.Size = New Size(220, ToolStrip1.Location.Y)
+                ToolStrip1.Size = New Size(220, ToolStrip1.Height)
                 TCTreev.Visible = True
             ElseIf CType(tcTables.SelectedTab.Controls(1), WebBrowser).Visible = True Then
                 tcTables.Width = tcTables.Width - 225
                 tcTables.Location = New Point(260, tcTables.Location.Y)
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).Width = tcTables.Width - 10
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).Dock = DockStyle.Fill
-                ToolStrip1.Size = New Size(220, ToolStrip1.Location.Y)
+                ToolStrip1.Size = New Size(220, ToolStrip1.Height)
                 pnlCount.Location = New Point(260, pnlCount.Location.Y)
                 TCTreev.Visible = True
                 btnOpenTSQL.Visible = True
@@ -413,6 +414,7 @@ Partial Public Class frmSelectionPanel
             e.Graphics.DrawRectangle(Pens.Blue, cellrect)
 
             gridLinePen.Dispose()
+            gridBrush.Dispose()
         Catch ex As Exception
 
 
@@ -469,8 +471,9 @@ Partial Public Class frmSelectionPanel
                 AddHandler brw.DocumentCompleted, AddressOf Done
                 AddHandler brw.ProgressChanged, AddressOf Loading
 
-                ' Each call adds another SelectedIndexChanged subscription, so tab_selected1 runs
-                ' once per browser tab opened.
+                ' Any earlier SelectedIndexChanged subscription is removed first, so tab_selected1
+                ' runs once per tab change.
+                RemoveHandler tcTables.SelectedIndexChanged, AddressOf tab_selected1
                 AddHandler tcTables.SelectedIndexChanged, AddressOf tab_selected1
 
             End If
