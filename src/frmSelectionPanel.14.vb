@@ -388,6 +388,7 @@ Partial Public Class frmSelectionPanel
             dataPagePerRows() 'Load data value per each row and load data grid (connection to the database, load datagrid etc.)
             all_handler()
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
 
         End Try
@@ -404,7 +405,13 @@ Partial Public Class frmSelectionPanel
         ' zero-based first row and CountTotalRows is the page size. With 100 and 50, result rows
         ' 101 to 150 are loaded into "CustomTable". A page size of 0 loads every row from the
         ' start record on.
-        adap.Fill(ds, My.Settings.CountMaxRows, My.Settings.CountTotalRows, "CustomTable")
+        Try
+            adap.Fill(ds, My.Settings.CountMaxRows, My.Settings.CountTotalRows, "CustomTable")
+        Catch
+            con.Close()
+            con.Dispose()
+            Throw
+        End Try
         dt = New DataTable
         ' ds holds only the table just filled, so Tables(0) is "CustomTable".
         dt = ds.Tables(0)
@@ -439,9 +446,10 @@ Partial Public Class frmSelectionPanel
 
             ' The bitmap is the size of the grid control, so only what fits in the visible area is
             ' printed. HasMorePages is never set, so the output is one page.
-            Dim bm As New Bitmap(CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Width, CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Height)
-            CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).DrawToBitmap(bm, New Rectangle(x, y, CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Width, CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Height))
-            e.Graphics.DrawImage(bm, 0, 0)
+            Using bm As New Bitmap(CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Width, CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Height)
+                CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).DrawToBitmap(bm, New Rectangle(x, y, CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Width, CType(tcTabInsideTables.SelectedTab.Controls(0), DataGridView).Height))
+                e.Graphics.DrawImage(bm, 0, 0)
+            End Using
 
         Catch ex As Exception
             MsgBox("Error configuring data to print")
@@ -465,6 +473,8 @@ Partial Public Class frmSelectionPanel
         printpreviewdialog1.StartPosition = FormStartPosition.CenterParent
         printpreviewdialog1.Document.DocumentName = "Print current row(s)"
         printpreviewdialog1.ShowDialog()
+        printpreviewdialog1.Dispose()
+        printdocument1.Dispose()
     End Sub
 
     Private Sub ExportGridToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportGridToolStripMenuItem.Click
