@@ -210,6 +210,9 @@ Partial Public Class frmSelectionPanel
                 Exit Sub
             End Try
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            e.Cancel = True
+            MessageBox.Show(ex.Message, "Save info", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -281,7 +284,7 @@ Partial Public Class frmSelectionPanel
 
             End With
             con = New NpgsqlConnection(txthidecnn.Text)
-            Dim sqls As String = "Select t.table_name AS Tab, count(*) As Ro FROM information_schema.tables t left join information_schema.columns c on t.table_name = c.table_name Where t.table_schema = @schema and t.table_type = 'BASE TABLE' Group by tab"
+            Dim sqls As String = "Select t.table_name AS Tab, count(*) As Ro FROM information_schema.tables t left join information_schema.columns c on t.table_catalog = c.table_catalog and t.table_schema = c.table_schema and t.table_name = c.table_name Where t.table_schema = @schema and t.table_type = 'BASE TABLE' Group by tab"
             adap = New NpgsqlDataAdapter(sqls, con)
             adap.SelectCommand.Parameters.AddWithValue("@schema", cboSelectdb.SelectedItem.ToString)
             ds = New DataSet
@@ -311,6 +314,8 @@ Partial Public Class frmSelectionPanel
             tree_procedures()
             tree_functions()
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
+            MessageBox.Show(ex.Message, "Overview", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -334,6 +339,7 @@ Partial Public Class frmSelectionPanel
             con.Close()
             con.Dispose()
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
         Try
             con = New NpgsqlConnection(txthidecnn.Text)
@@ -417,6 +423,7 @@ Partial Public Class frmSelectionPanel
 
             treev2.BackColor = Color.White
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
 
@@ -470,6 +477,7 @@ Partial Public Class frmSelectionPanel
 
             treev5.BackColor = Color.White
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
 
