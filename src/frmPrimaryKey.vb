@@ -42,6 +42,9 @@ Public Class frmPrimaryKey
         Me.Close()
         ' The grid does not know the new key until the table is read again.
         If MessageBox.Show("The primary key was added." & vbCrLf & "Reload the table now? Changes not saved yet will be lost.", "Primary key info", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            ' The changes are dropped first, as the question says, so the reload does not offer to save
+            ' rows that lack the new key.
+            DirectCast(DirectCast(frmSelectionPanel.FndRep.DataSource, BindingSource).List, DataView).Table.RejectChanges()
             frmSelectionPanel.btnR.PerformClick()
         End If
     End Sub

@@ -52,8 +52,11 @@ Partial Public Class frmSelectionPanel
     Private Sub Done(sender As Object, e As WebBrowserDocumentCompletedEventArgs)
         ' The tab is renamed "Browser" because tab_selected1 uses this exact text to tell browser
         ' tabs from table tabs.
-        tcTables.SelectedTab.Text = "Browser"
-        txtCellContent.Text = DirectCast(tcTables.SelectedTab.Controls(0), WebBrowser).Url.ToString
+        Dim wbDone As WebBrowser = DirectCast(sender, WebBrowser)
+        wbDone.Parent.Text = "Browser"
+        If tcTables.SelectedTab Is wbDone.Parent Then
+            txtCellContent.Text = wbDone.Url.ToString
+        End If
     End Sub
 
     ' Paste Data into multiple data grid view cells
@@ -71,7 +74,12 @@ Partial Public Class frmSelectionPanel
             ' This adds the rows the paste needs beyond the end of the grid. For example, 5 pasted
             ' lines starting at row 7 of a 10-row grid leave room for 3, so 2 rows are added.
             If tlines.Length > (DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Rows.Count - rowindex) Then
-                DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Rows.Add(tlines.Length - (DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Rows.Count - rowindex))
+                Dim tgrid As DataGridView = DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView)
+                Dim tcm As CurrencyManager = DirectCast(tgrid.BindingContext(tgrid.DataSource, tgrid.DataMember), CurrencyManager)
+                For ia As Integer = 1 To tlines.Length - (tgrid.Rows.Count - rowindex)
+                    tcm.AddNew()
+                    tcm.EndCurrentEdit()
+                Next
             End If
 
             For ir As Integer = 0 To tlines.Length - 1
@@ -122,7 +130,7 @@ Partial Public Class frmSelectionPanel
                 Using cnn As NpgsqlConnection = New NpgsqlConnection(Me.txthidecnn.Text)
                     ' The command builder derives the INSERT, UPDATE and DELETE commands from this
                     ' SELECT, so the table text must name the same table the rows came from.
-                    cmd = New NpgsqlCommand("SELECT * FROM " & Me.txthidetable.Text, cnn)
+                    cmd = New NpgsqlCommand("SELECT * FROM " & Me.txthideSchema.Text & "." & Me.txthidetable.Text, cnn)
                     adap = New NpgsqlDataAdapter(cmd)
                     cmdbl = New NpgsqlCommandBuilder(adap)
                     ' Only one branch runs per save: added rows are checked first, then modified
@@ -204,7 +212,7 @@ Partial Public Class frmSelectionPanel
             End If
 
             Using cnn As NpgsqlConnection = New NpgsqlConnection(Me.txthidecnn.Text)
-                cmd = New NpgsqlCommand("SELECT * FROM " & Me.txthidetable.Text, cnn)
+                cmd = New NpgsqlCommand("SELECT * FROM " & Me.txthideSchema.Text & "." & Me.txthidetable.Text, cnn)
                 adap = New NpgsqlDataAdapter(cmd)
                 cmdbl = New NpgsqlCommandBuilder(adap)
                 If changestable.GetChanges(DataRowState.Added) IsNot Nothing Then
@@ -229,7 +237,7 @@ Partial Public Class frmSelectionPanel
 
         Catch ex As Exception
             MsgBox("Table could not be updated" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Save info")
-            Exit Sub
+            Throw
         Finally
         End Try
     End Sub
@@ -252,7 +260,7 @@ Partial Public Class frmSelectionPanel
                 Exit Sub
             Else
                 Using cnn As NpgsqlConnection = New NpgsqlConnection(Me.txthidecnn.Text)
-                    cmd = New NpgsqlCommand("SELECT * FROM " & Me.txthidetable.Text, cnn)
+                    cmd = New NpgsqlCommand("SELECT * FROM " & Me.txthideSchema.Text & "." & Me.txthidetable.Text, cnn)
                     adap = New NpgsqlDataAdapter(cmd)
                     cmdbl = New NpgsqlCommandBuilder(adap)
                     If changestable.GetChanges(DataRowState.Added) IsNot Nothing Then
@@ -299,13 +307,14 @@ Partial Public Class frmSelectionPanel
     Private Sub Load_Column_tab()
         Try
             con = New NpgsqlConnection(Me.txthidecnn.Text)
-            Dim sqlcom = "Select  COLUMN_NAME AS NAME, DATA_TYPE AS DATA_TYPE, COLUMN_DEFAULT AS DEFAULT_VALUE, CHARACTER_MAXIMUM_LENGTH AS MAX_LENGTH, UDT_NAME AS UDT, ORDINAL_POSITION AS POSITION, IS_NULLABLE AS NULLABLE, IS_UPDATABLE AS UPDATABLE from INFORMATION_SCHEMA.COLUMNS  Where TABLE_NAME = @tablename"
+            Dim sqlcom = "Select  COLUMN_NAME AS NAME, DATA_TYPE AS DATA_TYPE, COLUMN_DEFAULT AS DEFAULT_VALUE, CHARACTER_MAXIMUM_LENGTH AS MAX_LENGTH, UDT_NAME AS UDT, ORDINAL_POSITION AS POSITION, IS_NULLABLE AS NULLABLE, IS_UPDATABLE AS UPDATABLE from INFORMATION_SCHEMA.COLUMNS  Where TABLE_NAME = @tablename AND TABLE_SCHEMA = @schemaname"
             con.Open()
             ds = New DataSet
             adap = New NpgsqlDataAdapter(sqlcom, con)
             ' The table name is passed as a parameter here. Load_data_tab instead builds its SQL
             ' from the schema and table text.
             adap.SelectCommand.Parameters.AddWithValue("@tablename", Me.txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schemaname", Me.txthideSchema.Text)
             adap.Fill(ds)
             con.Close()
             con.Dispose()
@@ -316,16 +325,18 @@ Partial Public Class frmSelectionPanel
             DirectCast((tcTabInsideTables.TabPages(1).Controls(0)), DataGridView).DataSource = Columntable
             setrownumber_ro(DirectCast((tcTabInsideTables.TabPages(1).Controls(0)), DataGridView))
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
     Private Sub load_privileges_tab()
         Try
             con = New NpgsqlConnection(Me.txthidecnn.Text)
-            Dim sqlcom = "SELECT GRANTOR AS GRANTOR, GRANTEE AS GRANTEE, TABLE_CATALOG AS DATABASE, TABLE_NAME AS TABLE, PRIVILEGE_TYPE  AS TYPE, IS_GRANTABLE AS GRANTABLE, with_hierarchy as HIERARCHY FROM information_schema.role_table_grants WHERE Table_Name = @tablename"
+            Dim sqlcom = "SELECT GRANTOR AS GRANTOR, GRANTEE AS GRANTEE, TABLE_CATALOG AS DATABASE, TABLE_NAME AS TABLE, PRIVILEGE_TYPE  AS TYPE, IS_GRANTABLE AS GRANTABLE, with_hierarchy as HIERARCHY FROM information_schema.role_table_grants WHERE Table_Name = @tablename AND Table_Schema = @schemaname"
             con.Open()
             ds = New DataSet
             adap = New NpgsqlDataAdapter(sqlcom, con)
             adap.SelectCommand.Parameters.AddWithValue("@tablename", Me.txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schemaname", Me.txthideSchema.Text)
             adap.Fill(ds)
             con.Close()
             con.Dispose()
@@ -335,16 +346,18 @@ Partial Public Class frmSelectionPanel
             DirectCast((tcTabInsideTables.TabPages(3).Controls(0)), DataGridView).DataSource = Privilegestable
             setrownumber_ro(DirectCast((tcTabInsideTables.TabPages(3).Controls(0)), DataGridView))
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
     Private Sub load_contraints_tab()
         Try
             con = New NpgsqlConnection(Me.txthidecnn.Text)
-            Dim sqlcom = "SELECT TABLE_CATALOG AS DATABASE, TABLE_NAME AS TABLE, CONSTRAINT_NAME AS NAME, CONSTRAINT_TYPE AS TYPE, IS_DEFERRABLE AS DEFERRABLE FROM information_schema.table_constraints Where TABLE_NAME = @tablename"
+            Dim sqlcom = "SELECT TABLE_CATALOG AS DATABASE, TABLE_NAME AS TABLE, CONSTRAINT_NAME AS NAME, CONSTRAINT_TYPE AS TYPE, IS_DEFERRABLE AS DEFERRABLE FROM information_schema.table_constraints Where TABLE_NAME = @tablename AND TABLE_SCHEMA = @schemaname"
             con.Open()
             ds = New DataSet
             adap = New NpgsqlDataAdapter(sqlcom, con)
             adap.SelectCommand.Parameters.AddWithValue("@tablename", Me.txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schemaname", Me.txthideSchema.Text)
             adap.Fill(ds)
             con.Close()
             con.Dispose()
@@ -354,10 +367,11 @@ Partial Public Class frmSelectionPanel
             DirectCast((tcTabInsideTables.TabPages(2).Controls(0)), DataGridView).DataSource = Constraintstable
             setrownumber_ro(DirectCast((tcTabInsideTables.TabPages(2).Controls(0)), DataGridView))
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
     ''' <summary>
-    ''' This method has no Try block of its own, so its errors reach the "Error loading table"
+    ''' This method catches no errors of its own, so its errors reach the "Error loading table"
     ''' message in two_clicks_Reload.
     ''' </summary>
     Private Sub Load_data_tab()
@@ -368,6 +382,7 @@ Partial Public Class frmSelectionPanel
         adap = New NpgsqlDataAdapter(sqlcom, con)
         ds = New DataSet
         con.Open()
+        Try
 
         cboRowPage.Text = My.Settings.Str_Rows_Show
         ' This throws if the saved rows-per-page setting is not a whole number.
@@ -420,6 +435,9 @@ Partial Public Class frmSelectionPanel
         End If
         txttableshow.Text = DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode.Text
         txttableshow.ForeColor = Color.DarkBlue
+        Finally
+            con.Dispose()
+        End Try
     End Sub
     Private Sub two_clicks_Reload()
         Try
