@@ -57,6 +57,9 @@ Partial Public Class frmSelectionPanel
             ' Page order matters. The copy, paste and menu code finds the data grid as
             ' TabPages.Item(0).Controls.Item(0), so the Data page must stay first and its grid
             ' must be its first control. ImageIndex values index into imglist.
+            For p As Integer = tcTabInsideTables.TabPages.Count - 1 To 0 Step -1
+                tcTabInsideTables.TabPages(p).Dispose()
+            Next
             tcTabInsideTables.TabPages.Clear()
             tcTabInsideTables.ImageList = imglist
 
@@ -266,10 +269,9 @@ Partial Public Class frmSelectionPanel
             Page4.Text = "Privileges"
             tcTabInsideTables.TabPages.Item(3).ImageIndex = 14
 
-            index = tcTables.TabPages.IndexOf(tcTables.SelectedTab)
-            ' This selects the tab after the current one, which is the page added above when the
-            ' current tab was the last.
-            tcTables.SelectedIndex = index + 1
+            index = tcTables.TabPages.IndexOf(PageMain)
+            ' This selects the page added above.
+            tcTables.SelectedIndex = index
             tcTabInsideTables.Appearance = TabAppearance.FlatButtons
 
             Save_table_Binary()
@@ -399,6 +401,7 @@ Partial Public Class frmSelectionPanel
                 ' shows a modal dialog, which would start a second load.
                 tmr2.Stop()
                 two_clicks()
+                Me.Cursor = Cursors.Default
                 ' The value goes back to zero so the next start counts all 20 ticks again.
                 ToolStripProgressBar1.Value = 0
                 ToolStripProgressBar1.Visible = False
@@ -499,8 +502,9 @@ Partial Public Class frmSelectionPanel
             CType(tcTabInsideTables.TabPages.Item(0).Controls.Item(0), DataGridView).EndEdit()
 
 
-            ' Nothing happens unless the current cell is selected. With no current cell this
-            ' throws, and the empty Catch below ends the click without a message.
+            ' Nothing happens unless the current cell is selected. With no current cell the click
+            ' ends here without a message.
+            If CType(tcTabInsideTables.TabPages.Item(0).Controls.Item(0), DataGridView).CurrentCell Is Nothing Then Exit Try
             If CType(tcTabInsideTables.TabPages.Item(0).Controls.Item(0), DataGridView).CurrentCell.Selected Then
 
                 ' Actions are chosen by the item's display text, so changing a menu item's text
@@ -534,7 +538,7 @@ Partial Public Class frmSelectionPanel
 
             End If
         Catch ex As Exception
-
+            MsgBox("Error running menu action" & vbNewLine & "Cause: " & ex.Message.ToString, MsgBoxStyle.Exclamation, "Data cell menu")
         End Try
     End Sub
     Private Sub MenuCell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -635,7 +639,7 @@ Partial Public Class frmSelectionPanel
         ' Outer keys are line numbers and inner keys are column numbers, both counted from 0.
         Dim copyValues As New Dictionary(Of Integer, Dictionary(Of Integer, [String]))()
 
-        Dim lines As String() = clipboardValue.Split(New [Char]() {ControlChars.Lf})
+        Dim lines As String() = clipboardValue.TrimEnd(ControlChars.Cr, ControlChars.Lf).Split(New String() {ControlChars.CrLf, ControlChars.Lf}, StringSplitOptions.None)
 
         For i As Integer = 0 To lines.Length - 1
             copyValues(i) = New Dictionary(Of Integer, [String])()
