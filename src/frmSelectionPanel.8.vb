@@ -202,10 +202,11 @@ Partial Public Class frmSelectionPanel
                 End If
             End If
             ' Row numbers and status are refreshed even when nothing was sorted. Any exception in
-            ' this method is swallowed.
+            ' this method is reported in a message box.
             setrownumber(CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView))
             all_handler()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Sort", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -247,6 +248,7 @@ Partial Public Class frmSelectionPanel
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Server connection", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -258,37 +260,44 @@ Partial Public Class frmSelectionPanel
             ' numeric value and then the name, for example "512 - Commit".
             If e.Context = DataGridViewDataErrorContexts.Commit Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be added to this column" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
-                ' Each branch adds another CellEndEdit subscription, so after several errors
-                ' dgv_CellEndEdit runs several times per edit. It only clears text, so the repeats
-                ' give the same result.
+                ' Each branch replaces any earlier CellEndEdit subscription, so dgv_CellEndEdit
+                ' runs once per edit however many errors occurred.
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.ClipboardContent Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: he value cannot be converted to a string" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.Display Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be displayed or is missing" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.Formatting Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: the value needs to be updated o changed" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.CurrentCellChange Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: current cell change" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.InitialValueRestoration Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: the initial value is missing or deleted" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.Parsing Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be parsed" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             If e.Context = DataGridViewDataErrorContexts.LeaveControl Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: leave control" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
             ' Only a ConstraintException is marked on the sender grid, with both row and cell
@@ -300,6 +309,7 @@ Partial Public Class frmSelectionPanel
                 dgv.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "other error"
 
                 e.ThrowException = False
+                RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
         Catch ex As Exception
@@ -440,8 +450,9 @@ Partial Public Class frmSelectionPanel
         Dim myDataSet As DataSet = ds.GetChanges(DataRowState.Deleted)
 
         If myDataSet IsNot Nothing Then
-            ' A RowsRemoved handler is added on every value change while deletions are pending, so
-            ' the tooltip may be set several times for one removal.
+            ' A RowsRemoved handler is kept subscribed at most once while deletions are pending, so
+            ' the tooltip is set once for one removal.
+            RemoveHandler CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowsRemoved, AddressOf dgv_RemovedRow
             AddHandler CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).RowsRemoved, AddressOf dgv_RemovedRow
         End If
     End Sub
@@ -472,7 +483,7 @@ Partial Public Class frmSelectionPanel
                         End With
                         AddHandler mc.DateSelected, AddressOf mc_DateSelected
                         CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Controls.Add(mc)
-                        mc.Location = New Point(rowindex - 10, columnindex)
+                        mc.Location = CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).GetCellDisplayRectangle(columnindex, rowindex, False).Location
                     End If
                 End If
 
@@ -488,6 +499,7 @@ Partial Public Class frmSelectionPanel
         For Each ctrl As Control In CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Controls
             If ctrl.Name = "MyCalendar" Then
                 CType(tcTabInsideTables.TabPages(0).Controls(0), DataGridView).Controls.Remove(ctrl)
+                ctrl.Dispose()
             End If
         Next ctrl
     End Sub
@@ -580,6 +592,7 @@ Partial Public Class frmSelectionPanel
                 End If
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Cell view", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
