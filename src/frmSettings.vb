@@ -113,14 +113,18 @@ Public Class frmSettings
         If (e.State And DrawItemState.Focus) <> 0 Then
             e.DrawFocusRectangle()
         End If
+        If e.Index < 0 Then
+            Exit Sub
+        End If
         Dim brush As Brush = Nothing
+        Dim tempUserfont As Font = Nothing
+        Dim _fonfF As FontFamily = Nothing
         Try
 
             'Declaration
             brush = New SolidBrush(e.ForeColor)
             Dim _fontName As String = cboFont.Items.Item(e.Index())
-            Dim tempUserfont As Font = Nothing
-            Dim _fonfF As New FontFamily(_fontName)
+            _fonfF = New FontFamily(_fontName)
 
             'Start Checking font type # regular, bold, italic..
 
@@ -146,6 +150,12 @@ Public Class frmSettings
                 brush.Dispose()
             End If
             brush = Nothing
+            If tempUserfont IsNot Nothing Then
+                tempUserfont.Dispose()
+            End If
+            If _fonfF IsNot Nothing Then
+                _fonfF.Dispose()
+            End If
         End Try
     End Sub
 
@@ -167,6 +177,8 @@ Public Class frmSettings
             End If
             graphic.DrawString(text, font, Brushes.Black, rectangle.X, rectangle.Top)
             graphic.FillRectangle(b, rectangle.X + 110, rectangle.Y + 5, rectangle.Width - 10, rectangle.Height - 10)
+            font.Dispose()
+            b.Dispose()
         End If
     End Sub
     'DRAW COLOR BON TABLEAU 1
@@ -185,6 +197,8 @@ Public Class frmSettings
             End If
             graphic.DrawString(text, font, Brushes.Black, rectangle.X, rectangle.Top)
             graphic.FillRectangle(b, rectangle.X + 110, rectangle.Y + 5, rectangle.Width - 10, rectangle.Height - 10)
+            font.Dispose()
+            b.Dispose()
         End If
     End Sub
 
@@ -204,6 +218,8 @@ Public Class frmSettings
             End If
             graphic.DrawString(text, font, Brushes.Black, rectangle.X, rectangle.Top)
             graphic.FillRectangle(b, rectangle.X + 110, rectangle.Y + 5, rectangle.Width - 10, rectangle.Height - 10)
+            font.Dispose()
+            b.Dispose()
         End If
     End Sub
 
