@@ -57,6 +57,9 @@ Public Class frmTableInfo
             setrownumber(dgv1)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
     Private Sub setrownumber(ByVal dgv As DataGridView)
