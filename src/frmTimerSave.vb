@@ -18,12 +18,13 @@ Public Class frmTimerSave
     Private Sub frmTimerSave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.BackColor = My.Settings.Frm_Color
         ' Only the exact values Save_MySettings writes are matched (120000 ms = 2 min, 300000 ms =
-        ' 5 min); any other stored value leaves every interval button unchecked.
+        ' 5 min, 600000 ms = 10 min), plus the older stored 10-minute value; any other stored value
+        ' leaves every interval button unchecked.
         If My.Settings.AutoSave_Time = 300000 Then
             Me.rb5m.Checked = True
         ElseIf My.Settings.AutoSave_Time = 120000 Then
             Me.rb2m.Checked = True
-        ElseIf My.Settings.AutoSave_Time = 1000000 Then
+        ElseIf My.Settings.AutoSave_Time = 600000 OrElse My.Settings.AutoSave_Time = 1000000 Then
             Me.rb10m.Checked = True
         End If
         Me.cbEnabled.Checked = My.Settings.AutoSave_Enabled
@@ -52,7 +53,7 @@ Public Class frmTimerSave
             My.Settings.AutoSave_Enabled = True
         End If
         If rb10m.Checked = True Then
-            My.Settings.AutoSave_Time = 1000000
+            My.Settings.AutoSave_Time = 600000
         End If
     End Sub
 
