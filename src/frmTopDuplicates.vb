@@ -29,34 +29,35 @@ Public Class frmTopDuplicates
         Dim cl1 As String = Nothing
         Dim cl2 As String = Nothing
         Dim cl3 As String = Nothing
+        If cbSelectedColumn.Checked = True AndAlso clb1.SelectedItem Is Nothing Then Exit Sub
 
         If rb1.Checked = True Then
             If cbSelectedColumn.Checked = True Then
                 ' The column comes from the highlighted item, not from a checkmark. With no item
-                ' highlighted, SelectedItem is Nothing and ToString throws.
+                ' highlighted, Apply does nothing.
                 cl1 = clb1.SelectedItem.ToString
                 dv = New DataView(dt)
 
                 ' Distinct is taken over all rows first, then the first 100 distinct rows are
-                ' kept. CopyToDataTable throws if the distinct result has no rows.
-                dgv.DataSource = dv.ToTable(True, cl1).AsEnumerable().Take(100).CopyToDataTable()
+                ' kept. An empty distinct result gives an empty table.
+                dgv.DataSource = TakeRows(dv.ToTable(True, cl1), 100)
                 setrownumber(dgv)
                 ' The count is of all distinct values, not of the rows shown. With 350 distinct
                 ' values the grid shows 100 and the label reads "350 unique row(s)".
                 lbl.Text = CStr(dv.ToTable(True, cl1).Rows.Count) & " unique row(s)"
                 ' The reduced table replaces the stored source, so the next Load reads this result
                 ' and repeated runs narrow the data further.
-                My.Settings.DataTable_value = dv.ToTable(True, cl1).AsEnumerable().Take(100).CopyToDataTable()
+                My.Settings.DataTable_value = TakeRows(dv.ToTable(True, cl1), 100)
                 My.Settings.Save()
                 frmDuplicatesDGV.ShowDialog(Me)
             ElseIf cbAll.Checked = True Then
 
                 dv = New DataView(dt)
                 ' With no column names, ToTable(True) compares every column to find distinct rows.
-                dgv.DataSource = dv.ToTable(True).AsEnumerable().Take(100).CopyToDataTable()
+                dgv.DataSource = TakeRows(dv.ToTable(True), 100)
                 setrownumber(dgv)
                 lbl.Text = CStr(dv.ToTable(True).Rows.Count) & " unique row(s)"
-                My.Settings.DataTable_value = dv.ToTable(True).AsEnumerable().Take(100).CopyToDataTable()
+                My.Settings.DataTable_value = TakeRows(dv.ToTable(True), 100)
                 My.Settings.Save()
                 frmDuplicatesDGV.ShowDialog(Me)
             End If
@@ -65,18 +66,18 @@ Public Class frmTopDuplicates
 
                 cl2 = clb1.SelectedItem.ToString
                 dv = New DataView(dt)
-                dgv.DataSource = dv.ToTable(True, cl2).AsEnumerable().Take(500).CopyToDataTable()
+                dgv.DataSource = TakeRows(dv.ToTable(True, cl2), 500)
                 setrownumber(dgv)
                 lbl.Text = CStr(dv.ToTable(True, cl2).Rows.Count) & " unique row(s)"
-                My.Settings.DataTable_value = dv.ToTable(True, cl2).AsEnumerable().Take(500).CopyToDataTable()
+                My.Settings.DataTable_value = TakeRows(dv.ToTable(True, cl2), 500)
                 My.Settings.Save()
                 frmDuplicatesDGV.ShowDialog(Me)
             ElseIf cbAll.Checked = True Then
                 dv = New DataView(dt)
-                dgv.DataSource = dv.ToTable(True).AsEnumerable().Take(500).CopyToDataTable()
+                dgv.DataSource = TakeRows(dv.ToTable(True), 500)
                 setrownumber(dgv)
                 lbl.Text = CStr(dv.ToTable(True).Rows.Count) & " unique row(s)"
-                My.Settings.DataTable_value = dv.ToTable(True).AsEnumerable().Take(500).CopyToDataTable()
+                My.Settings.DataTable_value = TakeRows(dv.ToTable(True), 500)
                 My.Settings.Save()
                 frmDuplicatesDGV.ShowDialog(Me)
             End If
@@ -117,6 +118,14 @@ Public Class frmTopDuplicates
             clb1.SetItemChecked(i, False)
         Next
     End Sub
+
+    Private Function TakeRows(ByVal source As DataTable, ByVal count As Integer) As DataTable
+        Dim result As DataTable = source.Clone()
+        For Each row As DataRow In source.AsEnumerable().Take(count)
+            result.ImportRow(row)
+        Next
+        Return result
+    End Function
 
     Private Sub setrownumber(ByVal dgv As DataGridView)
         'code to properly dgv interface
