@@ -169,7 +169,7 @@ Partial Public Class frmWizard
             Try
                 Me.Cursor = Cursors.WaitCursor
                 Dim sqlb_user As String = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
-                Dim cnn = New NpgsqlConnection
+                Using cnn As New NpgsqlConnection
                 cnn.ConnectionString = sqlb_user
                 ' Lists only base tables of the configured schema, so views are excluded. The
                 ' schema is passed as a parameter rather than spliced into the SQL.
@@ -177,16 +177,17 @@ Partial Public Class frmWizard
                 cnn.Open()
                 Dim cmd = New NpgsqlCommand(sql_command, cnn)
                 cmd.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
-                Dim reader As NpgsqlDataReader = cmd.ExecuteReader
+                Using reader As NpgsqlDataReader = cmd.ExecuteReader
                 Me.cboCurrentTables.Items.Clear()
                 While reader.Read()
                     Me.cboCurrentTables.Items.Add(reader(0))
                 End While
-                reader.Dispose()
-                cnn.Close()
+                End Using
+                End Using
                 Me.Cursor = Cursors.Default
             Catch ex As Exception
-
+                Me.Cursor = Cursors.Default
+                MsgBox("The table list cannot be loaded" & vbNewLine & "Cause : " & ex.Message)
             End Try
 
             ' Enabled even when the lookup above fails, which leaves the list empty or unchanged.
@@ -447,8 +448,9 @@ Partial Public Class frmWizard
             Me.Cursor = Cursors.Default
             enable_button()
             MsgBox("Error updating table" & vbNewLine & "Cause: " & ex.Message.ToString, MsgBoxStyle.Critical, "Data import")
-            ' Drops the table this run created, so a failed fill leaves no table behind. The drop
-            ' runs outside the Try, so an error from it leaves the Tick handler.
+            ' Drops the table this run created, so a failed fill leaves no table behind. An error
+            ' from the drop is reported and does not leave the Tick handler.
+            Try
             Dim cnnString = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
             Using cnn As New NpgsqlConnection(cnnString)
                 cnn.Open()
@@ -456,6 +458,9 @@ Partial Public Class frmWizard
                 cmd.ExecuteNonQuery()
                 MsgBox("All changes were rolled back", MsgBoxStyle.Critical, "Data import")
             End Using
+            Catch dropEx As Exception
+                MsgBox("The table could not be removed" & vbNewLine & "Cause: " & dropEx.Message.ToString, MsgBoxStyle.Critical, "Data import")
+            End Try
         End Try
 
     End Sub
