@@ -4,6 +4,7 @@ Imports System.Security.Cryptography
 Imports System.Text
 Imports System.Text.RegularExpressions
 Imports System.ComponentModel
+Imports System.Globalization
 Public Class frm_adduser
     Dim adap As NpgsqlDataAdapter
     Dim con As NpgsqlConnection
@@ -48,7 +49,7 @@ Public Class frm_adduser
         txthidesv.Text = My.Settings.NoLogin_Server
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        If txtusername.Text = "" And txtpassword.Text = "" Then
+        If txtusername.Text = "" Then
             MsgBox("Please choose a username or password", MsgBoxStyle.Exclamation, "Create user info")
         Else
             If rbInfinity.Checked = True Then
@@ -86,7 +87,7 @@ Public Class frm_adduser
             'populating users in treeview 
             load_users()
         Catch ex As Exception
-
+            MsgBox("Error loading login settings" + vbCrLf + "Cause: " + ex.Message, MsgBoxStyle.Exclamation, "Create user info")
         End Try
 
     End Sub
@@ -123,6 +124,9 @@ Public Class frm_adduser
                 Counter = Counter + 1
             Next
         Catch ex As Exception
+            MsgBox("Error loading users" + vbCrLf + "Cause: " + ex.Message, MsgBoxStyle.Exclamation, "Create user info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshUser.Click
@@ -158,6 +162,8 @@ Public Class frm_adduser
         Catch ex As Exception
 
             MsgBox("Error creating user " + vbCrLf + "Cause: " + ex.Message, MsgBoxStyle.Information, "Create user info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
     End Sub
@@ -178,7 +184,7 @@ Public Class frm_adduser
             Dim validity_Val_add As String
 
             con = New NpgsqlConnection(txthidecnn.Text)
-            validity_Val_add = "CREATE USER " + QuoteIdent(txtusername.Text) + " WITH PASSWORD " + QuoteLiteral(txtpassword.Text) + " VALID UNTIL " + "'" + DateTimePicker1.Value.ToShortDateString + "' " + clases.ToString
+            validity_Val_add = "CREATE USER " + QuoteIdent(txtusername.Text) + " WITH PASSWORD " + QuoteLiteral(txtpassword.Text) + " VALID UNTIL " + "'" + DateTimePicker1.Value.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture) + "' " + clases.ToString
             adap = New NpgsqlDataAdapter(validity_Val_add, con)
             ds = New DataSet
             con.Open()
@@ -191,6 +197,8 @@ Public Class frm_adduser
         Catch ex As Exception
 
             MsgBox("Error creating user " + vbCrLf + "Cause: " + ex.Message, MsgBoxStyle.Information, "Create user info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
@@ -216,6 +224,8 @@ Public Class frm_adduser
             txtnewpw.Clear()
         Catch ex As Exception
             MsgBox("Error updating user " + vbCrLf + "Cause: " + ex.Message, MsgBoxStyle.Information, "Create user info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
     Private Sub AddRem_p()
@@ -246,6 +256,8 @@ Public Class frm_adduser
         Catch ex As Exception
 
             MsgBox("Error updating user " + vbCrLf + "Cause: " + ex.Message, MsgBoxStyle.Information, "Create user info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
     Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteUser.Click
@@ -278,6 +290,8 @@ Public Class frm_adduser
 
         Catch ex As Exception
             MsgBox("Error deleting user" + vbCrLf + "Cause : " + ex.Message, MsgBoxStyle.Information, "Delete user info")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
     Private Sub TabPage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage1.Click
