@@ -101,7 +101,7 @@ Public Class tsql
 
         ' One-based position of commentChar, or 0 when it is absent; from there to the end of the
         ' line is repainted green over any keyword colour.
-        Dim CommentPos As Integer = strTemp.IndexOf(commentChar) + 1
+        Dim CommentPos As Integer = If(String.IsNullOrEmpty(commentChar), 0, strTemp.IndexOf(commentChar) + 1)
 
         If CommentPos <> 0 Then
             rtb.SelectionStart = lStart + CommentPos - 1
