@@ -22,6 +22,7 @@ Public Class db_new
             con.Close()
             TreeView1.ExpandAll()
         Catch ex As Exception
+            MsgBox("Error loading schemas" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Create schema info")
         End Try
     End Sub
     Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
@@ -41,6 +42,7 @@ Public Class db_new
                 load_tree()
             End If
         Catch ex As Exception
+            If con IsNot Nothing Then con.Close()
             MsgBox("Error creating a schema" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Create schema info")
         End Try
     End Sub
@@ -59,6 +61,7 @@ Public Class db_new
             txtsvshow.Text = txthidesv.Text
             load_tree()
         Catch ex As Exception
+            MsgBox("Error loading settings" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Create schema info")
         End Try
     End Sub
     Private Sub Esc_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

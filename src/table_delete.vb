@@ -58,7 +58,7 @@ Public Class table_delete
         intLoop = intLoop + 1
       Next
     Catch ex As Exception
-
+      MsgBox("Error loading tables" & vbCrLf & "Cause : " + ex.Message, MsgBoxStyle.Information, "Delete table info")
     End Try
   End Sub
 
@@ -99,6 +99,7 @@ Public Class table_delete
       load_tree()
       btnClearSearch.Visible = False
     Catch ex As Exception
+      MsgBox("Error loading settings" & vbCrLf & "Cause : " + ex.Message, MsgBoxStyle.Information, "Delete table info")
     End Try
   End Sub
 
@@ -125,6 +126,7 @@ Public Class table_delete
         End If
       End If
     Catch ex As Exception
+      If con IsNot Nothing Then con.Close()
       MsgBox("Error droping table" & vbCrLf & _
              "Cause : " + ex.Message, MsgBoxStyle.Information, "Delete table info")
     End Try
@@ -136,7 +138,7 @@ Public Class table_delete
 #Region " - - -  S E A R C H   T R E E "
   Private Sub txtSearchTree_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearchTree.TextChanged
     If txtSearchTree.TextLength > 0 Then
-      FindInTreeView(TreeView1.Nodes(0).Nodes, txtSearchTree.Text)
+      If TreeView1.Nodes.Count > 0 Then FindInTreeView(TreeView1.Nodes(0).Nodes, txtSearchTree.Text)
       btnClearSearch.Visible = True
       btnSearchTree.Visible = False
 
