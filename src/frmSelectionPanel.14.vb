@@ -397,7 +397,7 @@ Partial Public Class frmSelectionPanel
     Private Sub dataPagePerRows()
         'Load Data
         con = New NpgsqlConnection(txthidecnn.Text)
-        Dim sql As String = "Select * from " & txthidetable.Text
+        Dim sql As String = "Select * from " & txthideSchema.Text & "." & txthidetable.Text
         adap = New NpgsqlDataAdapter(sql, con)
         con.Open()
         ds = New DataSet()

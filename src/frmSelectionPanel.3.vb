@@ -158,7 +158,7 @@ Partial Public Class frmSelectionPanel
                 If ans = System.Windows.Forms.DialogResult.Yes Then
                     Dim MySaYes As Integer
                     Using sql As New NpgsqlConnection(txthidecnn.Text)
-                        cmd = New NpgsqlCommand("SELECT * FROM " & txthidetable.Text, sql)
+                        cmd = New NpgsqlCommand("SELECT * FROM " & txthideSchema.Text & "." & txthidetable.Text, sql)
                         adap = New NpgsqlDataAdapter(cmd)
                         cmdbl = New NpgsqlCommandBuilder(adap)
 

@@ -421,9 +421,7 @@ Partial Public Class frmSelectionPanel
 
             con = New NpgsqlConnection(txthidecnn.Text)
 
-            ' This name is not schema-qualified, unlike new_dataset, so PostgreSQL resolves it
-            ' through the connection's search_path.
-            Dim strssql As String = "Select * from " & txthidetable.Text
+            Dim strssql As String = "Select * from " & txthideSchema.Text & "." & txthidetable.Text
             adap = New NpgsqlDataAdapter(strssql, con)
             ds = New DataSet(strssql)
             con.Open()
