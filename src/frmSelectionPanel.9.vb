@@ -508,8 +508,9 @@ Partial Public Class frmSelectionPanel
         Dim item6 As DataGridViewCell
         Dim item7 As DataGridViewCell
         Try
+            total = 0
             For Each column In Me.dt.Columns
-                total = 0
+                If total <> 0 Then Exit For
                 Select Case column.DataType.Name
                     Case = "Decimal"
                         For Each item In DirectCast(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).SelectedCells
@@ -547,7 +548,7 @@ Partial Public Class frmSelectionPanel
                 End Select
             Next
         Catch ex As Exception
-
+            total = 0
         End Try
         ' The "#.##" format rounds to two places and drops trailing zeros. 12.345 gives "12.35"
         ' and 0 gives an empty string.
