@@ -234,7 +234,8 @@ Partial Public Class frmSelectionPanel
         scWelcomeBottom.Panel2Collapsed = False
         scWelcomeBottom.Panel1Collapsed = True
 
-        ' Each call attaches tab_selected_treeview to TCTreev.Selected.
+        ' Any earlier subscription is removed first, so tab_selected_treeview runs once per selection.
+        RemoveHandler TCTreev.Selected, AddressOf tab_selected_treeview
         AddHandler TCTreev.Selected, AddressOf tab_selected_treeview
 
     End Sub

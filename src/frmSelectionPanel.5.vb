@@ -588,8 +588,9 @@ Partial Public Class frmSelectionPanel
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
                 AddHandler wb.DocumentCompleted, AddressOf Done
                 AddHandler wb.ProgressChanged, AddressOf Loading
-                ' Each call attaches one more handler, so after three browser tabs have been
-                ' added, tab_selected1 runs three times on every tab change.
+                ' Any earlier SelectedIndexChanged subscription is removed first, so tab_selected1
+                ' runs once per tab change.
+                RemoveHandler tcTables.SelectedIndexChanged, AddressOf tab_selected1
                 AddHandler tcTables.SelectedIndexChanged, AddressOf tab_selected1
             End If
         Catch ex As Exception
