@@ -255,47 +255,47 @@ Partial Public Class frmSelectionPanel
     Private Sub dgv_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
         Dim dgv As DataGridView
         Try
-            ' Context is compared for equality, so a combined flag value such as Parsing Or Commit
-            ' matches none of these branches and sets no cell text. The message appends the
-            ' numeric value and then the name, for example "512 - Commit".
-            If e.Context = DataGridViewDataErrorContexts.Commit Then
+            ' Context is a flags value; each test below matches when its flag is set, alone or
+            ' combined, as in Parsing Or Commit. The message appends the numeric value and then the
+            ' name, for example "512 - Commit".
+            If (e.Context And DataGridViewDataErrorContexts.Commit) = DataGridViewDataErrorContexts.Commit Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be added to this column" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 ' Each branch replaces any earlier CellEndEdit subscription, so dgv_CellEndEdit
                 ' runs once per edit however many errors occurred.
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.ClipboardContent Then
+            If (e.Context And DataGridViewDataErrorContexts.ClipboardContent) = DataGridViewDataErrorContexts.ClipboardContent Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: he value cannot be converted to a string" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.Display Then
+            If (e.Context And DataGridViewDataErrorContexts.Display) = DataGridViewDataErrorContexts.Display Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be displayed or is missing" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.Formatting Then
+            If (e.Context And DataGridViewDataErrorContexts.Formatting) = DataGridViewDataErrorContexts.Formatting Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: the value needs to be updated o changed" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.CurrentCellChange Then
+            If (e.Context And DataGridViewDataErrorContexts.CurrentCellChange) = DataGridViewDataErrorContexts.CurrentCellChange Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: current cell change" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.InitialValueRestoration Then
+            If (e.Context And DataGridViewDataErrorContexts.InitialValueRestoration) = DataGridViewDataErrorContexts.InitialValueRestoration Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error:: the initial value is missing or deleted" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.Parsing Then
+            If (e.Context And DataGridViewDataErrorContexts.Parsing) = DataGridViewDataErrorContexts.Parsing Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: the value cannot be parsed" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
             End If
-            If e.Context = DataGridViewDataErrorContexts.LeaveControl Then
+            If (e.Context And DataGridViewDataErrorContexts.LeaveControl) = DataGridViewDataErrorContexts.LeaveControl Then
                 CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView)(e.ColumnIndex, e.RowIndex).ErrorText = "Update error: leave control" & vbCrLf & "Additional information: " & e.Context & " - " & e.Context.ToString
                 RemoveHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
                 AddHandler CType(Me.tcTabInsideTables.TabPages(0).Controls(0), DataGridView).CellEndEdit, AddressOf dgv_CellEndEdit
