@@ -354,6 +354,7 @@ Partial Public Class frmSelectionPanel
             con.Close()
             con.Dispose()
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
         scWelcomeBottom.Panel2Collapsed = True
         tcTables.SelectedTab.Text = "Home"

@@ -76,6 +76,7 @@ Partial Public Class frmSelectionPanel
             treeview1.BackColor = Color.White
             treeview1 = Nothing
         Catch ex As Exception
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
 
@@ -141,7 +142,7 @@ Partial Public Class frmSelectionPanel
             treeview1.BackColor = Color.White
             treeview1 = Nothing
         Catch ex As Exception
-
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
     'Customize Databases,Schemas and columns 
