@@ -331,6 +331,9 @@ Partial Public Class frmSelectionPanel
             ' All tabs are rebuilt on every reload. Tab 0 must stay the Data tab with its grid as
             ' Controls(0), because sorting, hiding, applying and saving all reach the grid through
             ' that path.
+            For p As Integer = tcTabInsideTables.TabPages.Count - 1 To 0 Step -1
+                tcTabInsideTables.TabPages(p).Dispose()
+            Next
             tcTabInsideTables.TabPages.Clear()
             tcTabInsideTables.ImageList = imglist
             'Add first tab Data

@@ -462,6 +462,9 @@ Partial Public Class frmSelectionPanel
                 save_changes_table_atLoad()
             End If
 
+            For p As Integer = tcTabInsideTables.TabPages.Count - 1 To 0 Step -1
+                tcTabInsideTables.TabPages(p).Dispose()
+            Next
             tcTabInsideTables.TabPages.Clear()
             tcTabInsideTables.ImageList = imglist
             ' The tab order is fixed: 0 Data, 1 Columns, 2 Constraints, 3 Privileges. The loaders
