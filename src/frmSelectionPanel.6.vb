@@ -63,10 +63,8 @@ Partial Public Class frmSelectionPanel
     Public Sub PasteData()
         Try
             Dim tbuffer As String = Clipboard.GetText().Trim()
-            ' Only the first character of the newline is used, so with CR+LF each line after the
-            ' first keeps a leading LF; the TrimStart below strips it from the first cell of the
-            ' line.
-            Dim tlines() As String = tbuffer.Split(CChar(Environment.NewLine))
+            ' Lines end with CR+LF or LF alone, so no value keeps a CR.
+            Dim tlines() As String = tbuffer.Split(New String() {ControlChars.CrLf, ControlChars.Lf}, StringSplitOptions.None)
             Dim rowindex As Integer = DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).CurrentCellAddress.Y
             Dim colindex As Integer = DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).CurrentCellAddress.X ' 1st column selected
             Dim ttlDetails() As String
