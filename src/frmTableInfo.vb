@@ -45,11 +45,12 @@ Public Class frmTableInfo
         Me.Text = "Columns of table '" & txthidetable.Text & "'"
         Try
             con = New NpgsqlConnection(txthidecnn.Text)
-            Dim sqlstr As String = "Select  COLUMN_NAME AS NAME, DATA_TYPE AS DATA_TYPE, COLUMN_DEFAULT AS DEFAULT_VALUE, IS_NULLABLE AS NULLABLE, IS_UPDATABLE AS UPDATABLE from INFORMATION_SCHEMA.COLUMNS Where TABLE_NAME= @tablename"
+            Dim sqlstr As String = "Select  COLUMN_NAME AS NAME, DATA_TYPE AS DATA_TYPE, COLUMN_DEFAULT AS DEFAULT_VALUE, IS_NULLABLE AS NULLABLE, IS_UPDATABLE AS UPDATABLE from INFORMATION_SCHEMA.COLUMNS Where TABLE_NAME= @tablename AND TABLE_SCHEMA = @schema"
             con.Open()
             Dim dts As New DataSet
             adap = New NpgsqlDataAdapter(sqlstr, con)
             adap.SelectCommand.Parameters.AddWithValue("@tablename", txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
             adap.Fill(dts, "CustomTable")
             Dim dt As New DataTable
             dt = dts.Tables(0)

@@ -117,10 +117,11 @@ Public Class table_update
             con = New NpgsqlConnection(txtcnn.Text)
             Dim query2 As String
 
-            query2 = "SELECT Column_Name FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @table"
+            query2 = "SELECT Column_Name FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @table AND TABLE_SCHEMA = @schema"
             con.Open()
             cmd = New NpgsqlCommand(query2, con)
             cmd.Parameters.AddWithValue("@table", txthidetable.Text)
+            cmd.Parameters.AddWithValue("@schema", txthidedatabase.Text)
             Dim reader As NpgsqlDataReader = cmd.ExecuteReader
             TreeView1.ImageList = imglist
             TreeView1.ImageIndex = 6
