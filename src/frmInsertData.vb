@@ -661,10 +661,9 @@ Public Class frmInsertData
         tmpReadFile = New StreamReader(filename)
         row = tmpReadFile.ReadToEnd()
         tmpReadFile.Close()
-        ' Lines are split only on Environment.NewLine, so a file whose lines end in a different
-        ' sequence comes back as one record. A trailing line break is dropped first, so it adds no
+        ' Lines end with CR+LF or LF alone. A trailing line break is dropped first, so it adds no
         ' empty row.
-        record = row.TrimEnd(ControlChars.Cr, ControlChars.Lf).Split(New String() {Environment.NewLine}, StringSplitOptions.None)
+        record = row.TrimEnd(ControlChars.Cr, ControlChars.Lf).Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
 
         'Count length of the entire file
         If record.Count = -1 Then
