@@ -106,7 +106,7 @@ Partial Public Class frmSelectionPanel
 
     Private Sub btnBuscarWeb_Click(sender As System.Object, e As System.EventArgs)
         Dim d = DirectCast(tcTables.SelectedTab.Controls.Item(0), WebBrowser)
-        d.Navigate("https://www.google.com/?hl=en#hl=en&q=" + txtSearchWord.Text)
+        d.Navigate("https://www.google.com/?hl=en#hl=en&q=" + Uri.EscapeDataString(txtSearchWord.Text))
         d.ScriptErrorsSuppressed = True
     End Sub
 

@@ -165,8 +165,8 @@ Partial Public Class frmSelectionPanel
 
     Private Sub btnWebWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWebWord.Click
         Dim searchTerm As String = txtSearchWord.Text
-        ' The term is appended to the query string as typed.
-        DirectCast(tcTables.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.com/?hl=en#hl=en&q=" + searchTerm)
+        ' The term is escaped into the query string, so characters such as & and # stay in it.
+        DirectCast(tcTables.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.com/?hl=en#hl=en&q=" + Uri.EscapeDataString(searchTerm))
         DirectCast(tcTables.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
     End Sub
 

@@ -90,7 +90,7 @@ Partial Public Class frmSelectionPanel
         If e.KeyCode = Keys.Enter Then
             ' The browser tab is recognised only by its exact caption "Browser".
             If tcTables.SelectedTab.Text = "Browser" Then
-                CType(tcTables.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.com/?hl=en#hl=en&q=" & btnSearchWord.Text)
+                CType(tcTables.SelectedTab.Controls(0), WebBrowser).Navigate("https://www.google.com/?hl=en#hl=en&q=" & Uri.EscapeDataString(btnSearchWord.Text))
                 CType(tcTables.SelectedTab.Controls(0), WebBrowser).ScriptErrorsSuppressed = True
             End If
             btnWebWord.PerformClick()
