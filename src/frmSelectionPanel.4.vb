@@ -161,6 +161,7 @@ Partial Public Class frmSelectionPanel
             Dim [text] As String = CType(sender, ComboBox).Items(e.Index).ToString()
             Dim newFont As New Font("Arial", 8, FontStyle.Regular)
             e.Graphics.DrawString([text], newFont, Brushes.Black, e.Bounds.X + 20, e.Bounds.Top)
+            newFont.Dispose()
         End If
     End Sub
     ''' <summary>
