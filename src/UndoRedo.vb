@@ -40,12 +40,9 @@ Public Class UndoRedo
                 For Each col In dt.Columns
                     ' One list item per row and column; the row number is the 1-based index in
                     ' dt.Rows.
-                    myList.Items.Add(String.Format("{0}", dt.Rows.IndexOf(r_orig) + 1))
-                    Dim lvi As ListViewItem
-                    For Each lvi In myList.Items
-                        lvi.SubItems.Add(String.Format("{0}", col))
-                        lvi.SubItems.Add(String.Format("{0}", r_orig.Item(col, DataRowVersion.Original)))
-                    Next
+                    Dim lvi As ListViewItem = myList.Items.Add(String.Format("{0}", dt.Rows.IndexOf(r_orig) + 1))
+                    lvi.SubItems.Add(String.Format("{0}", col))
+                    lvi.SubItems.Add(String.Format("{0}", r_orig.Item(col, DataRowVersion.Original)))
                 Next
             Next
 
@@ -92,14 +89,11 @@ Public Class UndoRedo
                                 Continue For
                             Else
 
-                                myList.Items.Add(String.Format("{0}", col))
-                                Dim lvi As ListViewItem
+                                Dim lvi As ListViewItem = myList.Items.Add(String.Format("{0}", col))
 
-                                For Each lvi In myList.Items
-                                    lvi.SubItems.Add(String.Format(dt.Rows.IndexOf(r_mod) + 1))
-                                    lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Original)))
-                                    lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Current)))
-                                Next
+                                lvi.SubItems.Add(String.Format(dt.Rows.IndexOf(r_mod) + 1))
+                                lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Original)))
+                                lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Current)))
                                 Continue For
                             End If
                         End If
@@ -109,15 +103,11 @@ Public Class UndoRedo
                         If CStr(r_mod.Item(col, DataRowVersion.Original)) <> CStr(r_mod.Item(col, DataRowVersion.Current)) Then
 
 
-                            myList.Items.Add(String.Format("{0}", col))
-                            Dim lvi As ListViewItem
-                            For Each lvi In myList.Items
+                            Dim lvi As ListViewItem = myList.Items.Add(String.Format("{0}", col))
 
-                                lvi.SubItems.Add(String.Format(dt.Rows.IndexOf(r_mod) + 1))
-                                lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Original)))
-                                lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Current)))
-
-                            Next
+                            lvi.SubItems.Add(String.Format(dt.Rows.IndexOf(r_mod) + 1))
+                            lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Original)))
+                            lvi.SubItems.Add(String.Format("{0}", r_mod.Item(col, DataRowVersion.Current)))
 
                         End If
 
@@ -161,14 +151,10 @@ Public Class UndoRedo
             For Each r_added In o
 
                 For Each col In dt.Columns
-                    myList.Items.Add(String.Format("{0}", dt.Rows.IndexOf(r_added) + 1))
-                    Dim lvi As ListViewItem
+                    Dim lvi As ListViewItem = myList.Items.Add(String.Format("{0}", dt.Rows.IndexOf(r_added) + 1))
 
-                    For Each lvi In myList.Items
-
-                        lvi.SubItems.Add(String.Format("{0}", col))
-                        lvi.SubItems.Add(String.Format("{0}", r_added.Item(col, DataRowVersion.Current)))
-                    Next
+                    lvi.SubItems.Add(String.Format("{0}", col))
+                    lvi.SubItems.Add(String.Format("{0}", r_added.Item(col, DataRowVersion.Current)))
                 Next
             Next
 

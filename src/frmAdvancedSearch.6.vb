@@ -101,7 +101,7 @@ Partial Public Class frmAdvancedSearch
 
                 Case dtcol.ColumnName = cbo4.SelectedItem AndAlso (dtcol.DataType.FullName = "System.Decimal" OrElse dtcol.DataType.FullName = "System.Single" OrElse _
                       dtcol.DataType.FullName = "System.Int32" OrElse dtcol.DataType.FullName = "System.UInt32" OrElse dtcol.DataType.FullName = "System.Int64" OrElse _
-                      dtcol.DataType.FullName = "System.UInt64" OrElse dtcol.DataType.FullName = "System.Double" OrElse dtcol.DataType.FullName = "System.GUID")
+                      dtcol.DataType.FullName = "System.UInt64" OrElse dtcol.DataType.FullName = "System.Double" OrElse dtcol.DataType.FullName = "System.Guid")
 
                     Dim filters() As String = {"", "equals", "does not equal", "is less than", "is less than or equal to", _
                                                "is greater than", "is greater than or equal to"}
@@ -155,7 +155,7 @@ Partial Public Class frmAdvancedSearch
 
                 Case dtcol.ColumnName = cbo5.SelectedItem AndAlso (dtcol.DataType.FullName = "System.Decimal" OrElse dtcol.DataType.FullName = "System.Single" OrElse _
                       dtcol.DataType.FullName = "System.Int32" OrElse dtcol.DataType.FullName = "System.UInt32" OrElse dtcol.DataType.FullName = "System.Int64" OrElse _
-                      dtcol.DataType.FullName = "System.UInt64" OrElse dtcol.DataType.FullName = "System.Double" OrElse dtcol.DataType.FullName = "System.GUID")
+                      dtcol.DataType.FullName = "System.UInt64" OrElse dtcol.DataType.FullName = "System.Double" OrElse dtcol.DataType.FullName = "System.Guid")
 
                     Dim filters() As String = {"", "equals", "does not equal", "is less than", "is less than or equal to", _
                                                "is greater than", "is greater than or equal to"}
@@ -247,6 +247,7 @@ Partial Public Class frmAdvancedSearch
             ' The name used below is read from My.Settings.ViewName after this modal dialog
             ' closes.
             newView.ShowDialog(Me)    'get new name and description
+            newView.Dispose()
 
             ' On the first save the ListOfViews root is built here; later saves load the file and
             ' add to its existing root.
@@ -268,12 +269,10 @@ Partial Public Class frmAdvancedSearch
 
                 ' Inserting at index 1 leaves the combo's first entry where it is.
                 cboView.Items.Insert(1, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
+                Dim lvi As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
 
-                For Each lvi As ListViewItem In lv1.Items
-                    lvi.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    lvi.SubItems.Add(DateTime.Now)
-                Next
+                lvi.SubItems.Add(My.Settings.Login_Table_Cnn)
+                lvi.SubItems.Add(DateTime.Now)
             Else
                 xDoc.Load(fileName)
 
@@ -304,7 +303,7 @@ Partial Public Class frmAdvancedSearch
 
             Dim xRootList As XmlElement = xDoc.DocumentElement
 
-            For Each xelem As XmlElement In xRootList.ChildNodes
+            For Each xelem As XmlElement In xRootList.ChildNodes.Cast(Of XmlElement)().ToList()
 
                 ' A stored view is replaced only when both tableName and viewName match; a view
                 ' with the same name under another table stays. Equals compares case-sensitively.

@@ -40,6 +40,7 @@ Partial Public Class frmAdvancedSearch
             ' The new view's name is read from My.Settings.ViewName after this modal dialog
             ' closes, so the dialog must store the chosen name there before it returns.
             addNameView.ShowDialog(Me)
+            addNameView.Dispose()
 
             ' With no file yet, a fresh document gets a single "ListOfViews" root. Otherwise the
             ' existing file is loaded and the new item is put in front of its items.
@@ -163,12 +164,14 @@ Partial Public Class frmAdvancedSearch
             End If
         Catch dirError As UnauthorizedAccessException
             MsgBox("Unauthorized Access for saving settings")
+            Exit Sub
         End Try
 
         ' check if it is a new view
         If cboView.SelectedItem.ToString = "<new>" Then
             Dim addNameView As New frmAddNameView
             addNameView.ShowDialog(Me)
+            addNameView.Dispose()
 
             If Not File.Exists(fileName) Then
                 'creates file
@@ -196,11 +199,9 @@ Partial Public Class frmAdvancedSearch
                 ' Index 1 leaves the entry at index 0 first. cboView holds at least the selected
                 ' entry, so the index is in range.
                 cboView.Items.Insert(1, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
-                For Each selectedLV As ListViewItem In lv1.Items
-                    selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    selectedLV.SubItems.Add(Date.Now)
-                Next
+                Dim selectedLV As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
+                selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
+                selectedLV.SubItems.Add(Date.Now)
             Else
                 'loads file
                 myDoc.Load(fileName)
@@ -224,11 +225,9 @@ Partial Public Class frmAdvancedSearch
 
                 myDoc.DocumentElement.InsertBefore(parentNode, myDoc.DocumentElement.FirstChild)
                 cboView.Items.Insert(1, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
-                For Each selectedLV As ListViewItem In lv1.Items
-                    selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    selectedLV.SubItems.Add(Date.Now)
-                Next
+                Dim selectedLV As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
+                selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
+                selectedLV.SubItems.Add(Date.Now)
             End If
         Else
             ' modify
@@ -238,7 +237,7 @@ Partial Public Class frmAdvancedSearch
             myDoc.Load(fileName)
 
             Dim selRoot As XmlElement = myDoc.DocumentElement
-            For Each selectedXml As XmlElement In selRoot.ChildNodes
+            For Each selectedXml As XmlElement In selRoot.ChildNodes.Cast(Of XmlElement)().ToList()
                 ' As in save_column2, matching uses both tableName and viewName.
                 If selectedXml.GetAttribute("tableName").Equals(My.Settings.Login_Table_Cnn) AndAlso selectedXml.GetAttribute("viewName").Equals(cboView.SelectedItem.ToString) Then
                     selRoot.RemoveChild(selectedXml)
@@ -289,12 +288,14 @@ Partial Public Class frmAdvancedSearch
             End If
         Catch dirError As UnauthorizedAccessException
             MsgBox("Unauthorized Access for saving settings")
+            Exit Sub
         End Try
 
         ' check if it is a new view
         If cboView.SelectedItem.ToString = "<new>" Then
             Dim addNameView As New frmAddNameView
             addNameView.ShowDialog(Me)
+            addNameView.Dispose()
 
             If Not File.Exists(fileName) Then
                 'creates file
@@ -326,11 +327,9 @@ Partial Public Class frmAdvancedSearch
 
                 root.AppendChild(parentNode)
                 cboView.Items.Insert(1, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
-                For Each selectedLV As ListViewItem In lv1.Items
-                    selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    selectedLV.SubItems.Add(Date.Now)
-                Next
+                Dim selectedLV As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
+                selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
+                selectedLV.SubItems.Add(Date.Now)
             Else
                 'loads file
                 myDoc.Load(fileName)
@@ -361,11 +360,9 @@ Partial Public Class frmAdvancedSearch
 
                 myDoc.DocumentElement.InsertBefore(parentNode, myDoc.DocumentElement.FirstChild)
                 cboView.Items.Insert(1, My.Settings.ViewName)
-                lv1.Items.Insert(0, My.Settings.ViewName)
-                For Each selectedLV As ListViewItem In lv1.Items
-                    selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    selectedLV.SubItems.Add(Date.Now)
-                Next
+                Dim selectedLV As ListViewItem = lv1.Items.Insert(0, My.Settings.ViewName)
+                selectedLV.SubItems.Add(My.Settings.Login_Table_Cnn)
+                selectedLV.SubItems.Add(Date.Now)
             End If
         Else
             ' modify
@@ -375,7 +372,7 @@ Partial Public Class frmAdvancedSearch
             myDoc.Load(fileName)
 
             Dim selRoot As XmlElement = myDoc.DocumentElement
-            For Each selectedXml As XmlElement In selRoot.ChildNodes
+            For Each selectedXml As XmlElement In selRoot.ChildNodes.Cast(Of XmlElement)().ToList()
                 ' As in save_column2, matching uses both tableName and viewName.
                 If selectedXml.GetAttribute("tableName").Equals(My.Settings.Login_Table_Cnn) AndAlso selectedXml.GetAttribute("viewName").Equals(cboView.SelectedItem.ToString) Then
                     selRoot.RemoveChild(selectedXml)

@@ -32,6 +32,7 @@ Partial Public Class frmAdvancedSearch
 
             Dim view_name As New frmAddNameView
             view_name.ShowDialog(Me)
+            view_name.Dispose()
             ' With no file yet, the document and its "ListOfViews" root are built in memory.
             ' Nothing is written until xDoc.Save at the end.
             If Not System.IO.File.Exists(Me.fileName) Then
@@ -82,12 +83,10 @@ Partial Public Class frmAdvancedSearch
                 ' The new name is added just after the first combo entry and at the top of lv1,
                 ' matching its position first in the file.
                 Me.cboView.Items.Insert(1, My.Settings.ViewName)
-                Me.lv1.Items.Insert(0, My.Settings.ViewName)
+                Dim item As ListViewItem = Me.lv1.Items.Insert(0, My.Settings.ViewName)
 
-                For Each item As ListViewItem In Me.lv1.Items
-                    item.SubItems.Add(My.Settings.Login_Table_Cnn)
-                    item.SubItems.Add(DateTime.Now)
-                Next
+                item.SubItems.Add(My.Settings.Login_Table_Cnn)
+                item.SubItems.Add(DateTime.Now)
             Else
 
                 xDoc.Load(Me.fileName)
@@ -381,6 +380,7 @@ Partial Public Class frmAdvancedSearch
         Create_Chart()
         Dim sCharts As New frmSelectedChart
         sCharts.ShowDialog(Me)
+        sCharts.Dispose()
     End Sub
     ''' <summary>
     ''' Copies the grid into an untyped DataSet in My.Settings so frmSelectedChart can read it. It

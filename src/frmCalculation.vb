@@ -25,10 +25,8 @@ Public Class frmCalculation
             .Columns.Add("Column Name", 150)
             .Columns.Add("Date Type", 100)
             For Each col As DataColumn In dt.Columns
-                .Items.Add(col.ColumnName, 1)
-                For Each lvi As ListViewItem In .Items
-                    lvi.SubItems.Add(col.DataType.Name)
-                Next
+                Dim lvi As ListViewItem = .Items.Add(col.ColumnName, 1)
+                lvi.SubItems.Add(col.DataType.Name)
             Next
 
         End With

@@ -63,12 +63,10 @@ Public Class frmUserSessions
         If File.Exists(fileName) Then
             doc.Load(fileName)
             For Each xe As XmlElement In doc.DocumentElement.ChildNodes
-                Me.lv1.Items.Add(xe.GetAttribute("UserName").ToString, 0)
-                For Each l1 As ListViewItem In Me.lv1.Items
+                Dim l1 As ListViewItem = Me.lv1.Items.Add(xe.GetAttribute("UserName").ToString, 0)
 
-                    l1.SubItems.Add(xe.GetAttribute("LastConnection").ToString)
-                    l1.SubItems.Add(xe.GetAttribute("MyComment").ToString)
-                Next
+                l1.SubItems.Add(xe.GetAttribute("LastConnection").ToString)
+                l1.SubItems.Add(xe.GetAttribute("MyComment").ToString)
             Next
 
         Else
