@@ -202,11 +202,11 @@ Public Class frmAdSearchExport
         sBuilder.Append("</html>")
         htmlString = sBuilder.ToString
         ' FileMode.Create replaces an existing file at this path.
-        Dim oStream As New System.IO.FileStream(fileName, System.IO.FileMode.Create)
-        Dim oWriter As New System.IO.StreamWriter(oStream)
-        oWriter.Write(htmlString)
-        oWriter.Close()
-        oStream.Close()
+        Using oStream As New System.IO.FileStream(fileName, System.IO.FileMode.Create)
+            Using oWriter As New System.IO.StreamWriter(oStream)
+                oWriter.Write(htmlString)
+            End Using
+        End Using
         ' Returns the same markup that was written to the file.
         Return htmlString
     End Function

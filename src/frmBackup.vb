@@ -208,70 +208,72 @@ Public Class frmBackup
     End Sub
 
     Private Sub ModifiedRows(ByVal fileName As String)
-        Dim writer As TextWriter = New StreamWriter(fileName)
-        Dim modifiedOrig() As System.Data.DataRow
-        ' ModifiedOriginal gives the values as they were before editing, not the edited ones.
-        modifiedOrig = dt.Select(Nothing, Nothing, DataViewRowState.ModifiedOriginal)
+        Using writer As TextWriter = New StreamWriter(fileName)
+            Dim modifiedOrig() As System.Data.DataRow
+            ' ModifiedOriginal gives the values as they were before editing, not the edited ones.
+            modifiedOrig = dt.Select(Nothing, Nothing, DataViewRowState.ModifiedOriginal)
 
-        Dim rowModif As DataSet = ds.GetChanges(DataRowState.Modified)
-        If Not (rowModif Is Nothing) Then
-            For k As Integer = 0 To (dt.Columns.Count - 1)
-                writer.Write(dt.Columns(k).ColumnName)
-                If Not (k = dt.Columns.Count - 1) Then
-                    writer.Write(",")
-                End If
-            Next
-            writer.WriteLine()
-            For Each itm2 In modifiedOrig
+            Dim rowModif As DataSet = ds.GetChanges(DataRowState.Modified)
+            If Not (rowModif Is Nothing) Then
                 For k As Integer = 0 To (dt.Columns.Count - 1)
-                    writer.Write(String.Format("{0}", itm2(k, DataRowVersion.Original)))
+                    writer.Write(dt.Columns(k).ColumnName)
                     If Not (k = dt.Columns.Count - 1) Then
                         writer.Write(",")
                     End If
-
                 Next
                 writer.WriteLine()
-            Next
-            writer.Close()
-            MessageBox.Show("The backup has been successfully done", "Backup of Table", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Else
-            writer.Close()
-            MessageBox.Show("No modified row(s) found")
-        End If
+                For Each itm2 In modifiedOrig
+                    For k As Integer = 0 To (dt.Columns.Count - 1)
+                        writer.Write(String.Format("{0}", itm2(k, DataRowVersion.Original)))
+                        If Not (k = dt.Columns.Count - 1) Then
+                            writer.Write(",")
+                        End If
+
+                    Next
+                    writer.WriteLine()
+                Next
+                writer.Close()
+                MessageBox.Show("The backup has been successfully done", "Backup of Table", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                writer.Close()
+                MessageBox.Show("No modified row(s) found")
+            End If
+        End Using
     End Sub
 
     Private Sub originalRows(ByVal fileName As String)
-        Dim writer As TextWriter = New StreamWriter(fileName)
-        Dim originalRow() As System.Data.DataRow
-        ' OriginalRows covers unchanged, modified and deleted rows with their values since the
-        ' last AcceptChanges; added rows have no original version and are left out.
-        originalRow = dt.Select(Nothing, Nothing, DataViewRowState.OriginalRows)
+        Using writer As TextWriter = New StreamWriter(fileName)
+            Dim originalRow() As System.Data.DataRow
+            ' OriginalRows covers unchanged, modified and deleted rows with their values since the
+            ' last AcceptChanges; added rows have no original version and are left out.
+            originalRow = dt.Select(Nothing, Nothing, DataViewRowState.OriginalRows)
 
-        ' The body is written when at least one row with an original version was selected above.
-        Dim rowModif As DataSet = ds.GetChanges(DataRowState.Unchanged)
-        If originalRow.Length > 0 Then
-            For k As Integer = 0 To (dt.Columns.Count - 1)
-                writer.Write(dt.Columns(k).ColumnName)
-                If Not (k = dt.Columns.Count - 1) Then
-                    writer.Write(",")
-                End If
-            Next
-            writer.WriteLine()
-            For Each itm2 In originalRow
+            ' The body is written when at least one row with an original version was selected above.
+            Dim rowModif As DataSet = ds.GetChanges(DataRowState.Unchanged)
+            If originalRow.Length > 0 Then
                 For k As Integer = 0 To (dt.Columns.Count - 1)
-                    writer.Write(String.Format("{0}", itm2(k, DataRowVersion.Original)))
+                    writer.Write(dt.Columns(k).ColumnName)
                     If Not (k = dt.Columns.Count - 1) Then
                         writer.Write(",")
                     End If
-
                 Next
                 writer.WriteLine()
-            Next
-            writer.Close()
-            MessageBox.Show("The backup has been successfully done", "Backup of Table", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Else
-            writer.Close()
-            MessageBox.Show("No modified row(s) found")
-        End If
+                For Each itm2 In originalRow
+                    For k As Integer = 0 To (dt.Columns.Count - 1)
+                        writer.Write(String.Format("{0}", itm2(k, DataRowVersion.Original)))
+                        If Not (k = dt.Columns.Count - 1) Then
+                            writer.Write(",")
+                        End If
+
+                    Next
+                    writer.WriteLine()
+                Next
+                writer.Close()
+                MessageBox.Show("The backup has been successfully done", "Backup of Table", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                writer.Close()
+                MessageBox.Show("No modified row(s) found")
+            End If
+        End Using
     End Sub
 End Class

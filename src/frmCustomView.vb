@@ -256,7 +256,7 @@ Public Class frmCustomView
     End Sub
 
     Private Sub faster_export()
-        Dim oXL As Microsoft.Office.Interop.Excel.Application
+        Dim oXL As Microsoft.Office.Interop.Excel.Application = Nothing
         Dim oWB As Microsoft.Office.Interop.Excel.Workbook
         Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
         Dim ColumnName As DataColumn
@@ -334,8 +334,10 @@ Public Class frmCustomView
                 oWB.SaveAs(sdial.FileName)
                 oWB.Close(True)
                 oXL.Quit()
+                releaseObject(oSheet)
                 releaseObject(oWB)
-                releaseObject(oWB)
+                releaseObject(oXL)
+                oXL = Nothing
                 GC.Collect()
 
                 MsgBox("The current search has successfully been exported to " & sdial.FileName, MsgBoxStyle.Information, "Export info")
@@ -344,6 +346,12 @@ Public Class frmCustomView
         Catch ex As Exception
             MsgBox("Error exporting to Excel" + vbNewLine + "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Export info")
             Me.Cursor = Cursors.Default
+            If oXL IsNot Nothing Then
+                oXL.DisplayAlerts = False
+                oXL.Quit()
+                releaseObject(oXL)
+                oXL = Nothing
+            End If
         End Try
     End Sub
 
@@ -385,11 +393,12 @@ Public Class frmCustomView
         Try
             con = New NpgsqlConnection(txthidecnn.Text)
             Dim combocmd As String
-            combocmd = "SELECT Column_Name FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @tablename"
+            combocmd = "SELECT Column_Name FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @tablename AND TABLE_SCHEMA = @schema"
             con.Open()
             Dim ds As New DataSet
             adap = New NpgsqlDataAdapter(combocmd, con)
             adap.SelectCommand.Parameters.AddWithValue("@tablename", txthidetable.Text)
+            adap.SelectCommand.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
             adap.Fill(ds, "cboview")
             Dim dt As DataTable = ds.Tables(0)
             cboCol1.Items.Clear()

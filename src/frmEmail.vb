@@ -53,6 +53,7 @@ Public Class frmEmail
                     sendMail.Send(mail)
                 Finally
                     mail.Dispose()
+                    sendMail.Dispose()
                 End Try
 
                 MessageBox.Show("The mail has been sent successfully", "Send e-mail", MessageBoxButtons.OK, MessageBoxIcon.Information)

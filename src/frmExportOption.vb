@@ -60,6 +60,7 @@ Public Class frmExportOption
         End Try
     End Sub
     Private Sub Excel_all()
+        Dim xlApp As Excel.Application = Nothing
         Try
             Dim SFD As New SaveFileDialog()
             SFD.FileName = "ELRANEX SQL"
@@ -72,7 +73,6 @@ Public Class frmExportOption
             'Start export export
             Me.Cursor = Cursors.WaitCursor
             'Bat dau dua du lieu vao bao cao excel
-            Dim xlApp As Excel.Application
             Dim xlBook As Excel.Workbook
             Dim xlSheet As Excel.Worksheet
             Dim style As Excel.Style
@@ -94,10 +94,10 @@ Public Class frmExportOption
                 xlApp.Cells(2, i).Style = "NewStyle"
                 xlApp.Cells(2, i).Font.Size = 12
                 xlApp.Cells(2, i).Font.Bold = True
-                xlApp.Cells(2, i).Borders.Color = Color.Blue
+                xlApp.Cells(2, i).Borders.Color = ColorTranslator.ToOle(Color.Blue)
                 ' The title goes into row 1, column 15, and is set inside the column loop, so a
                 ' table with no columns gets no title.
-                xlApp.Cells(1, 15).Font.Color = Color.Chocolate
+                xlApp.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                 xlApp.Cells(1, 15).Font.Bold = True
                 xlApp.Cells(1, 15).Font.Size = 20
                 xlApp.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
@@ -124,8 +124,10 @@ Public Class frmExportOption
             xlApp.Quit()
             ' The workbook is closed and Excel quits before the COM references are released;
             ' releasing the workbook before the application.
+            releaseObject(xlSheet)
             releaseObject(xlBook) 'Thoat process excel sau khi truat xuat
             releaseObject(xlApp)
+            xlApp = Nothing
             GC.Collect()
             Dim reply As DialogResult = MessageBox.Show("Saved at " & SFD.FileName & vbNewLine & "Do you want to open it?", "Export to EXCEL", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If reply = Windows.Forms.DialogResult.Yes Then
@@ -136,9 +138,16 @@ Public Class frmExportOption
         Catch ex As Exception
             MsgBox("Error exporting to Excel" & vbNewLine & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Export info")
             Me.Cursor = Cursors.Default
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                releaseObject(xlApp)
+                xlApp = Nothing
+            End If
         End Try
     End Sub
     Private Sub Excel_current()
+        Dim xlApp As Excel.Application = Nothing
         Try
             Dim tb As TabControl = frmSelectionPanel.tabImport
             'Neu nhu du lieu bang rong thi thoat
@@ -172,7 +181,6 @@ Public Class frmExportOption
                 TB_XL.Tables(0).Rows.Add(RW_XL)
             Next
             'Bat dau dua du lieu vao bao cao excel
-            Dim xlApp As Excel.Application
             Dim xlBook As Excel.Workbook
             Dim xlSheet As Excel.Worksheet
             Dim style As Excel.Style
@@ -190,8 +198,8 @@ Public Class frmExportOption
                 xlApp.Cells(2, i).Style = "NewStyle"
                 xlApp.Cells(2, i).Font.Size = 12
                 xlApp.Cells(2, i).Font.Bold = True
-                xlApp.Cells(2, i).Borders.Color = Color.Blue
-                xlApp.Cells(1, 15).Font.Color = Color.Chocolate
+                xlApp.Cells(2, i).Borders.Color = ColorTranslator.ToOle(Color.Blue)
+                xlApp.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                 xlApp.Cells(1, 15).Font.Bold = True
                 xlApp.Cells(1, 15).Font.Size = 20
                 xlApp.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
@@ -214,8 +222,10 @@ Public Class frmExportOption
             xlBook.SaveAs(SFD.FileName)
             xlBook.Close(True)
             xlApp.Quit()
+            releaseObject(xlSheet)
             releaseObject(xlBook) 'Thoat process excel sau khi truat xuat
             releaseObject(xlApp)
+            xlApp = Nothing
             GC.Collect()
             Dim reply As DialogResult = MessageBox.Show("Saved at " & SFD.FileName & vbNewLine & "Do you want to open it?", "Export to EXCEL", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If reply = Windows.Forms.DialogResult.Yes Then
@@ -226,6 +236,12 @@ Public Class frmExportOption
         Catch ex As Exception
             MsgBox("Error exporting to Excel" & vbNewLine & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Export info")
             Me.Cursor = Cursors.Default
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                releaseObject(xlApp)
+                xlApp = Nothing
+            End If
         End Try
     End Sub
     Private Sub txt_export_all()
@@ -240,28 +256,28 @@ Public Class frmExportOption
         'Start export export
         Me.Cursor = Cursors.WaitCursor
         'Chuyen du lieu sang dang chuyen doi
-        Dim tx As TextWriter = New StreamWriter(SFD.FileName)
-        Dim cols As Int32 = dt.Columns.Count
-        Dim rows As Int32 = dt.Rows.Count
-        For i As Int32 = 0 To cols - 1
-            tx.Write(Me.dt.Columns(i).ColumnName)
-            If Not (i = cols - 1) Then
-                tx.Write(",")
-            End If
-        Next
-        tx.WriteLine()
-        For j As Int32 = 0 To rows - 1
+        Using tx As TextWriter = New StreamWriter(SFD.FileName)
+            Dim cols As Int32 = dt.Columns.Count
+            Dim rows As Int32 = dt.Rows.Count
             For i As Int32 = 0 To cols - 1
-                ' Fields are joined with commas and not quoted or escaped, so a value holding a
-                ' comma or line break adds fields or lines. DBNull writes as an empty field.
-                tx.Write(Me.dt.Rows(j).Item(i).ToString())
+                tx.Write(Me.dt.Columns(i).ColumnName)
                 If Not (i = cols - 1) Then
                     tx.Write(",")
                 End If
             Next
             tx.WriteLine()
-        Next
-        tx.Close()
+            For j As Int32 = 0 To rows - 1
+                For i As Int32 = 0 To cols - 1
+                    ' Fields are joined with commas and not quoted or escaped, so a value holding a
+                    ' comma or line break adds fields or lines. DBNull writes as an empty field.
+                    tx.Write(Me.dt.Rows(j).Item(i).ToString())
+                    If Not (i = cols - 1) Then
+                        tx.Write(",")
+                    End If
+                Next
+                tx.WriteLine()
+            Next
+        End Using
         Me.Cursor = Cursors.Default
         Dim reply As DialogResult = MessageBox.Show("Saved at " & SFD.FileName & vbNewLine & "Do you want to open it?", "Export to TXT", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If reply = Windows.Forms.DialogResult.Yes Then
@@ -291,24 +307,24 @@ Public Class frmExportOption
         'Start export export
         Me.Cursor = Cursors.WaitCursor
         'Chuyen du lieu sang dang chuyen doi
-        Dim tx As TextWriter = New StreamWriter(SFD.FileName)
-        For i As Int32 = 0 To cols - 1
-            tx.Write(CType(tb.SelectedTab.Controls(0), DataGridView).Columns(i).HeaderText)
-            If Not (i = cols - 1) Then
-                tx.Write(",")
-            End If
-        Next
-        tx.WriteLine()
-        For j As Int32 = 0 To rows - 1
+        Using tx As TextWriter = New StreamWriter(SFD.FileName)
             For i As Int32 = 0 To cols - 1
-                tx.Write(CType(tb.SelectedTab.Controls(0), DataGridView).Rows(j).Cells(i).Value)
+                tx.Write(CType(tb.SelectedTab.Controls(0), DataGridView).Columns(i).HeaderText)
                 If Not (i = cols - 1) Then
                     tx.Write(",")
                 End If
             Next
             tx.WriteLine()
-        Next
-        tx.Close()
+            For j As Int32 = 0 To rows - 1
+                For i As Int32 = 0 To cols - 1
+                    tx.Write(CType(tb.SelectedTab.Controls(0), DataGridView).Rows(j).Cells(i).Value)
+                    If Not (i = cols - 1) Then
+                        tx.Write(",")
+                    End If
+                Next
+                tx.WriteLine()
+            Next
+        End Using
         Me.Cursor = Cursors.Default
         Dim reply As DialogResult = MessageBox.Show("Saved at " & SFD.FileName & vbNewLine & "Do you want to open it?", "Export to TXT", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If reply = Windows.Forms.DialogResult.Yes Then
@@ -428,11 +444,11 @@ Public Class frmExportOption
         strBuilder.Append("</html>")
 
         result = strBuilder.ToString()
-        Dim fs As New FileStream(fileName, FileMode.Create)
-        Dim sw As New StreamWriter(fs)
-        sw.Write(result)
-        sw.Close()
-        fs.Close()
+        Using fs As New FileStream(fileName, FileMode.Create)
+            Using sw As New StreamWriter(fs)
+                sw.Write(result)
+            End Using
+        End Using
         Return result
     End Function
 

@@ -186,6 +186,8 @@ Public Class frmLoadPictureFromCell
         preview.Document.DocumentName = "Print Image"
 
         preview.ShowDialog()
+        preview.Dispose()
+        pd.Dispose()
     End Sub
 
     Private Sub pd1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs)

@@ -698,6 +698,8 @@ Public Class frmSelectedChart
         prevdlg.StartPosition = FormStartPosition.CenterParent
         prevdlg.Document.DocumentName = "ELRANEX SQL Chart"
         prevdlg.ShowDialog()
+        prevdlg.Dispose()
+        pdoc.Dispose()
 
     End Sub
 
@@ -705,16 +707,18 @@ Public Class frmSelectedChart
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
 
         Dim rct As Rectangle
-        Dim ft As New Font("Arial", 16, FontStyle.Bold)
-        Dim fot As New Font("Arial", 10)
-        ' Printer Graphics uses hundredths of an inch by default, so this is a 7.5 by 6.5 inch
-        ' area placed 0.5 in from the left and 1.5 in from the top.
-        rct = New Rectangle(50, 150, 750, 650)
-        ev.Graphics.DrawString("ELRANEX SQL CHART", ft, Brushes.Black, 300, 100)
-        crt1.Printing.PrintPaint(ev.Graphics, rct)
-        ' This is drawn after the chart at y 760, inside the chart rectangle (150 to 800), so the
-        ' text sits over the chart. HasMorePages is not set, so the preview shows one page.
-        ev.Graphics.DrawString("www.chartmaker.example", fot, Brushes.Black, 80, 760)
+        Using ft As New Font("Arial", 16, FontStyle.Bold)
+            Using fot As New Font("Arial", 10)
+                ' Printer Graphics uses hundredths of an inch by default, so this is a 7.5 by 6.5 inch
+                ' area placed 0.5 in from the left and 1.5 in from the top.
+                rct = New Rectangle(50, 150, 750, 650)
+                ev.Graphics.DrawString("ELRANEX SQL CHART", ft, Brushes.Black, 300, 100)
+                crt1.Printing.PrintPaint(ev.Graphics, rct)
+                ' This is drawn after the chart at y 760, inside the chart rectangle (150 to 800), so the
+                ' text sits over the chart. HasMorePages is not set, so the preview shows one page.
+                ev.Graphics.DrawString("www.chartmaker.example", fot, Brushes.Black, 80, 760)
+            End Using
+        End Using
 
     End Sub
 

@@ -7,6 +7,7 @@ Partial Public Class frmSelectionPanel
 
     'open excel with current table data
     Private Sub Excel_current()
+        Dim ep As Excel.Application = Nothing
         Try
             ' Controls(0) is cast to DataGridView, so a tab whose first control is anything else
             ' throws into the Catch. An empty grid exits before any dialog opens.
@@ -35,7 +36,7 @@ Partial Public Class frmSelectionPanel
                 dst.Tables(0).Rows.Add(drw)
             Next
 
-            Dim ep As New Excel.Application
+            ep = New Excel.Application
 
             Dim WB As Excel.Workbook = ep.Workbooks.Add
             Dim WS As Excel.Worksheet = WB.ActiveSheet
@@ -57,8 +58,8 @@ Partial Public Class frmSelectionPanel
                 ep.Cells(2, colIndex).Style = "NewStyle"
                 ep.Cells(2, colIndex).Font.Size = 12
                 ep.Cells(2, colIndex).Font.Bold = True
-                ep.Cells(2, colIndex).Borders.Color = Color.Blue
-                ep.Cells(1, 15).Font.Color = Color.Chocolate
+                ep.Cells(2, colIndex).Borders.Color = ColorTranslator.ToOle(Color.Blue)
+                ep.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                 ep.Cells(1, 15).Font.Bold = True
                 ep.Cells(1, 15).Font.Size = 20
                 ep.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
@@ -83,8 +84,10 @@ Partial Public Class frmSelectionPanel
             WB.SaveAs(s.FileName)
             WB.Close(True)
             ep.Quit()
+            releaseObject(WS)
             releaseObject(WB)
-            releaseObject(WB)
+            releaseObject(ep)
+            ep = Nothing
             ' Forces collection so released COM wrappers are finalized and the Excel process can
             ' exit.
             GC.Collect()
@@ -99,6 +102,12 @@ Partial Public Class frmSelectionPanel
         Catch ex As Exception
             MsgBox("Error exporting to Excel" & vbCrLf & "Cause : " & ex.Message, 48, "Export info")
             Me.Cursor = Cursors.Default
+            If ep IsNot Nothing Then
+                ep.DisplayAlerts = False
+                ep.Quit()
+                releaseObject(ep)
+                ep = Nothing
+            End If
         End Try
     End Sub
 
@@ -185,6 +194,8 @@ Partial Public Class frmSelectionPanel
         pdv.StartPosition = FormStartPosition.CenterParent
         pdv.Document.DocumentName = "Print current row(s)"
         pdv.ShowDialog()
+        pdv.Dispose()
+        pd.Dispose()
     End Sub
 
     Private Sub CopyToClipboardToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToClipboardToolStripMenuItem1.Click
