@@ -115,7 +115,8 @@ Public Class EditTests
         Assert.AreEqual("", Grid().Rows(2).Cells("qty").ErrorText)
     End Sub
 
-    ' Job 14: the cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click.
+    ' Job 14: the cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click;
+    ' pasted lines that end in CR+LF go whole into a row each, and blank no row past them.
     <Test>
     Public Sub CellMenuCopyPasteAndDelete()
         OpenItems()
@@ -124,6 +125,10 @@ Public Class EditTests
         MenuOnCell(Grid().Rows(1).Cells("name"), TestApp.Main.cmsDelete)
         Grid().CurrentCell = Grid().Rows(2).Cells("name")
         CollectionAssert.AreEqual({"d", "", "c", "d"}, Names())
+        Clipboard.SetText("x" & vbCrLf & "y" & vbCrLf)
+        MenuOnCell(Grid().Rows(0).Cells("name"), TestApp.Main.cmsPaste)
+        Grid().CurrentCell = Grid().Rows(3).Cells("name")
+        CollectionAssert.AreEqual({"x", "y", "c", "d"}, Names())
     End Sub
 
     ' Makes the cell current, right-clicks it and picks the menu item, with the events Mono raises for the mouse.

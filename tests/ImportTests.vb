@@ -34,6 +34,16 @@ Public Class ImportTests
         RunImport(w)
         Dim dt = TestApp.Table("SELECT id, name, qty, price FROM public.h7_app ORDER BY id")
         Assert.AreEqual("1 a 1 1.50|2 b 2 2.25", String.Join("|", dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Select(Function(x) Convert.ToString(x, Globalization.CultureInfo.InvariantCulture))))))
+        ' Lines ended by CR+LF, the last one by nothing: every row comes in, none with a CR.
+        TestApp.AnswerMessageBoxes()
+        Dim crlf = WriteCsv()
+        File.WriteAllText(crlf, "name,qty,price" & vbCrLf & "c,3,3.5" & vbCrLf & "d,4,4.5")
+        w = OpenWizard(crlf)
+        w.rb2.Checked = True
+        w.cboCurrentTables.SelectedItem = "h7_app"
+        w.btnNext1.PerformClick()
+        RunImport(w)
+        Assert.AreEqual("c|d", String.Join("|", TestApp.Table("SELECT name FROM public.h7_app WHERE id > 2 ORDER BY id").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
     End Sub
 
     <Test>

@@ -77,7 +77,8 @@ Public Class SaveTests
     End Sub
 
     ' Job 17 rules: nothing to save is said so; a save the database refuses is reported and the edit
-    ' stays pending; opening a table again offers to save pending edits first.
+    ' stays pending, also when it is refused as the table is opened again or the window closed (which stays);
+    ' opening a table again offers to save pending edits first.
     <Test>
     Public Sub SaveWithNothingRefusedAndOnReopen()
         OpenItems()
@@ -93,6 +94,15 @@ Public Class SaveTests
         StringAssert.Contains("could not be updated", Messages(1))
         Assert.AreEqual("a", DbNames()(0))
         Assert.IsNotNull(View().Table.GetChanges())
+        OpenTable("h10_save")
+        StringAssert.Contains("could not be updated", Messages(3))
+        Assert.AreEqual("bad", View()(0)("name"))
+        Dim asked = Messages.Count
+        Post(TestApp.Main, &H10, 0) ' the window's close
+        WaitFor(Function() Messages.Count = asked + 2, 20000)
+        StringAssert.Contains("check", Messages.Last())
+        Assert.IsTrue(TestApp.Main.Visible)
+        Assert.AreEqual("bad", View()(0)("name"))
 
         SetName(0, "good")
         OpenTable("h10_save")

@@ -48,6 +48,7 @@ Public Class TreeTests
 
     <Test>
     Public Sub OpenInCurrentTabFillsDataAndMetadataTabs()
+        TestApp.Sql("CREATE SCHEMA IF NOT EXISTS h3_more; CREATE TABLE IF NOT EXISTS h3_more.h3_items (other text)")
         StartOnPublic()
         OpenWith(TestApp.Main.InCurrentTabToolStripMenuItem, "h3_items")
         Assert.AreEqual(1, TestApp.Main.tcTables.TabPages.Count)
@@ -101,5 +102,11 @@ Public Class TreeTests
         OpenWith(TestApp.Main.InCurrentTabToolStripMenuItem, "h3_items")
         Dim shown = DirectCast(TestApp.Main.tcTables.SelectedTab.Controls(0), TabControl).TabPages(0).Controls(0)
         Assert.AreEqual("apple", DirectCast(shown, DataGridView).Rows(0).Cells("name").Value)
+        ' From a tab that is not the last, a new tab is added at the end and shown.
+        TestApp.Main.tsmAdd.PerformClick()
+        TestApp.Main.tcTables.SelectedIndex = 1
+        OpenWith(TestApp.Main.InANewTabToolStripMenuItem, "h3_other")
+        Assert.AreEqual(3, TestApp.Main.tcTables.SelectedIndex)
+        Assert.AreEqual("h3_other", tabs().Last())
     End Sub
 End Class
