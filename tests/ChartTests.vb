@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 
-' Job 40: the main window's Chart button opens frmchart (frmSelectedChart fed from the main grid),
+' The main window's Chart button opens frmchart (frmSelectedChart fed from the main grid),
 ' drawn by the chart stand-in in stubs/Charting.
 Public Class ChartTests
     <Test>

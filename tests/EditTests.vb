@@ -1,4 +1,4 @@
-' Jobs 13, 14 and 16: editing cells, copy / paste / clear, removing rows.
+' Editing cells, copy / paste / clear, removing rows.
 Public Class EditTests
     Private Shared Sub OpenItems(Optional extra As String = Nothing)
         MakeTable("h10_edit", "a:1", "b:2", "c:3", "d:4")
@@ -11,7 +11,7 @@ Public Class EditTests
         Return View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray()
     End Function
 
-    ' Job 13: typing in the input box writes the current cell; Enter moves to the next row.
+    ' Typing in the input box writes the current cell; Enter moves to the next row.
     <Test>
     Public Sub InputBoxEditsCurrentCellAndEnterMovesDown()
         OpenItems()
@@ -25,7 +25,7 @@ Public Class EditTests
         CollectionAssert.AreEqual({"edited", "b", "c", "d"}, Names())
     End Sub
 
-    ' Job 13: the calendar of a date cell writes the picked date; a number cell given text shows an error.
+    ' The calendar of a date cell writes the picked date; a number cell given text shows an error.
     <Test>
     Public Sub CalendarFillsDateCellAndBadNumberIsRefused()
         OpenItems("due date")
@@ -45,7 +45,7 @@ Public Class EditTests
         StringAssert.StartsWith("Update error", g.Rows(1).Cells("qty").ErrorText)
     End Sub
 
-    ' Job 14: Ctrl+C / Ctrl+V copy a cell, Ctrl+D empties it, Del gives it the new-row default.
+    ' Ctrl+C / Ctrl+V copy a cell, Ctrl+D empties it, Del gives it the new-row default.
     <Test>
     Public Sub CopyPasteAndClearCells()
         OpenItems()
@@ -63,7 +63,7 @@ Public Class EditTests
         Assert.AreEqual(DBNull.Value, g.Rows(3).Cells("name").Value)
     End Sub
 
-    ' Job 14: Ctrl+D on a number cell ends as the grid's DataError does: the cell marked, its value kept, also once
+    ' Ctrl+D on a number cell ends as the grid's DataError does: the cell marked, its value kept, also once
     ' Enter has left it. Del on another one (real click and key) ends the same way, its red mark seen at once.
     <Test>
     Public Sub ClearNumberCellGoesToDataError()
@@ -81,7 +81,7 @@ Public Class EditTests
         Assert.IsNotEmpty(Ink(g.Rows(2).Cells("qty"), Function(p) p.ToArgb() = Color.Red.ToArgb()))
     End Sub
 
-    ' Jobs 14 and 41: the shortcuts follow one another after a click, and work in a cell's editor: Ctrl+D, Del (the
+    ' The shortcuts follow one another after a click, and work in a cell's editor: Ctrl+D, Del (the
     ' name NULL), F2, Ctrl+F opens Find / Replace.
     <Test>
     Public Sub ShortcutsFollowOneAnotherAndWorkInEditor()
@@ -95,7 +95,7 @@ Public Class EditTests
         Assert.IsTrue(Application.OpenForms.OfType(Of frmFindReplace)().Any())
     End Sub
 
-    ' Job 13: an untyped editor opened by F2 on an empty number cell is left by a click on another cell, and by Tab
+    ' An untyped editor opened by F2 on an empty number cell is left by a click on another cell, and by Tab
     ' (the grid keeps the keys), without a write or a mark.
     <Test>
     Public Sub UntypedEditorOfEmptyNumberIsLeftByClickOrTab()
@@ -115,7 +115,7 @@ Public Class EditTests
         Assert.AreEqual("", Grid().Rows(2).Cells("qty").ErrorText)
     End Sub
 
-    ' Job 14: the cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click;
+    ' The cell menu's Copy, Paste and Delete on the current cell, whose editor Mono opens on the right-click;
     ' pasted lines that end in CR+LF go whole into a row each, and blank no row past them.
     <Test>
     Public Sub CellMenuCopyPasteAndDelete()
@@ -142,7 +142,7 @@ Public Class EditTests
         Pump(100)
     End Sub
 
-    ' Job 16: Main "Remove only selected row" removes the current row (it used to add one) and numbers
+    ' Main "Remove only selected row" removes the current row (it used to add one) and numbers
     ' the headers again, as the row menu's "Delete only selected row" does; the row stays in the DataSet
     ' as deleted until saved.
     <Test>
@@ -161,7 +161,7 @@ Public Class EditTests
         Assert.AreEqual(2, View().Table.GetChanges(DataRowState.Deleted).Rows.Count)
     End Sub
 
-    ' Job 16: a right-click on b's header makes b current, so the row menu's "Delete only selected row"
+    ' A right-click on b's header makes b current, so the row menu's "Delete only selected row"
     ' removes b, not a; then c (id 3), shown current in b's place and named by the address and input boxes, goes
     ' the same way (Mono's grid had left d current behind it).
     <Test>
@@ -177,7 +177,7 @@ Public Class EditTests
         CollectionAssert.AreEqual({"a", "d"}, Names())
     End Sub
 
-    ' Job 16: a click on e's header makes e current and selected, so Main "Remove all selected rows"
+    ' A click on e's header makes e current and selected, so Main "Remove all selected rows"
     ' removes it; so do b and d selected (d current), and the row menu's "Delete all selected rows",
     ' opened by a right-click on c's header, a and c; Save deletes them all.
     <Test>
@@ -214,7 +214,7 @@ Public Class EditTests
         For Each i In rows : Grid().Rows(i).Selected = True : Next
     End Sub
 
-    ' Job 16: "Advanced Remove Row" removes between two 1-based positions.
+    ' "Advanced Remove Row" removes between two 1-based positions.
     <Test>
     Public Sub AdvancedRemoveBetweenPositions()
         OpenItems()

@@ -1,6 +1,6 @@
 Imports ClosedXML.Excel
 
-' Jobs 34 and 35 (issue 9): exports to .xlsx through the Excel stand-in, read back with ClosedXML.
+' Exports to .xlsx through the Excel stand-in, read back with ClosedXML.
 Public Class ExportTests
     ' Opens a two-row table and exports it to file through Data > Export to, with the choices pick makes.
     Private Shared Sub ExportThroughOption(table As String, file As String, pick As Action(Of frmExportOption))
@@ -78,7 +78,7 @@ Public Class ExportTests
         Assert.IsTrue(ws.Cell(4, 2).IsEmpty(), "only the found row")
     End Sub
 
-    ' Job 34: "Export only current worksheet" as TXT writes every row of the page (issue 20.1).
+    ' "Export only current worksheet" as TXT writes every row of the page.
     <Test>
     Public Sub ExportsCurrentSheetToTxtWithItsLastRow()
         Dim file = Path.Combine(Path.GetTempPath(), "h20_txt.txt")

@@ -1,4 +1,4 @@
-' Job 25 and issue 6: the per-column auto-filter header cells of the main grid.
+' The per-column auto-filter header cells of the main grid.
 Public Class FilterTests
     <Test>
     Public Sub HeaderDropDownFiltersRowsAndColumnsClearShowsAll()
@@ -21,7 +21,7 @@ Public Class FilterTests
         Assert.AreEqual("", DataGridViewAutoFilterColumnHeaderCell.GetFilterStatus(g))
     End Sub
 
-    ' Job 25: after a choice in the list, a click on a cell gives the grid the keys again (Mono left them
+    ' After a choice in the list, a click on a cell gives the grid the keys again (Mono left them
     ' nowhere with the list gone), so Alt+Down opens the list once more.
     <Test>
     Public Sub AltDownOpensListAgainAfterClick()
@@ -41,7 +41,7 @@ Public Class FilterTests
         Assert.AreEqual(1, g.Controls.OfType(Of ListBox)().Count())
     End Sub
 
-    ' Job 25: Down and Enter choose in the open list, not in the grid. The keys go as Mono's message loop sends
+    ' Down and Enter choose in the open list, not in the grid. The keys go as Mono's message loop sends
     ' them: PreProcessControlMessage, then the list.
     <Test>
     Public Sub ListTakesDownAndEnter()
@@ -59,7 +59,7 @@ Public Class FilterTests
         Assert.AreEqual({"pear"}, GridNames())
     End Sub
 
-    ' Job 25 on a grid sorted by a header click: "(Blanks)" of a column with none leaves no row, and no error.
+    ' On a grid sorted by a header click: "(Blanks)" of a column with none leaves no row, and no error.
     <Test>
     Public Sub BlanksOnSortedGridLeavesNoRow()
         MakeTable("h6_fruit", "apple:1", "pear:2")

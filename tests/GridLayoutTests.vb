@@ -1,4 +1,4 @@
-' Jobs 24, 26, 27 and 28: search a word, sort, show/hide columns and the row height of the main grid.
+' Search a word, sort, show/hide columns and the row height of the main grid.
 Public Class GridLayoutTests
     <Test>
     Public Sub SearchWordSelectsMatchingCells()
@@ -35,7 +35,7 @@ Public Class GridLayoutTests
         Assert.IsTrue(Grid().Columns("name").Visible)
     End Sub
 
-    ' Job 28: "Row Height" sets the rows at once, a smaller height after a larger one too, but not below a line of
+    ' "Row Height" sets the rows at once, a smaller height after a larger one too, but not below a line of
     ' the font (Mono draws no text there).
     <Test>
     Public Sub RowHeightSetsRowsAndIsSaved()
@@ -59,7 +59,7 @@ Public Class GridLayoutTests
         Assert.AreEqual(10, CInt(Settings.RowHeight))
     End Sub
 
-    ' Job 30: "Word cell font", "Word row font", "Word cell font", each with another size: all are drawn.
+    ' "Word cell font", "Word row font", "Word cell font", each with another size: all are drawn.
     <Test>
     Public Sub CellAndRowFontsStayUsableWhenFontDialogIsUsedAgain()
         Open()
@@ -80,7 +80,7 @@ Public Class GridLayoutTests
         Assert.AreEqual(6, Grid().Rows(1).Cells("qty").Style.Font.Size)
     End Sub
 
-    ' Job 29: Ctrl+numpad + / - zoom the grid press after press, type nothing and open no editor; with the cell's
+    ' Ctrl+numpad + / - zoom the grid press after press, type nothing and open no editor; with the cell's
     ' editor open (F2) they zoom too.
     <Test>
     Public Sub CtrlPlusZoomsWithoutTypingIntoCell()
@@ -97,7 +97,7 @@ Public Class GridLayoutTests
         Assert.AreEqual("apple", Grid().EditingControl.Text)
     End Sub
 
-    ' Jobs 7, 13 and 29: at the default row height and zoom every cell's text is drawn. Each zoom step, by Ctrl+numpad
+    ' At the default row height and zoom every cell's text is drawn. Each zoom step, by Ctrl+numpad
     ' + / -, the cell menu's "Zoom +" / "Zoom -" or the Table Layout slider, is drawn at once with the text, and a
     ' reload keeps the size shown.
     <Test>
@@ -127,7 +127,7 @@ Public Class GridLayoutTests
         Next
     End Sub
 
-    ' Jobs 7, 11, 12, 21, 29, 31, 39 and 42: at a zoom of 16 the other grids draw their text too: the Columns tab, Row
+    ' At a zoom of 16 the other grids draw their text too: the Columns tab, Row
     ' in Window, the rows shown vertically in the panel and in their window, Preview Table, the floating table's
     ' Columns tab, the duplicates search and Advanced Search's results. The main grid's row numbers are seen on their
     ' black headers.
@@ -210,7 +210,7 @@ Public Class GridLayoutTests
                           End Sub, "DialogForm")
     End Sub
 
-    ' Job 27: a right-click on a column header opens its menu and leaves the rows as they are; a left one sorts.
+    ' A right-click on a column header opens its menu and leaves the rows as they are; a left one sorts.
     <Test>
     Public Sub HeaderRightClickOpensMenuWithoutSorting()
         Open()

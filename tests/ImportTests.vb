@@ -1,4 +1,4 @@
-' Job 37: the import wizard (frmWizard) from a CSV file into a new or an existing table.
+' The import wizard (frmWizard) from a CSV file into a new or an existing table.
 Public Class ImportTests
     <Test>
     Public Sub CsvIntoNewTableWithColumnKeyGeneratedKeyAndNoKey()

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue 8 / job 57: the trial and activation against the refusing licence-server stand-in; job 52: frmProxy.
+' The trial and activation against the refusing licence-server stand-in; frmProxy.
 Public Class LicenceTests
     <Test>
     Public Sub FirstStartKeepsTrialAndTryGoesOnToMainWindow()

@@ -1,4 +1,4 @@
-' Jobs 2-4: logging in through frmLogin, switching to a saved session, the connection status.
+' Logging in through frmLogin, switching to a saved session, the connection status.
 Public Class LoginTests
     Private ReadOnly sessions As String = NORVEDEX.My.MyProject.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData + "\DataUsers\UsersSessionsPostgreSQL.xml"
 

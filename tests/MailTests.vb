@@ -1,6 +1,6 @@
 Imports SmtpStandIn
 
-' Issue 9, jobs 22, 55 and 56: mail from the program reaches the Outlook stand-in's file or the SMTP
+' Mail from the program reaches the Outlook stand-in's file or the SMTP
 ' stand-in, started here on a free loopback port with the mail settings pointed at it.
 Public Class MailTests
     <Test>
@@ -20,7 +20,7 @@ Public Class MailTests
         StringAssert.Contains("Grid freezes", Decoded(mail))
     End Sub
 
-    ' Job 56: "Add Attach" names the file the dialog returned, and the report carries it.
+    ' "Add Attach" names the file the dialog returned, and the report carries it.
     <Test>
     Public Sub ReportCarriesFileAddedThroughAttachDialog()
         Dim server = StartServer()
@@ -72,7 +72,7 @@ Public Class MailTests
         End Using
     End Sub
 
-    ' Job 22: a table whose picture column holds a NULL is drawn.
+    ' A table whose picture column holds a NULL is drawn.
     <Test>
     Public Sub TableWithNullPictureIsDrawn()
         MakePicture("h16_pic", Color.Red)

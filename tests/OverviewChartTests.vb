@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 
-' Job 5 (schema overview chart) and job 39's chart form (frmSelectedChart), drawn by the chart
+' The schema overview chart and Advanced Search's chart form (frmSelectedChart), drawn by the chart
 ' stand-in in stubs/Charting.
 Public Class OverviewChartTests
     <Test>

@@ -1,4 +1,4 @@
-' Jobs 9-12: paging, reload, preview of the columns, the floating table window.
+' Paging, reload, preview of the columns, the floating table window.
 Public Class PagingTests
     Private Sub Open25()
         Settings.Str_Rows_Show = "1000"
@@ -7,7 +7,7 @@ Public Class PagingTests
         OpenTable("h10_page")
     End Sub
 
-    ' Job 9: 10 rows a page from the combo, page 3 from the spinner's arrow, move last / first from the row menu.
+    ' 10 rows a page from the combo, page 3 from the spinner's arrow, move last / first from the row menu.
     <Test>
     Public Sub PagesThroughTable()
         Open25()
@@ -30,7 +30,7 @@ Public Class PagingTests
         Assert.AreEqual("r21", CStr(Grid().CurrentRow.Cells("name").Value))
     End Sub
 
-    ' Job 9: from page 2 to a one-page table, a new "Rows" value there, back to the big table: page 2 is reached.
+    ' From page 2 to a one-page table, a new "Rows" value there, back to the big table: page 2 is reached.
     <Test>
     Public Sub SpinnerReachesPagesAfterOnePageTable()
         MakeTable("h21_one", "s1:1")
@@ -46,7 +46,7 @@ Public Class PagingTests
         WaitFor(Function() CStr(Grid().Rows(0).Cells("name").Value) = "r21", 20000)
     End Sub
 
-    ' Job 9: 100 picked in "Rows" on a big table, Enter, Esc (the combo has the keys, the mouse is over the grid) brings
+    ' 100 picked in "Rows" on a big table, Enter, Esc (the combo has the keys, the mouse is over the grid) brings
     ' the tree back, and a double-click there opens another table: its load ends alone, as the user sees it.
     <Test>
     Public Sub OtherTableAfterRowsAndEsc()
@@ -72,7 +72,7 @@ Public Class PagingTests
         Assert.AreEqual("h24_small", TestApp.Main.txthidetable.Text)
     End Sub
 
-    ' Job 10: Main "Reload" reads the table again from the database.
+    ' Main "Reload" reads the table again from the database.
     <Test>
     Public Sub ReloadShowsRowsAddedInDatabase()
         Open25()
@@ -82,7 +82,7 @@ Public Class PagingTests
         Assert.AreEqual("late", CStr(Grid().Rows(25).Cells("name").Value))
     End Sub
 
-    ' Job 11: tree menu "Preview Table" lists the table's columns in frmTableInfo.
+    ' Tree menu "Preview Table" lists the table's columns in frmTableInfo.
     <Test>
     Public Sub PreviewListsColumns()
         Open25()
@@ -95,7 +95,7 @@ Public Class PagingTests
         CollectionAssert.AreEquivalent({"id", "name", "qty", "price"}, GridNames(f.dgv1))
     End Sub
 
-    ' Job 12: tree menu "Open > In floating tab" shows the table's rows and columns in frmFloatTable.
+    ' Tree menu "Open > In floating tab" shows the table's rows and columns in frmFloatTable.
     <Test>
     Public Sub FloatingWindowShowsTable()
         Open25()

@@ -1,4 +1,4 @@
-' Job 58: File > Open > Powershell starts powershell.exe from the PATH (here the stand-in in stubs/PowerShell).
+' File > Open > Powershell starts powershell.exe from the PATH (here the stand-in in stubs/PowerShell).
 Public Class PowerShellTests
     <Test>
     Public Sub PowershellMenuStartsPowerShell()

@@ -1,4 +1,4 @@
-' Job 17's branch through frmPrimaryKey: saving edits to a table without a key offers to add one;
+' The save's branch through frmPrimaryKey: saving edits to a table without a key offers to add one;
 ' after the key is added and the table reloaded, the next save writes the edit.
 Public Class PrimaryKeyTests
     ' Edits a row of the grid's view and ends the row's edit, as leaving the row does.

@@ -1,4 +1,4 @@
-' Job 36: the cell menu's "Print Current Rows" opens the print preview of the grid (CUPS' PDF printer here).
+' The cell menu's "Print Current Rows" opens the print preview of the grid (CUPS' PDF printer here).
 Public Class PrintTests
     <Test>
     Public Sub PrintCurrentRowsPreviewsTheGrid()

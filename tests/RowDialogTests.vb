@@ -1,4 +1,4 @@
-' Job 21: one row in its own window, edited in its input box: apply writes it back to the main
+' One row in its own window, edited in its input box: apply writes it back to the main
 ' grid; print goes to the preview.
 Public Class RowDialogTests
     Private Shared Function OpenRowWindow(Optional extra As String = Nothing, Optional rows As String() = Nothing, Optional sortColumn As Integer = -1) As frmRownInWindow

@@ -1,4 +1,4 @@
-' Jobs 17-20: saving, autosave, discarding and the overview of pending changes.
+' Saving, autosave, discarding and the overview of pending changes.
 Public Class SaveTests
     Private Shared Sub OpenItems(Optional beforeOpen As Action = Nothing)
         MakeTable("h10_save", "a:1", "b:2", "c:3")
@@ -16,7 +16,7 @@ Public Class SaveTests
         Return Table("SELECT name FROM public.h10_save ORDER BY id").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray()
     End Function
 
-    ' Job 17: Main "Save" writes the edited row to the table.
+    ' Main "Save" writes the edited row to the table.
     <Test>
     Public Sub SaveWritesEditToDatabase()
         OpenItems()
@@ -31,7 +31,7 @@ Public Class SaveTests
         Assert.IsNull(View().Table.GetChanges())
     End Sub
 
-    ' Job 15: "Add one row", values typed into the new row's cells by keyboard, then Save inserts it.
+    ' "Add one row", values typed into the new row's cells by keyboard, then Save inserts it.
     <Test>
     Public Sub AddedRowTypedIntoIsSaved()
         OpenItems()
@@ -47,7 +47,7 @@ Public Class SaveTests
         Assert.AreEqual(4, Scalar("SELECT qty FROM public.h10_save WHERE name = 'd'"))
     End Sub
 
-    ' Job 15 on a grid sorted by a click on a header: the added row is current where the sort puts it, and
+    ' On a grid sorted by a click on a header: the added row is current where the sort puts it, and
     ' what is typed into it or into another row stays in that row, which moves when it is left (the text
     ' went into other rows, and the grid threw).
     <Test>
@@ -76,7 +76,7 @@ Public Class SaveTests
         Pump(100)
     End Sub
 
-    ' Job 17 rules: nothing to save is said so; a save the database refuses is reported and the edit
+    ' Nothing to save is said so; a save the database refuses is reported and the edit
     ' stays pending, also when it is refused as the table is opened again or the window closed (which stays);
     ' opening a table again offers to save pending edits first.
     <Test>
@@ -110,7 +110,7 @@ Public Class SaveTests
         StringAssert.Contains("Do you want to save them?", Messages(2))
     End Sub
 
-    ' Jobs 15 and 17: what is typed into the row the user is still in is saved when another table is opened
+    ' What is typed into the row the user is still in is saved when another table is opened
     ' (a row added and typed into) and when the window is closed (a cell's editor still open), both asked first.
     <Test>
     Public Sub RowStillInEditSavedOnTableChangeAndClose()
@@ -132,7 +132,7 @@ Public Class SaveTests
         Assert.AreEqual({"x", "9"}, Table("SELECT name, qty FROM public.h10_save WHERE id = 1").Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
-    ' Job 18: "Auto-Save" set to 2 minutes arms the timer; its tick saves the pending edit.
+    ' "Auto-Save" set to 2 minutes arms the timer; its tick saves the pending edit.
     <Test>
     Public Sub AutosaveTimerSavesEdit()
         Settings.AutoSave_Time = 300000
@@ -159,7 +159,7 @@ Public Class SaveTests
         Assert.AreEqual({"auto", "9"}, Table("SELECT name, qty FROM public.h10_save WHERE id = 3").Rows(0).ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
-    ' Job 19: "Revert all changes" (its shortcut Ctrl+R, as the form's key handling gets it) rejects every
+    ' "Revert all changes" (its shortcut Ctrl+R, as the form's key handling gets it) rejects every
     ' edit; "Revert partially > modified" reverts the ticked row.
     <Test>
     Public Sub DiscardRevertsEdits()
@@ -179,7 +179,7 @@ Public Class SaveTests
         Assert.AreEqual({"a", "b", "z"}, View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray())
     End Sub
 
-    ' Job 17: Ctrl+S from the grid saves whichever ribbon tab is shown, also after the ribbon's "How many?" box
+    ' Ctrl+S from the grid saves whichever ribbon tab is shown, also after the ribbon's "How many?" box
     ' was used (Mono left the keys in it; a click on the grid gives them back). Ctrl+S goes as Mono's message
     ' loop sends it, to the ProcessCmdKey of the control that has the keys; the ribbon shows Main, then Data.
     <Test>
@@ -206,7 +206,7 @@ Public Class SaveTests
         WaitFor(Function() DbNames().Length = 4 AndAlso DbNames()(1) = "saved", 20000)
     End Sub
 
-    ' Job 20: "Overview" counts the deleted and modified rows.
+    ' "Overview" counts the deleted and modified rows.
     <Test>
     Public Sub OverviewCountsPendingChanges()
         OpenItems()
@@ -223,7 +223,7 @@ Public Class SaveTests
         StringAssert.EndsWith("(1 row(s) modified)", modified)
     End Sub
 
-    ' Job 20: cells only clicked (a date, NULLs, numbers, text) leave their rows unchanged; the row typed
+    ' Cells only clicked (a date, NULLs, numbers, text) leave their rows unchanged; the row typed
     ' into through the input box is the one modified.
     <Test>
     Public Sub OnlyTypedRowIsModified()
@@ -239,9 +239,9 @@ Public Class SaveTests
         Assert.AreEqual("typed", View().Table.GetChanges(DataRowState.Modified).Rows.Cast(Of DataRow).Single()("name"))
     End Sub
 
-    ' Job 19: "Revert partially > deleted", on a grid sorted by name, all items of the two removed rows ticked, brings
+    ' "Revert partially > deleted", on a grid sorted by name, all items of the two removed rows ticked, brings
     ' each row back with each value in its own column, and changes no other row, into the grid of this table though
-    ' the dialog was used on an earlier one (issue 20.10).
+    ' the dialog was used on an earlier one.
     <Test>
     Public Sub DiscardRevertsDeletedRow()
         OpenItems()
@@ -268,7 +268,7 @@ Public Class SaveTests
         Assert.AreEqual("c33.50 a11.50 b22.50", Scalar("SELECT string_agg(name || qty || price, ' ' ORDER BY id) FROM public.h10_save"))
     End Sub
 
-    ' Job 19: "Revert only added", on a grid sorted by name, removes the rows whose lines (one per column) are ticked,
+    ' "Revert only added", on a grid sorted by name, removes the rows whose lines (one per column) are ticked,
     ' each once, and only those: first two of four added rows, then one more of those the list still shows. Save
     ' writes the fourth. The dialog, last closed on its Deleted page, opens on its Added page.
     <Test>
@@ -304,7 +304,7 @@ Public Class SaveTests
         CollectionAssert.AreEqual({"a", "b", "c", "b2"}, DbNames())
     End Sub
 
-    ' Job 20: editors opened on every cell of two rows (a date, NULLs, numbers, text) and left untyped leave
+    ' Editors opened on every cell of two rows (a date, NULLs, numbers, text) and left untyped leave
     ' those rows as they were; the row typed into is the one modified.
     <Test>
     Public Sub EditorLeftUntypedLeavesRowUnchanged()

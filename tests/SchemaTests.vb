@@ -1,4 +1,4 @@
-' Jobs 45 and 46: the Management "Schema" dialogs, opened from the tray menu, create and drop a
+' The Management "Schema" dialogs, opened from the tray menu, create and drop a
 ' schema of the test database.
 Public Class SchemaTests
 
@@ -6,7 +6,7 @@ Public Class SchemaTests
         Return CLng(Scalar("SELECT count(*) FROM information_schema.schemata WHERE schema_name = '" & name & "'"))
     End Function
 
-    ' Job 45: db_new lists the schemas and creates the one typed, quoted as typed.
+    ' Db_new lists the schemas and creates the one typed, quoted as typed.
     <Test>
     Public Sub CreateSchemaThroughDbNew()
         Sql("DROP SCHEMA IF EXISTS ""h5 New"" CASCADE")
@@ -26,7 +26,7 @@ Public Class SchemaTests
         Sql("DROP SCHEMA ""h5 New""")
     End Sub
 
-    ' Job 46: db_delete drops the chosen schema with CASCADE, objects and all.
+    ' Db_delete drops the chosen schema with CASCADE, objects and all.
     <Test>
     Public Sub DeleteSchemaThroughDbDelete()
         Sql("DROP SCHEMA IF EXISTS h5_gone CASCADE")

@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 
-' Job 51: "Run at start-up" writes the program into HKCU ...\CurrentVersion\Run (Mono's registry).
+' "Run at start-up" writes the program into HKCU ...\CurrentVersion\Run (Mono's registry).
 Public Class SettingsTests
     <Test>
     Public Sub StartUpWritesRunKey()

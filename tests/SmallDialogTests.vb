@@ -1,4 +1,4 @@
-' Issue 6: the small dialogs frmEmail (ValidatedFields), frmAddNameView and frmImageProperties.
+' The small dialogs frmEmail (ValidatedFields), frmAddNameView and frmImageProperties.
 Public Class SmallDialogTests
     <Test>
     Public Sub EmailFlagsEmptyNameAndMalformedAddress()
@@ -18,7 +18,7 @@ Public Class SmallDialogTests
         Assert.AreEqual(SystemColors.Window, f.txtUserEmail.BackColor)
     End Sub
 
-    ' Job 39: a view of two conditions, saved under the name typed, is listed again on reopening.
+    ' A view of two conditions, saved under the name typed, is listed again on reopening.
     <Test>
     Public Sub ViewSavedUnderTypedNameIsListedAfterReopening()
         Dim ds As New DataSet

@@ -1,4 +1,4 @@
-' Job 60 and 1: the program starts as My.Application starts it, on the saved connection.
+' The program starts as My.Application starts it, on the saved connection.
 Public Class StartTests
     <Test>
     Public Sub StartsWithSplashThenMainWindowOnSavedConnection()

@@ -1,8 +1,8 @@
-' Jobs 15, 17, 47, 48 and 49: rows added through "Advanced Add Row" and "How many?" and saved, and the
+' Rows added through "Advanced Add Row" and "How many?" and saved, and the
 ' Management "Tables" dialogs (create, delete, update).
 Public Class TableDdlTests
 
-    ' Job 15: frmAddRow adds the rows asked for; the main Save (job 17) writes them.
+    ' FrmAddRow adds the rows asked for; the main Save writes them.
     <Test>
     Public Sub AdvancedAddRowAddsRowsThatSaveWrites()
         MakeTable("h5_addrow", "a:1", "b:2")
@@ -24,7 +24,7 @@ Public Class TableDdlTests
         Assert.AreEqual(3L, Scalar("SELECT count(*) FROM public.h5_addrow WHERE name LIKE 'n%'"))
     End Sub
 
-    ' Job 15: Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed
+    ' Main "Add multiple rows > How many?" and the row menu's "Add more than one row" add the number typed
     ' into the box of the open drop-down, on Enter (keypad's too), and say a text is no number; the row menu's
     ' "Add one row" adds one.
     <Test>
@@ -49,7 +49,7 @@ Public Class TableDdlTests
         Assert.AreEqual(6, View().Count)
     End Sub
 
-    ' Job 47: table_new builds CREATE TABLE in the current schema from the column grid and runs it.
+    ' Table_new builds CREATE TABLE in the current schema from the column grid and runs it.
     <Test>
     Public Sub CreateTableThroughTableNew()
         Sql("DROP TABLE IF EXISTS public.h5_made")
@@ -88,7 +88,7 @@ Public Class TableDdlTests
         Assert.AreEqual(1L, Scalar("SELECT count(*) FROM information_schema.table_constraints WHERE table_name = 'h5_made' AND constraint_type = 'PRIMARY KEY'"))
     End Sub
 
-    ' Job 48: table_delete drops the table chosen in its tree.
+    ' Table_delete drops the table chosen in its tree.
     <Test>
     Public Sub DeleteTableThroughTableDelete()
         MakeTable("h5_drop", "a:1")
@@ -121,7 +121,7 @@ Public Class TableDdlTests
         TestApp.Main.UpdateToolStripMenuItem.PerformClick()
     End Sub
 
-    ' Job 49: table_update adds a NOT NULL column with a length to the current table.
+    ' Table_update adds a NOT NULL column with a length to the current table.
     <Test>
     Public Sub AddColumnThroughTableUpdate()
         MakeTable("h5_upd")
@@ -135,7 +135,7 @@ Public Class TableDdlTests
         Assert.AreEqual("character varying|20|NO", col.Rows(0)(0) & "|" & col.Rows(0)(1) & "|" & col.Rows(0)(2))
     End Sub
 
-    ' Job 49: with "Primary Key" ticked (no data type then), Add builds the ADD COLUMN ... BIGSERIAL PRIMARY KEY.
+    ' With "Primary Key" ticked (no data type then), Add builds the ADD COLUMN ... BIGSERIAL PRIMARY KEY.
     <Test>
     Public Sub AddPrimaryKeyColumnThroughTableUpdate()
         Sql("DROP TABLE IF EXISTS public.h21_nopk")

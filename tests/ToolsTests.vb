@@ -1,4 +1,4 @@
-' Jobs 23, 38, 41, 42, 43: the tools that work on the loaded table.
+' The tools that work on the loaded table.
 Public Class ToolsTests
     Private Shared Function OpenItems() As DataGridView
         TestApp.MakeTable("h16_tools", "a:1", "b:2", "b:2")
@@ -101,7 +101,7 @@ Public Class ToolsTests
         Assert.AreEqual("a|b 2 unique row(s)", shown)
     End Sub
 
-    ' Job 42: "Show only unique entries" with a column ticked by a click lists its distinct values.
+    ' "Show only unique entries" with a column ticked by a click lists its distinct values.
     <Test>
     Public Sub UniqueEntriesOfClickedColumn()
         OpenItems()

@@ -1,4 +1,4 @@
-' Jobs 6-8: the object tree and its search box, opening a table in the current tab and in a new tab, the tab menu.
+' The object tree and its search box, opening a table in the current tab and in a new tab, the tab menu.
 Public Class TreeTests
     ' The main window on the public schema, its Tables tree filled.
     Private Sub StartOnPublic()
@@ -29,7 +29,7 @@ Public Class TreeTests
         Assert.AreEqual("", TestApp.Main.txtSearchTree.Text)
     End Sub
 
-    ' Job 6: on the Functions tab the toolbar's refresh shows a new function, the search box selects it, Clear resets it.
+    ' On the Functions tab the toolbar's refresh shows a new function, the search box selects it, Clear resets it.
     <Test>
     Public Sub FunctionsTabRefreshesAndSearches()
         TestApp.Sql("DROP FUNCTION IF EXISTS public.h21_fb()")
@@ -59,7 +59,7 @@ Public Class TreeTests
         Assert.AreEqual(4, cols.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
     End Sub
 
-    ' Job 8: with a table open, the tree panel's strip covers none of the Columns grid's cells (Mono laid it out 92
+    ' With a table open, the tree panel's strip covers none of the Columns grid's cells (Mono laid it out 92
     ' pixels wide); a click on it shows the tree, another hides it.
     <Test>
     Public Sub TreeStripCoversNoCellAndShowsAndHidesTree()

@@ -1,4 +1,4 @@
-' Job 44: the T-SQL window runs typed SQL on the main window's connection.
+' The T-SQL window runs typed SQL on the main window's connection.
 Public Class TsqlTests
     <Test>
     Public Sub SelectFillsGridAndBadStatementShowsServerError()

@@ -1,4 +1,4 @@
-' Job 54: the update check at start-up (tmr3) and by hand, against the update-server stand-in.
+' The update check at start-up (tmr3) and by hand, against the update-server stand-in.
 Public Class UpdateTests
     <Test>
     Public Sub NewerVersionShowsNewVersionAvailableEqualDoesNot()

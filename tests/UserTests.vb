@@ -1,4 +1,4 @@
-' Job 50: frm_adduser, opened from the tray menu "User > Create/Change/Delete", creates a user with a
+' Frm_adduser, opened from the tray menu "User > Create/Change/Delete", creates a user with a
 ' validity date and privileges, and its third tab drops it.
 Public Class UserTests
     <Test>

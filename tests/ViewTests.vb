@@ -1,4 +1,4 @@
-' Jobs 22 and 29-33: the picture form, zoom, temporary styling, vertical rows, quick statistics and
+' The picture form, zoom, temporary styling, vertical rows, quick statistics and
 ' window control, on a table opened in the main window.
 Public Class ViewTests
     <Test>
@@ -73,7 +73,7 @@ Public Class ViewTests
         StringAssert.Contains("Count: 2", TestApp.Main.lblSumAvg.Text)
     End Sub
 
-    ' Job 32: a double-click on a number cell opens its column's summary once, also after a page change.
+    ' A double-click on a number cell opens its column's summary once, also after a page change.
     <Test>
     Public Sub DoubleClickOnNumberShowsSummaryOnceAfterPaging()
         TestApp.Settings.Str_Rows_Show = "2"
@@ -95,7 +95,7 @@ Public Class ViewTests
         Assert.AreEqual(1, opened)
     End Sub
 
-    ' Job 32: an empty number cell opens its column's summary as a filled one does.
+    ' An empty number cell opens its column's summary as a filled one does.
     <Test>
     Public Sub DoubleClickOnEmptyNumberShowsSummary()
         TestApp.MakeTable("h9_sum", "a:2", "b:4")

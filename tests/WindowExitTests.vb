@@ -1,4 +1,4 @@
-' Jobs 57, 58, 59 and 61: exit from the tray; an error in a handler (PowerShell missing, or in a modal dialog) reaching the error
+' Exit from the tray; an error in a handler (PowerShell missing, or in a modal dialog) reaching the error
 ' dialog, whose Close ends the program; a run-out trial, whose dialog ends the program when closed.
 ' Named to run after every other test class: a run through My.Application leaves the framework's state
 ' (its context, the disposed main window) behind.
@@ -60,7 +60,7 @@ Public Class WindowExitTests
         StringAssert.DoesNotContain("FATAL UNHANDLED EXCEPTION", output.Result)
     End Sub
 
-    ' Issue 8: the trial counted from day 1 of another month a year ago has run out. At start tmr3_Tick asks only
+    ' The trial counted from day 1 of another month a year ago has run out. At start tmr3_Tick asks only
     ' the licence server (its list of PCs whose grace period ended), which refuses here, so the dialog is opened
     ' as a user opens it.
     <Test>
@@ -78,7 +78,7 @@ Public Class WindowExitTests
         Assert.IsFalse(tryEnabled, "Try enabled")
     End Sub
 
-    ' Job 61 through job 58: File > Open > Powershell throws here (no powershell.exe on this machine);
+    ' File > Open > Powershell throws here (no powershell.exe on this machine);
     ' the error reaches the application's handler, which logs it and shows it in frmExceptionMsg.
     <Test>
     Public Sub ErrorInHandlerShowsInErrorDialogWhoseCloseEndsTheProgram()
@@ -101,7 +101,7 @@ Public Class WindowExitTests
         Assert.AreEqual(shown, TestApp.Settings.ErrorEvent_Log)
     End Sub
 
-    ' Job 61 from inside a modal dialog: "Get a discount of 20 %" > "Buy now" throws here (no browser); Close ends
+    ' From inside a modal dialog: "Get a discount of 20 %" > "Buy now" throws here (no browser); Close ends
     ' the program all the same, and the settings are saved (the error log read back from the file).
     <Test>
     Public Sub ErrorInModalDialogShowsInErrorDialogWhoseCloseEndsTheProgram()
