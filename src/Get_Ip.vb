@@ -1,4 +1,4 @@
-' The main window calls main as it closes (frmSelectionPanel.3.vb); nothing here is read back.
+' The main window calls main as it closes (frmSelectionPanel.InitialFill.vb); nothing here is read back.
 Public Class Get_Ip
     Public Shared Sub main()
     End Sub

@@ -2,7 +2,7 @@ Imports Npgsql
 Public Class db_new
     Dim con As NpgsqlConnection
     Dim cmd As NpgsqlCommand
-    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.3.vb).
+    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.InitialFill.vb).
     Private Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
         Return frmSelectionPanel.Decrypt(EncryptedString, Keys)
     End Function

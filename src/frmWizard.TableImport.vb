@@ -740,7 +740,7 @@ Partial Public Class frmWizard
 #End Region
 
 #Region "Import without a key column, with a generated key, or into an existing table"
-    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.3.vb).
+    ' The saved connection is decrypted by the main window's Decrypt (frmSelectionPanel.InitialFill.vb).
     Private Function Decrypt(ByVal EncryptedString As String, ByVal Keys As String) As String
         Return frmSelectionPanel.Decrypt(EncryptedString, Keys)
     End Function
