@@ -100,7 +100,7 @@ Partial Public Class frmSelectionPanel
             ' The cursor is reset both here and in the Catch, so it never stays on WaitCursor.
             Me.Cursor = Cursors.Default
         Catch ex As Exception
-            MsgBox("Error exporting to Excel" & vbCrLf & "Cause : " & ex.Message, 48, "Export info")
+            MsgBox("Error exporting to Excel" & vbCrLf & "Cause : " & ex.Message, MsgBoxStyle.Exclamation, "Export info")
             Me.Cursor = Cursors.Default
             If ep IsNot Nothing Then
                 ep.DisplayAlerts = False
@@ -134,7 +134,7 @@ Partial Public Class frmSelectionPanel
                 Clipboard.SetDataObject(CType(Me.tcTabInsideTables.SelectedTab.Controls(0), DataGridView).GetClipboardContent())
             End If
         Catch ex As Exception
-            MsgBox("Error copying" & vbCrLf & ex.Message, 48, "Error when copying values")
+            MsgBox("Error copying" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Error when copying values")
         End Try
     End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class frmSelectionPanel
                 Clipboard.SetDataObject(CType(Me.tcTabInsideTables.SelectedTab.Controls(0), DataGridView).GetClipboardContent())
             End If
         Catch ex As Exception
-            MsgBox("Error copying" & vbCrLf & ex.Message, 48, "Error when copying values")
+            MsgBox("Error copying" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Error when copying values")
         End Try
     End Sub
 
