@@ -18,7 +18,7 @@ Public Class frmColFilter
     ''' <summary>
     ''' Attached with AddHandler at the end of Load rather than with a Handles clause.
     ''' </summary>
-    Private Sub _myCoolForms_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmColFilter_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
         RemoveFilter(frmSelectionPanel.FndRep)
     End Sub
     Private Sub frmColFilter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -65,7 +65,7 @@ Public Class frmColFilter
         ' The second condition stays disabled until AND or OR is ticked.
         cboFilter2.Enabled = False
         txtValue2.Enabled = False
-        AddHandler Me.FormClosing, AddressOf _myCoolForms_FormClosing
+        AddHandler Me.FormClosing, AddressOf frmColFilter_FormClosing
     End Sub
 
     Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb1.CheckedChanged

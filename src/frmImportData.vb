@@ -433,7 +433,7 @@ Public Class frmImportData
 #End Region
 
 #Region "Function of import data "
-    Public Shared Function import_data(filename As String, header As Boolean, delimiter As String, rowmber As Integer) As DataTable
+    Public Shared Function import_data(filename As String, header As Boolean, delimiter As String, firstRow As Integer) As DataTable
         Dim res As DataTable = New DataTable()
         Dim cnt As Integer
         Dim strFullFile As String
@@ -459,7 +459,7 @@ Public Class frmImportData
         Next
 
         If (header) Then
-            For r As Integer = rowmber To rowsAll.Count - If(rowsAll(rowsAll.Count - 1) = "", 2, 1) Step 1
+            For r As Integer = firstRow To rowsAll.Count - If(rowsAll(rowsAll.Count - 1) = "", 2, 1) Step 1
                 Dim row As DataRow = res.NewRow()
                 cnt = 0
                 For Each item As String In rowsAll(r).Split(New String() {delimiter}, System.StringSplitOptions.None)
@@ -470,7 +470,7 @@ Public Class frmImportData
             Next
 
         Else
-            For r2 As Integer = rowmber To rowsAll.Count - If(rowsAll(rowsAll.Count - 1) = "", 2, 1) Step 1
+            For r2 As Integer = firstRow To rowsAll.Count - If(rowsAll(rowsAll.Count - 1) = "", 2, 1) Step 1
                 Dim row2 As DataRow = res.NewRow()
                 cnt = 0
                 For Each item As String In rowsAll(r2).Split(New String() {delimiter}, System.StringSplitOptions.None)

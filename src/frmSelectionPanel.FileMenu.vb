@@ -199,8 +199,8 @@ Partial Public Class frmSelectionPanel
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click
         ' Any earlier FormClosing subscription is removed first, so the handler runs once when
         ' the form closes.
-        RemoveHandler FormClosing, AddressOf _myCoolForms_FormClosing
-        AddHandler FormClosing, AddressOf _myCoolForms_FormClosing
+        RemoveHandler FormClosing, AddressOf frmSelectionPanel_FormClosing
+        AddHandler FormClosing, AddressOf frmSelectionPanel_FormClosing
     End Sub
 
     Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click

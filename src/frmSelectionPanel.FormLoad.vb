@@ -443,7 +443,7 @@ Partial Public Class frmSelectionPanel
         'Save position and other stuff
         For Each myForm In New Form() {Me}
             ' The one-element array simply attaches the closing handler to this form.
-            AddHandler myForm.FormClosing, AddressOf _myCoolForms_FormClosing
+            AddHandler myForm.FormClosing, AddressOf frmSelectionPanel_FormClosing
         Next
 
         Dim ArrayNumbers1() As String = {50, 100, 250, 500, 750, 1000, 1500, 2000, 2500, 5000, 10000}

@@ -135,7 +135,7 @@ Partial Public Class frmSelectionPanel
 #End Region
 
 #Region "-Saving changes before hiding the table from the view"
-    Private Sub _myCoolForms_FormClosing(ByVal sender As Object,
+    Private Sub frmSelectionPanel_FormClosing(ByVal sender As Object,
                                           ByVal e As System.Windows.Forms.FormClosingEventArgs)
         Me.Cursor = Cursors.WaitCursor
         update_counter(e)
@@ -148,42 +148,42 @@ Partial Public Class frmSelectionPanel
             ' Mono: closing does not validate the grid, as Windows does, so its editor and row are ended here.
             TryCast(tcTabInsideTables?.TabPages(0).Controls(0), DataGridView)?.EndEdit()
             bn1.BindingSource?.EndEdit()
-            Dim okm As DataSet = ds.GetChanges()
-            If okm IsNot Nothing Then
+            Dim pendingChanges As DataSet = ds.GetChanges()
+            If pendingChanges IsNot Nothing Then
                 Dim ans As System.Windows.Forms.DialogResult
                 ans = MessageBox.Show("You made changes on table '" & txttableshow.Text & "'" & vbCrLf &
                                                 "Would you like save them?",
                                                 "Exit info", MessageBoxButtons.YesNoCancel, _
                                                 MessageBoxIcon.Question)
                 If ans = System.Windows.Forms.DialogResult.Yes Then
-                    Dim MySaYes As Integer
+                    Dim savedRows As Integer
                     Using sql As New NpgsqlConnection(txthidecnn.Text)
                         cmd = New NpgsqlCommand("SELECT * FROM " & txthideSchema.Text & "." & txthidetable.Text, sql)
                         adap = New NpgsqlDataAdapter(cmd)
                         cmdbl = New NpgsqlCommandBuilder(adap)
 
-                        If okm.GetChanges(DataRowState.Added) IsNot Nothing Then
+                        If pendingChanges.GetChanges(DataRowState.Added) IsNot Nothing Then
 
                             adap.InsertCommand = cmdbl.GetInsertCommand
-                            MySaYes = adap.Update(okm, "CustomTable")
+                            savedRows = adap.Update(pendingChanges, "CustomTable")
                             ds.AcceptChanges()
-                            okm.Clear()
+                            pendingChanges.Clear()
 
-                        ElseIf okm.GetChanges(DataRowState.Modified) IsNot Nothing Then
+                        ElseIf pendingChanges.GetChanges(DataRowState.Modified) IsNot Nothing Then
 
                             adap.UpdateCommand = cmdbl.GetUpdateCommand
-                            MySaYes = adap.Update(okm, "CustomTable")
+                            savedRows = adap.Update(pendingChanges, "CustomTable")
                             ds.AcceptChanges()
-                            okm.Clear()
-                        ElseIf okm.GetChanges(DataRowState.Deleted) IsNot Nothing Then
+                            pendingChanges.Clear()
+                        ElseIf pendingChanges.GetChanges(DataRowState.Deleted) IsNot Nothing Then
 
                             adap.DeleteCommand = cmdbl.GetDeleteCommand
-                            MySaYes = adap.Update(okm, "CustomTable")
+                            savedRows = adap.Update(pendingChanges, "CustomTable")
                             ds.AcceptChanges()
-                            okm.Clear()
+                            pendingChanges.Clear()
                         End If
                     End Using
-                    MsgBox("Your changes have been saved on the table '" & txthidetable.Text & "'" & vbCrLf & "Updated records: " & MySaYes, MsgBoxStyle.Information, "Save info")
+                    MsgBox("Your changes have been saved on the table '" & txthidetable.Text & "'" & vbCrLf & "Updated records: " & savedRows, MsgBoxStyle.Information, "Save info")
                     Me.WindowState = FormWindowState.Minimized
                     Me.Visible = False
                     nti1.Visible = True
@@ -229,10 +229,10 @@ Partial Public Class frmSelectionPanel
             tcTables.TabPages.Clear()
 
             tcTabInsideTables = New TabControl
-            Dim dynationalTab As New TabPage()
-            dynationalTab.Controls.Add(tcTabInsideTables)
+            Dim tableTab As New TabPage()
+            tableTab.Controls.Add(tcTabInsideTables)
             tcTabInsideTables.Dock = DockStyle.Fill
-            tcTables.TabPages.Add(dynationalTab)
+            tcTables.TabPages.Add(tableTab)
             tcTabInsideTables.TabPages.Clear()
 
             tcTabInsideTables.ImageList = imglist
