@@ -249,7 +249,6 @@ Public Class frmBackup
             originalRow = dt.Select(Nothing, Nothing, DataViewRowState.OriginalRows)
 
             ' The body is written when at least one row with an original version was selected above.
-            Dim rowModif As DataSet = ds.GetChanges(DataRowState.Unchanged)
             If originalRow.Length > 0 Then
                 For k As Integer = 0 To (dt.Columns.Count - 1)
                     writer.Write(dt.Columns(k).ColumnName)

@@ -101,9 +101,9 @@ Namespace Microsoft.Office.Interop.Excel
             Borders = New Borders With {.B = c.Style.Border}
         End Sub
 
-        ' Excel is given OLE colour numbers (ColorTranslator.ToOle) and Color values alike.
+        ' Excel is given OLE colour numbers (ColorTranslator.ToOle).
         Friend Shared Function ToXL(v As Object) As XLColor
-            Return XLColor.FromColor(If(TypeOf v Is System.Drawing.Color, DirectCast(v, System.Drawing.Color), System.Drawing.ColorTranslator.FromOle(CInt(v))))
+            Return XLColor.FromColor(System.Drawing.ColorTranslator.FromOle(CInt(v)))
         End Function
 
         Public Property Value As Object
