@@ -168,42 +168,42 @@ Public Class frmBackup
         ' The file is created or overwritten here, before any check, so it is left empty when
         ' nothing matches.
         Using writer As TextWriter = New StreamWriter(fileName)
-        ' Get the array of deleted rows.
-        Dim rowDeleted() As System.Data.DataRow
-        ' Deleted rows only expose their Original version, which is why each value below is read
-        ' with DataRowVersion.Original.
-        rowDeleted = dt.Select(Nothing, Nothing, DataViewRowState.Deleted)
+            ' Get the array of deleted rows.
+            Dim rowDeleted() As System.Data.DataRow
+            ' Deleted rows only expose their Original version, which is why each value below is read
+            ' with DataRowVersion.Original.
+            rowDeleted = dt.Select(Nothing, Nothing, DataViewRowState.Deleted)
 
-        ' GetChanges returns Nothing when no row in the dataset has this state; that is the empty
-        ' check.
-        Dim rowDel As DataSet = ds.GetChanges(DataRowState.Deleted)
-        If Not (rowDel Is Nothing) Then
-            For k As Integer = 0 To (dt.Columns.Count - 1)
-                ' The header holds column names in table order; neither names nor values are
-                ' quoted or escaped.
-                writer.Write(dt.Columns(k).ColumnName)
-                If Not (k = dt.Columns.Count - 1) Then
-                    writer.Write(",")
-                End If
-            Next
-            writer.WriteLine()
-            For Each itm In rowDeleted
+            ' GetChanges returns Nothing when no row in the dataset has this state; that is the empty
+            ' check.
+            Dim rowDel As DataSet = ds.GetChanges(DataRowState.Deleted)
+            If Not (rowDel Is Nothing) Then
                 For k As Integer = 0 To (dt.Columns.Count - 1)
-                    ' DBNull formats as an empty string, so a row of 1, null, "x" is written as
-                    ' "1,,x". Dates and numbers use the current culture.
-                    writer.Write(String.Format("{0}", itm(k, DataRowVersion.Original)))
+                    ' The header holds column names in table order; neither names nor values are
+                    ' quoted or escaped.
+                    writer.Write(dt.Columns(k).ColumnName)
                     If Not (k = dt.Columns.Count - 1) Then
                         writer.Write(",")
                     End If
                 Next
                 writer.WriteLine()
-            Next
-            writer.Close()
-            MessageBox.Show("The backup has been successfully done", "Backup of Table", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Else
-            writer.Close()
-            MessageBox.Show("No deleted row(s) found")
-        End If
+                For Each itm In rowDeleted
+                    For k As Integer = 0 To (dt.Columns.Count - 1)
+                        ' DBNull formats as an empty string, so a row of 1, null, "x" is written as
+                        ' "1,,x". Dates and numbers use the current culture.
+                        writer.Write(String.Format("{0}", itm(k, DataRowVersion.Original)))
+                        If Not (k = dt.Columns.Count - 1) Then
+                            writer.Write(",")
+                        End If
+                    Next
+                    writer.WriteLine()
+                Next
+                writer.Close()
+                MessageBox.Show("The backup has been successfully done", "Backup of Table", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                writer.Close()
+                MessageBox.Show("No deleted row(s) found")
+            End If
         End Using
     End Sub
 

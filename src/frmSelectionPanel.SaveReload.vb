@@ -382,57 +382,57 @@ Partial Public Class frmSelectionPanel
         con.Open()
         Try
 
-        cboRowPage.Text = My.Settings.Str_Rows_Show
-        ' This throws if the saved rows-per-page setting is not a whole number.
-        defaultRows = Convert.ToInt32(cboRowPage.Text)
+            cboRowPage.Text = My.Settings.Str_Rows_Show
+            ' This throws if the saved rows-per-page setting is not a whole number.
+            defaultRows = Convert.ToInt32(cboRowPage.Text)
 
-        ' This fetches only the first page of rows, with defaultRows taken from the setting. The
-        ' whole table is read again into ds1 further down, only to count its rows.
-        adap.Fill(ds, 0, defaultRows, "CustomTable")
-        My.Settings.Save_Ds_Test = ds
-        dt = New DataTable
-        dt = ds.Tables(0)
-        dt.Locale = System.Globalization.CultureInfo.InvariantCulture
-        DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).DataSource = dt
+            ' This fetches only the first page of rows, with defaultRows taken from the setting. The
+            ' whole table is read again into ds1 further down, only to count its rows.
+            adap.Fill(ds, 0, defaultRows, "CustomTable")
+            My.Settings.Save_Ds_Test = ds
+            dt = New DataTable
+            dt = ds.Tables(0)
+            dt.Locale = System.Globalization.CultureInfo.InvariantCulture
+            DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).DataSource = dt
 
-        ' The grid and the navigator share one BindingSource, so they move through the rows
-        ' together.
-        Dim bs As New BindingSource()
-        bs.DataSource = dt
-        bn1.BindingSource = bs
-        DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).DataSource = bs
-        filter()
-        ' Mono's grid makes no column for array types: bytea columns get their image column here.
-        For Each c As DataColumn In dt.Columns
-            If c.DataType Is GetType(Byte()) Then DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Columns.Insert(c.Ordinal, New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName})
-        Next
+            ' The grid and the navigator share one BindingSource, so they move through the rows
+            ' together.
+            Dim bs As New BindingSource()
+            bs.DataSource = dt
+            bn1.BindingSource = bs
+            DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).DataSource = bs
+            filter()
+            ' Mono's grid makes no column for array types: bytea columns get their image column here.
+            For Each c As DataColumn In dt.Columns
+                If c.DataType Is GetType(Byte()) Then DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView).Columns.Insert(c.Ordinal, New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName})
+            Next
 
-        setrownumber(DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView))
-        btnSave1.BackColor = Color.White
-        Me.lblToolTips.Visible = False
-        Dim ds1 As New DataSet()
-        adap.Fill(ds1)
-        con.Close()
-        con.Dispose()
+            setrownumber(DirectCast((tcTabInsideTables.TabPages(0).Controls(0)), DataGridView))
+            btnSave1.BackColor = Color.White
+            Me.lblToolTips.Visible = False
+            Dim ds1 As New DataSet()
+            adap.Fill(ds1)
+            con.Close()
+            con.Dispose()
 
-        ' For example, with 250 rows and 100 per page the label reads "1-100 of 250 rows fetched";
-        ' an empty table reads "0-0 of 0 rows fetched".
-        If ds1.Tables(0).Rows.Count <= defaultRows Then
-            lblAllCount.Text = 1 & "-" & ds1.Tables(0).Rows.Count & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
-            Nud1.Value = 1
-            Nud1.Enabled = True
-            If ds1.Tables(0).Rows.Count = 0 Then
-                lblAllCount.Text = ds1.Tables(0).Rows.Count & "-" & ds1.Tables(0).Rows.Count & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
+            ' For example, with 250 rows and 100 per page the label reads "1-100 of 250 rows fetched";
+            ' an empty table reads "0-0 of 0 rows fetched".
+            If ds1.Tables(0).Rows.Count <= defaultRows Then
+                lblAllCount.Text = 1 & "-" & ds1.Tables(0).Rows.Count & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
+                Nud1.Value = 1
+                Nud1.Enabled = True
+                If ds1.Tables(0).Rows.Count = 0 Then
+                    lblAllCount.Text = ds1.Tables(0).Rows.Count & "-" & ds1.Tables(0).Rows.Count & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
+                    Nud1.Value = 1
+                End If
+            Else
+                lblAllCount.Text = 1 & "-" & defaultRows & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
+                Nud1.Enabled = True
+                Nud1.Maximum = 5000
                 Nud1.Value = 1
             End If
-        Else
-            lblAllCount.Text = 1 & "-" & defaultRows & " of " & ds1.Tables(0).Rows.Count & " rows fetched"
-            Nud1.Enabled = True
-            Nud1.Maximum = 5000
-            Nud1.Value = 1
-        End If
-        txttableshow.Text = DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode.Text
-        txttableshow.ForeColor = Color.DarkBlue
+            txttableshow.Text = DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode.Text
+            txttableshow.ForeColor = Color.DarkBlue
         Finally
             con.Dispose()
         End Try

@@ -170,19 +170,19 @@ Partial Public Class frmWizard
                 Me.Cursor = Cursors.WaitCursor
                 Dim sqlb_user As String = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
                 Using cnn As New NpgsqlConnection
-                cnn.ConnectionString = sqlb_user
-                ' Lists only base tables of the configured schema, so views are excluded. The
-                ' schema is passed as a parameter rather than spliced into the SQL.
-                Dim sql_command = "SELECT table_name FROM information_schema.tables where table_schema = @schema AND table_type = 'BASE TABLE'"
-                cnn.Open()
-                Dim cmd = New NpgsqlCommand(sql_command, cnn)
-                cmd.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
-                Using reader As NpgsqlDataReader = cmd.ExecuteReader
-                Me.cboCurrentTables.Items.Clear()
-                While reader.Read()
-                    Me.cboCurrentTables.Items.Add(reader(0))
-                End While
-                End Using
+                    cnn.ConnectionString = sqlb_user
+                    ' Lists only base tables of the configured schema, so views are excluded. The
+                    ' schema is passed as a parameter rather than spliced into the SQL.
+                    Dim sql_command = "SELECT table_name FROM information_schema.tables where table_schema = @schema AND table_type = 'BASE TABLE'"
+                    cnn.Open()
+                    Dim cmd = New NpgsqlCommand(sql_command, cnn)
+                    cmd.Parameters.AddWithValue("@schema", My.Settings.NoLogin_Schema)
+                    Using reader As NpgsqlDataReader = cmd.ExecuteReader
+                        Me.cboCurrentTables.Items.Clear()
+                        While reader.Read()
+                            Me.cboCurrentTables.Items.Add(reader(0))
+                        End While
+                    End Using
                 End Using
                 Me.Cursor = Cursors.Default
             Catch ex As Exception
@@ -451,13 +451,13 @@ Partial Public Class frmWizard
             ' Drops the table this run created, so a failed fill leaves no table behind. An error
             ' from the drop is reported and does not leave the Tick handler.
             Try
-            Dim cnnString = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
-            Using cnn As New NpgsqlConnection(cnnString)
-                cnn.Open()
-                cmd = New NpgsqlCommand("Drop table " & quote_table_name(txtTableName.Text), cnn)
-                cmd.ExecuteNonQuery()
-                MsgBox("All changes were rolled back", MsgBoxStyle.Critical, "Data import")
-            End Using
+                Dim cnnString = Decrypt(My.Settings.Login_Main_Cnn, "wcmx7432")
+                Using cnn As New NpgsqlConnection(cnnString)
+                    cnn.Open()
+                    cmd = New NpgsqlCommand("Drop table " & quote_table_name(txtTableName.Text), cnn)
+                    cmd.ExecuteNonQuery()
+                    MsgBox("All changes were rolled back", MsgBoxStyle.Critical, "Data import")
+                End Using
             Catch dropEx As Exception
                 MsgBox("The table could not be removed" & vbNewLine & "Cause: " & dropEx.Message.ToString, MsgBoxStyle.Critical, "Data import")
             End Try
