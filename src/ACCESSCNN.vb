@@ -155,7 +155,7 @@ Module ACCESSCNN
 
     End Function
 
-    Public Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByVal txtsv As String, ByVal txtversion As String, ByVal txtuser As String, ByVal txtedition As String) As DataTable
+    Public Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByRef txtsv As String, ByRef txtversion As String, ByRef txtuser As String, ByRef txtedition As String) As DataTable
 
         Dim cn As OleDbConnection = New OleDbConnection(cnnSt)
         cn.Open()

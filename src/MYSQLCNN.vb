@@ -172,7 +172,7 @@ Module MYSQLCNN
     ''' The query must return at least one row with the columns ServerName, Version, Edition and
     ''' LoggedUser. Zero rows throws on Rows(0).
     ''' </summary>
-    Public Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByVal txtsv As String, ByVal txtversion As String, ByVal txtuser As String, ByVal txtedition As String) As DataTable
+    Public Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByRef txtsv As String, ByRef txtversion As String, ByRef txtuser As String, ByRef txtedition As String) As DataTable
 
         Dim cnn As New MySqlConnection(cnnSt)
         Dim da As MySqlDataAdapter

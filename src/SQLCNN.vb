@@ -189,7 +189,7 @@ Public Class SQL
     ''' The query must return at least one row with the columns ServerName, Version, Edition and
     ''' LoggedUser, or the reads below throw.
     ''' </summary>
-    Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByVal txtsv As String, ByVal txtversion As String, ByVal txtuser As String, ByVal txtedition As String) As DataTable
+    Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByRef txtsv As String, ByRef txtversion As String, ByRef txtuser As String, ByRef txtedition As String) As DataTable
         Dim cnn As SqlConnection
         cnn = New SqlConnection(cnnSt)
         cnn.Open()
@@ -393,7 +393,7 @@ Module SQLCNN
         cnn.Close()
         Return dgv
     End Function
-    Public Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByVal txtsv As String, ByVal txtversion As String, ByVal txtuser As String, ByVal txtedition As String) As DataTable
+    Public Function sql_server_settings(ByVal cnnSt As String, ByVal st As String, ByRef txtsv As String, ByRef txtversion As String, ByRef txtuser As String, ByRef txtedition As String) As DataTable
         Dim cnn As SqlConnection
         cnn = New SqlConnection(cnnSt)
         cnn.Open()

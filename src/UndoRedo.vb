@@ -190,10 +190,11 @@ Public Class UndoRedo
                             For Each r In modifiedRows
                                 Dim cell As DataGridViewCell
                                 cell = dgv.Rows(row).Cells(col)
-                                ' A cell is restored when its text equals the new value and some
-                                ' modified row held the old value at the same column index, so
-                                ' grid columns must line up with table columns.
-                                If cell.Value.ToString.Equals(newValue) Then
+                                ' A cell is restored when it is the listed column of the grid row
+                                ' bound to the listed row, its text equals the new value and that
+                                ' row held the old value at the same column index, so grid columns
+                                ' must line up with table columns.
+                                If r Is dt.Rows(originalRowPosition - 1) AndAlso dgv.Rows(row).DataBoundItem.Row Is r AndAlso dgv.Columns(col).DataPropertyName = lvi.Text AndAlso cell.Value.ToString.Equals(newValue) Then
                                     If r.Item(col, DataRowVersion.Original).ToString.Equals(oldValue) Then
                                         cell.Value = oldValue
                                     End If

@@ -68,7 +68,7 @@ Public Class frmAdSearchExport
                 apps.Cells(1, 15).Font.Color = System.Drawing.ColorTranslator.ToOle(Color.Chocolate)
                 apps.Cells(1, 15).Font.Bold = True
                 apps.Cells(1, 15).Font.Size = 20
-                apps.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
+                apps.Cells(1, 15).Value = "ELRANEX SQL - Export"
             Next
             For Each row As DataRow In dt.Rows
                 rowIndex = rowIndex + 1

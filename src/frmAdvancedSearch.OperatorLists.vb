@@ -245,9 +245,10 @@ Partial Public Class frmAdvancedSearch
 
             Dim newView As New frmAddNameView()
             ' The name used below is read from My.Settings.ViewName after this modal dialog
-            ' closes.
+            ' closes through OK; closed otherwise, nothing is saved.
             newView.ShowDialog(Me)    'get new name and description
             newView.Dispose()
+            If newView.DialogResult <> DialogResult.OK Then Return
 
             ' On the first save the ListOfViews root is built here; later saves load the file and
             ' add to its existing root.

@@ -19,8 +19,9 @@ Partial Public Class frmAdvancedSearch
             ' Clearing first means a search rejected by the checks below leaves no earlier query
             ' in this box.
             txthidequery.Text = "" ' clear all query befor temp
-            ' Save is enabled before the checks and disabled again if one fails.
+            ' Save and Export are enabled before the checks and disabled again if one fails.
             btnSave.Enabled = True
+            btnExport.Enabled = True
             ' Every visible row needs a column and a filter. An empty value is not rejected. With
             ' like it gives '%%', which any text matches.
             If cbo1.Text = "" Or cbo2.Text = "" Or cbo3.Text = "" Or cbo4.Text = "" Or cbo5.Text = "" Then
@@ -45,9 +46,9 @@ Partial Public Class frmAdvancedSearch
                 ' expression throws in the Try below.
                 txthidequery.Text = "[" & cbo1.Text & "] " & txthidedt1.Text & " '%" & txtValue1.Text & "%'"
             ElseIf cboFilter1.Text = "is blank" Or cboFilter1.Text = "is not blank" Then
-                ' The blank filters take no value, so only the txthidedt1 text follows the column
-                ' here.
-                txthidequery.Text = "[" & cbo1.Text & "]  " & txthidedt1.Text
+                ' The blank filters take no value, and the txthidedt1 text already names the
+                ' column.
+                txthidequery.Text = txthidedt1.Text
             Else
                 txthidequery.Text = "[" & cbo1.Text & "] " & " " & txthidedt1.Text & " '" & txtValue1.Text & "'"
             End If
@@ -133,8 +134,8 @@ Partial Public Class frmAdvancedSearch
             If cboFilter1.Text = "like" Or cboFilter1.Text = "not like" Then
                 txthidequery.Text = "[" & cbo1.Text & "] " & txthidedt1.Text & " '%" & txtValue1.Text & "%'"
             ElseIf cboFilter1.Text = "is blank" Or cboFilter1.Text = "is not blank" Then
-                ' In the shorter branches the blank filters use only the txthidedt1 text, with no
-                ' bracketed column before it.
+                ' As in the five-row branch, the blank filters use only the txthidedt1 text, which
+                ' names the column.
                 txthidequery.Text = txthidedt1.Text
             Else
                 txthidequery.Text = "[" & cbo1.Text & "] " & txthidedt1.Text & " '" & txtValue1.Text & "'"

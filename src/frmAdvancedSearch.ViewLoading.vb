@@ -33,6 +33,7 @@ Partial Public Class frmAdvancedSearch
             Dim view_name As New frmAddNameView
             view_name.ShowDialog(Me)
             view_name.Dispose()
+            If view_name.DialogResult <> DialogResult.OK Then Exit Sub
             ' With no file yet, the document and its "ListOfViews" root are built in memory.
             ' Nothing is written until xDoc.Save at the end.
             If Not System.IO.File.Exists(Me.fileName) Then

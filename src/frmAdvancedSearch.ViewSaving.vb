@@ -38,9 +38,11 @@ Partial Public Class frmAdvancedSearch
         If cboView.SelectedItem.ToString = "<new>" Then
             Dim addNameView As New frmAddNameView
             ' The new view's name is read from My.Settings.ViewName after this modal dialog
-            ' closes, so the dialog must store the chosen name there before it returns.
+            ' closes, so the dialog must store the chosen name there before it returns. Closed
+            ' without OK, it saves nothing.
             addNameView.ShowDialog(Me)
             addNameView.Dispose()
+            If addNameView.DialogResult <> DialogResult.OK Then Exit Sub
 
             ' With no file yet, a fresh document gets a single "ListOfViews" root. Otherwise the
             ' existing file is loaded and the new item is put in front of its items.
@@ -172,6 +174,7 @@ Partial Public Class frmAdvancedSearch
             Dim addNameView As New frmAddNameView
             addNameView.ShowDialog(Me)
             addNameView.Dispose()
+            If addNameView.DialogResult <> DialogResult.OK Then Exit Sub
 
             If Not File.Exists(fileName) Then
                 'creates file
@@ -296,6 +299,7 @@ Partial Public Class frmAdvancedSearch
             Dim addNameView As New frmAddNameView
             addNameView.ShowDialog(Me)
             addNameView.Dispose()
+            If addNameView.DialogResult <> DialogResult.OK Then Exit Sub
 
             If Not File.Exists(fileName) Then
                 'creates file

@@ -314,7 +314,7 @@ Public Class frmCustomView
                         oXL.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                         oXL.Cells(1, 15).Font.Bold = True
                         oXL.Cells(1, 15).Font.Size = 20
-                        oXL.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
+                        oXL.Cells(1, 15).Value = "ELRANEX SQL - Export"
                     Next
                     For Each RowData In .Rows
                         Rowindex = Rowindex + 1

@@ -100,7 +100,7 @@ Public Class frmExportOption
                 xlApp.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                 xlApp.Cells(1, 15).Font.Bold = True
                 xlApp.Cells(1, 15).Font.Size = 20
-                xlApp.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
+                xlApp.Cells(1, 15).Value = "ELRANEX SQL - Export"
             Next
             For Each r As DataRow In dt.Rows
                 i2 = i2 + 1
@@ -202,7 +202,7 @@ Public Class frmExportOption
                 xlApp.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                 xlApp.Cells(1, 15).Font.Bold = True
                 xlApp.Cells(1, 15).Font.Size = 20
-                xlApp.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
+                xlApp.Cells(1, 15).Value = "ELRANEX SQL - Export"
             Next
             For Each r As DataRow In dt.Rows
                 i2 = i2 + 1

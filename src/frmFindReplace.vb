@@ -229,7 +229,7 @@ Public Class frmFindReplace
         ' Static locals keep their value between calls on this form instance, so each click
         ' resumes just after the last hit. Each of the four search functions keeps its own
         ' position, so Find Next and Replace, contains and whole-cell, step independently.
-        Static pFindCell As Point
+        Static pFindCell As Point = New Point(-1, 0)
         Static i As Integer
         Static j As Integer
         Dim bFound As Boolean = False
@@ -242,7 +242,8 @@ Public Class frmFindReplace
         Next
         ' Moves one cell right, wrapping to column 0 of the next row and from the last row back to
         ' row 0. Example: in a grid of 3 columns by 5 rows, a last hit at X=2, Y=1 starts this
-        ' search at X=0, Y=2, and a hit at X=2, Y=4 starts it at X=0, Y=0.
+        ' search at X=0, Y=2, and a hit at X=2, Y=4 starts it at X=0, Y=0. The first search, and
+        ' one after a search that found nothing, start from X=-1, so at X=0, Y=0.
         If bStartAtBeggining = True Then
             pFindCell.X = 0
             pFindCell.Y = 0
@@ -293,12 +294,14 @@ Public Class frmFindReplace
             ' Setting CurrentCell scrolls the hit into view. The next call's "no more" test reads
             ' this cell.
             dgvGrid.CurrentCell = dgvGrid(pFindCell.X, pFindCell.Y)
+        Else
+            pFindCell.X = -1
         End If
     End Function
 
 
     Private Function FindInGrid_Equals(ByRef dgvGrid As DataGridView, ByVal strFind As String, Optional ByVal bStartAtBeggining As Boolean = False) As Point
-        Static pEquals As Point
+        Static pEquals As Point = New Point(-1, 0)
         Static h As Integer
         Static k As Integer
         Dim bFound As Boolean = False
@@ -352,11 +355,13 @@ Public Class frmFindReplace
                 .Item(pEquals.X, pEquals.Y).Selected = True
                 .CurrentCell = .Item(pEquals.X, pEquals.Y)
             End With
+        Else
+            pEquals.X = -1
         End If
     End Function
 
     Private Function ReplaceInGrid(ByRef dgvGrid As DataGridView, ByVal strFind As String, Optional ByVal bStartAtBeggining As Boolean = False) As Point
-        Static pSearch As Point
+        Static pSearch As Point = New Point(-1, 0)
         Static srch_row As Integer
         Static srch_col As Integer
         Dim bFound As Boolean = False
@@ -409,11 +414,13 @@ Public Class frmFindReplace
             ' Finding "ab" in "cabd" with "x" leaves "x".
             dgvGrid.Item(pSearch.X, pSearch.Y).Value = Me.cboReplace2.Text
             dgvGrid.CurrentCell = dgvGrid(pSearch.X, pSearch.Y)
+        Else
+            pSearch.X = -1
         End If
     End Function
 
     Private Function ReplaceInGrid_Equals(ByRef dgvGrid As DataGridView, ByVal strFind As String, Optional ByVal bStartAtBeggining As Boolean = False) As Point
-        Static pReplaceFrom As Point
+        Static pReplaceFrom As Point = New Point(-1, 0)
         Static o_row As Integer
         Static o_col As Integer
         Dim bFound As Boolean = False
@@ -464,6 +471,8 @@ Public Class frmFindReplace
         If bFound Then
             dgvGrid.Item(pReplaceFrom.X, pReplaceFrom.Y).Value = Me.cboReplace2.Text
             dgvGrid.CurrentCell = dgvGrid(pReplaceFrom.X, pReplaceFrom.Y)
+        Else
+            pReplaceFrom.X = -1
         End If
     End Function
 

@@ -62,7 +62,7 @@ Partial Public Class frmSelectionPanel
                 ep.Cells(1, 15).Font.Color = ColorTranslator.ToOle(Color.Chocolate)
                 ep.Cells(1, 15).Font.Bold = True
                 ep.Cells(1, 15).Font.Size = 20
-                ep.Cells(1, 15).MergeArea = "ELRANEX SQL - Export"
+                ep.Cells(1, 15).Value = "ELRANEX SQL - Export"
             Next
             For Each dr In tbl.Rows
                 rowIndex = rowIndex + 1

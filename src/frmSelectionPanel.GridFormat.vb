@@ -352,13 +352,12 @@ Partial Public Class frmSelectionPanel
 
     Private Sub remove_others_tabs()
         Try
-            ' Only the page at the highest index is removed, one per call, whatever p or the
-            ' current selection is.
+            ' Every page but the selected one (p) is removed, from the highest index down.
             Dim nt As Integer = tcTables.Controls.Count - 1
             Dim p As Integer = tcTables.TabPages.IndexOf(tcTables.SelectedTab)
-            If tcTables.Controls.Count > 1 Then
-                tcTables.Controls.RemoveAt(nt)
-            End If
+            For i As Integer = nt To 0 Step -1
+                If i <> p Then tcTables.Controls.RemoveAt(i)
+            Next
 
 
         Catch ex As Exception

@@ -170,12 +170,11 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     ''' <summary>
-    ''' Dictionary.Add throws ArgumentException when the row index is already a key, so each row's
-    ''' value can be pushed only once. The value is stored as Integer, so text that does not convert
-    ''' throws InvalidCastException.
+    ''' A value pushed again for the same row replaces the earlier one. The value is stored as
+    ''' Integer, so text that does not convert throws InvalidCastException.
     ''' </summary>
     Private Sub dgv_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs)
-        store.Add(e.RowIndex, e.Value)
+        store(e.RowIndex) = e.Value
     End Sub
 
     Private Sub dgv_NewRowNeeded(sender As Object, e As DataGridViewRowEventArgs)

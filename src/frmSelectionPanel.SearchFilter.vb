@@ -365,7 +365,7 @@ Partial Public Class frmSelectionPanel
     End Sub
 
     Private Sub ExtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExtToolStripMenuItem.Click
-        ' A height of 40 is taken as the collapsed state of the cell content area.
+        ' A height of 40 is taken as the expanded state of the cell content area.
         If txtCellContent.Height <> 40 Then
             btnExpandArea.PerformClick()
         Else

@@ -507,7 +507,7 @@ Partial Public Class frmSelectionPanel
 
         ElseIf TCTreev.SelectedIndex = 2 Then
 
-            tree3.SelectedNode.Text = My.Settings.str_tableName_ColInfo
+            My.Settings.str_tableName_ColInfo = tree3.SelectedNode.Text
             My.Settings.str_TableName_Cnn = txthidecnn.Text
 
             Dim encryptedCnn As String = Encrypt(My.Settings.str_TableName_Cnn, "YOUR_ENCRYPTION_KEY")

@@ -271,7 +271,7 @@ Public Class table_update
                 End If
             ElseIf rbRemove.Checked = True Then
                 'Remove new column from table
-                If cbPK.Checked = True And cbNotNull.Checked = True Then
+                If cbPK.Checked = True Then
                     Dim sv As String = txtpreview.Text
                     txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & "DROP CONSTRAINT " & txthidetable.Text & "_pkey"
                     txtpreview.Clear()

@@ -76,6 +76,19 @@ Public Class ExportTests
         Assert.AreEqual("name", ws.Cell(2, 2).GetString())
         Assert.AreEqual("pear", ws.Cell(3, 2).GetString())
         Assert.IsTrue(ws.Cell(4, 2).IsEmpty(), "only the found row")
+        ' Five conditions, the first "is not blank": refused for a missing filter, then run, it finds the rows and turns Export on.
+        Dim s As New frmAdvancedSearch
+        s.Show()
+        For Each plus In {s.cb1Plus, s.cb2Plus, s.cb3Plus, s.cb4Plus} : plus.Checked = True : Next
+        For Each c In {s.cbo1, s.cbo2, s.cbo3, s.cbo4, s.cbo5} : c.SelectedItem = "name" : Next
+        s.cboFilter1.SelectedItem = "is not blank"
+        For Each c In {s.cboFilter2, s.cboFilter3, s.cboFilter4} : c.SelectedItem = "like" : Next
+        s.btnAvSearch.PerformClick()
+        s.cboFilter5.SelectedItem = "like"
+        s.btnAvSearch.PerformClick()
+        Assert.AreEqual("Total records found 2 of 2", s.lblCountDv.Text)
+        Assert.IsTrue(s.btnExport.Enabled, "Export on")
+        s.Dispose()
     End Sub
 
     ' "Export only current worksheet" as TXT writes every row of the page.

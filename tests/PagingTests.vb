@@ -93,6 +93,23 @@ Public Class PagingTests
                     Return f IsNot Nothing AndAlso f.dgv1.Rows.Count >= 4
                 End Function, 10000)
         CollectionAssert.AreEquivalent({"id", "name", "qty", "price"}, GridNames(f.dgv1))
+        ' On the Views tab it previews the view chosen there, though a node of the Tables tab was chosen since.
+        f.Close()
+        Sql("CREATE VIEW public.h10_view AS SELECT id, name FROM public.h10_page")
+        Dim m = TestApp.Main
+        m.TCTreev.SelectedIndex = 2
+        m.LoadProceduresViewsToolStripMenuItem.PerformClick()
+        m.tree3.SelectedNode = FindNode(m.TCTreev, "h10_view")
+        m.TCTreev.SelectedIndex = 0
+        m.Tree1.SelectedNode = m.Tree1.Nodes(0)
+        m.TCTreev.SelectedIndex = 2
+        m.TableInfoToolStripMenuItem.PerformClick()
+        WaitFor(Function()
+                    f = Application.OpenForms.OfType(Of frmTableInfo)().FirstOrDefault()
+                    Return f IsNot Nothing AndAlso f.dgv1.Rows.Count >= 2
+                End Function, 10000)
+        CollectionAssert.AreEquivalent({"id", "name"}, GridNames(f.dgv1))
+        Assert.IsNotNull(FindNode(m.TCTreev, "h10_view"), "the node keeps its name")
     End Sub
 
     ' Tree menu "Open > In floating tab" shows the table's rows and columns in frmFloatTable.

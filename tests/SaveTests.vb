@@ -170,13 +170,19 @@ Public Class SaveTests
         Assert.AreEqual("a", View()(0)("name"))
         SetName(1, "y")
         SetName(2, "z")
-        OnDialog(Of frmDiscardOnly)(Sub(f)
-                                        f.lv1.Items(0).Checked = True
-                                        f.btnApply.PerformClick()
-                                        f.Close()
-                                    End Sub)
-        TestApp.Main.tsmiRevertModified.PerformClick()
-        Assert.AreEqual({"a", "b", "z"}, View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray())
+        Dim revertFirstItem = Sub()
+                                  OnDialog(Of frmDiscardOnly)(Sub(f)
+                                                                  f.lv1.Items(0).Checked = True
+                                                                  f.btnApply.PerformClick()
+                                                                  f.Close()
+                                                              End Sub)
+                                  TestApp.Main.tsmiRevertModified.PerformClick()
+                                  Assert.AreEqual({"a", "b", "z"}, View().Cast(Of DataRowView).Select(Function(r) r("name").ToString()).ToArray())
+                              End Sub
+        revertFirstItem()
+        ' Only the ticked row goes back, though another row holds the same new value.
+        SetName(1, "z")
+        revertFirstItem()
     End Sub
 
     ' Ctrl+S from the grid saves whichever ribbon tab is shown, also after the ribbon's "How many?" box

@@ -144,5 +144,14 @@ Public Class TableDdlTests
         Dim col = Table("SELECT data_type FROM information_schema.columns WHERE table_name = 'h21_nopk' AND column_name = 'nr'")
         Assert.AreEqual(1, col.Rows.Count, "column added")
         Assert.AreEqual("bigint", col.Rows(0)(0))
+        ' Remove with "Primary Key" ticked drops the key and keeps the column.
+        AddColumn("h21_nopk", "nr", Sub(f)
+                                        f.rbRemove.Checked = True
+                                        f.btnSelect.PerformClick()
+                                        f.txtcolumn.Text = "nr"
+                                        f.cbPK.Checked = True
+                                    End Sub)
+        Assert.AreEqual(1L, Scalar("SELECT count(*) FROM information_schema.columns WHERE table_name = 'h21_nopk' AND column_name = 'nr'"), "column kept")
+        Assert.AreEqual(0L, Scalar("SELECT count(*) FROM information_schema.table_constraints WHERE table_name = 'h21_nopk' AND constraint_type = 'PRIMARY KEY'"), "key dropped")
     End Sub
 End Class

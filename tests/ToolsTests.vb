@@ -77,6 +77,10 @@ Public Class ToolsTests
         f.cbMCell2.Checked = True
         Click(f.BtnReplace)
         Assert.AreEqual(4, TestApp.Messages.Where(Function(m) m = "'zz' was not found.").Count(), String.Join("|", TestApp.Messages))
+        ' Find Next, after a search that found nothing, begins at the top-left cell.
+        f.cboFind.Text = CStr(TestApp.Grid().Rows(0).Cells(0).Value)
+        Click(f.btnFindNext)
+        Assert.AreEqual(New Point(0, 0), TestApp.Grid().CurrentCellAddress)
     End Sub
 
     <Test>

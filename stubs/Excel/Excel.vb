@@ -115,13 +115,6 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
-        ' Assigning to the merge area sets the text shown there, in this cell.
-        Public WriteOnly Property MergeArea As Object
-            Set(v As Object)
-                Value = v
-            End Set
-        End Property
-
         ' The name of a style added to the workbook: the cell takes its fill.
         Public WriteOnly Property Style As Object
             Set(v As Object)
