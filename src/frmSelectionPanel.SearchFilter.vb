@@ -505,7 +505,8 @@ Partial Public Class frmSelectionPanel
 
     Private Sub InFloatingTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InFloatingTabToolStripMenuItem.Click
 
-        ' Throws when no node is selected in the open tree tab.
+        ' Opens nothing when no node is selected in the open tree tab.
+        If DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode Is Nothing Then Exit Sub
         My.Settings.Login_Table_Cnn = DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode.Text
         Dim frmFloating As New frmFloatTable
         frmFloating.Show()

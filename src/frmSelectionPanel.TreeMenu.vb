@@ -487,6 +487,8 @@ Partial Public Class frmSelectionPanel
 
     Private Sub TableInfoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles TableInfoToolStripMenuItem.Click
 
+        ' Opens nothing when no node is selected in the open tree tab.
+        If DirectCast(TCTreev.SelectedTab.Controls(0), TreeView).SelectedNode Is Nothing Then Exit Sub
         If TCTreev.SelectedIndex = 0 Then
 
             My.Settings.str_tableName_ColInfo = Tree1.SelectedNode.Text

@@ -31,9 +31,10 @@ Public Class table_delete
     Try
       Dim connection As String = txtcnn.Text
       con = New NpgsqlConnection(connection)
-      Dim sql As String = "Select table_name from information_schema.tables Where table_type = 'BASE TABLE'"
+      Dim sql As String = "Select table_name from information_schema.tables Where table_schema = @schema AND table_type = 'BASE TABLE'"
       con.Open()
       Dim cmd As New NpgsqlCommand(sql, con)
+      cmd.Parameters.AddWithValue("@schema", txthidedatabase.Text)
       Dim reader As NpgsqlDataReader = cmd.ExecuteReader
 
       TreeView1.ImageList = imglist
@@ -115,7 +116,7 @@ Public Class table_delete
 
           cmd = con.CreateCommand
           Dim sqlquery As String
-          sqlquery = "DROP TABLE """ + txttable.Text.Replace("""", """""") + """"
+          sqlquery = "DROP TABLE """ + txthidedatabase.Text.Replace("""", """""") + """.""" + txttable.Text.Replace("""", """""") + """"
           con.Open()
           cmd.CommandText = sqlquery
           cmd.ExecuteNonQuery()

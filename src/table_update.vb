@@ -257,30 +257,30 @@ Public Class table_update
 
                 If cbPK.Checked = True Then
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & " ADD COLUMN " & sv.ToString & " BIGSERIAL PRIMARY KEY;" & vbNewLine
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & " ADD COLUMN " & sv.ToString & " BIGSERIAL PRIMARY KEY;" & vbNewLine
                     txtpreview.Clear()
 
                 ElseIf cbNotNull.Checked = True Then
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txthidetable.Text & vbNewLine & "ADD " & sv.ToString
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txthidetable.Text & vbNewLine & "ADD " & sv.ToString
                     txtpreview.Clear()
                 Else
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & "ADD " & sv.ToString
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & "ADD " & sv.ToString
                     txtpreview.Clear()
                 End If
             ElseIf rbRemove.Checked = True Then
                 'Remove new column from table
                 If cbPK.Checked = True Then
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & "DROP CONSTRAINT " & txthidetable.Text & "_pkey"
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & "DROP CONSTRAINT " & txthidetable.Text & "_pkey"
                     txtpreview.Clear()
                 ElseIf cbNotNull.Checked = True Then
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & "ALTER COLUMN " & sv.ToString & " DROP NOT NULL"
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & "ALTER COLUMN " & sv.ToString & " DROP NOT NULL"
                 Else
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & "DROP COLUMN " & sv.ToString & " RESTRICT"
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & "DROP COLUMN " & sv.ToString & " RESTRICT"
                     txtpreview.Clear()
                 End If
                 'End
@@ -288,15 +288,15 @@ Public Class table_update
                 'Update new column from table
                 If cbPK.Checked = True Then
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & "ADD CONSTRAINT " & txthidetable.Text & "_pkey PRIMARY KEY (" & sv.ToString & ")"
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & "ADD CONSTRAINT " & txthidetable.Text & "_pkey PRIMARY KEY (" & sv.ToString & ")"
                     txtpreview.Clear()
                 ElseIf cbNotNull.Checked = True Then
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & " ALTER COLUMN " & sv.ToString
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & " ALTER COLUMN " & sv.ToString
                     txtpreview.Clear()
                 Else
                     Dim sv As String = txtpreview.Text
-                    txtresult.Text = "ALTER TABLE " & txtcurrenttable.Text & vbNewLine & " ALTER COLUMN " & sv.ToString
+                    txtresult.Text = "ALTER TABLE " & txthidedatabase.Text & "." & txtcurrenttable.Text & vbNewLine & " ALTER COLUMN " & sv.ToString
                     txtpreview.Clear()
                 End If
 

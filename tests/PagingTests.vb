@@ -124,5 +124,12 @@ Public Class PagingTests
                 End Function, 10000)
         Assert.AreEqual("r1", CStr(f.dgv1.Rows(0).Cells("name").Value))
         Assert.AreEqual(4, f.dgv2.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        ' On the Views tab no node is selected yet: the tree menu's floating tab and Preview Table open nothing.
+        TestApp.Main.TCTreev.SelectedIndex = 2
+        TestApp.Main.InFloatingTabToolStripMenuItem.PerformClick()
+        TestApp.Main.TableInfoToolStripMenuItem.PerformClick()
+        Pump(300)
+        Assert.AreEqual(1, Application.OpenForms.OfType(Of frmFloatTable)().Count())
+        Assert.IsEmpty(Application.OpenForms.OfType(Of frmTableInfo)())
     End Sub
 End Class

@@ -88,10 +88,28 @@ Public Class TableDdlTests
         Assert.AreEqual(1L, Scalar("SELECT count(*) FROM information_schema.table_constraints WHERE table_name = 'h5_made' AND constraint_type = 'PRIMARY KEY'"))
     End Sub
 
-    ' Table_delete drops the table chosen in its tree.
+    ' Table_delete lists the current schema's tables and drops the one chosen in its tree from that schema.
     <Test>
     Public Sub DeleteTableThroughTableDelete()
         MakeTable("h5_drop", "a:1")
+        Sql("DROP SCHEMA IF EXISTS h5_del CASCADE")
+        Sql("CREATE SCHEMA h5_del")
+        Sql("CREATE TABLE h5_del.h5_drop (x integer)")
+        StartMain().cboSelectdb.SelectedItem = "h5_del"
+        WaitFor(Function() FindNode(TestApp.Main.TCTreev, "h5_drop") IsNot Nothing, 20000)
+        Dim listed = 0
+        AnswerMessageBoxes(DialogResult.Yes)
+        OnDialog(Of table_delete)(Sub(f) f.BeginInvoke(Sub()
+                                                           listed = f.TreeView1.Nodes(0).Nodes.Count
+                                                           f.TreeView1.SelectedNode = FindNode(f, "h5_drop")
+                                                           f.btnAdd.PerformClick()
+                                                           f.Close()
+                                                       End Sub))
+        TestApp.Main.DeleteToolStripMenuItem.PerformClick()
+        Assert.AreEqual(1, listed)
+        Assert.AreEqual(0L, Scalar("SELECT count(*) FROM information_schema.tables WHERE table_schema = 'h5_del'"))
+        Assert.AreEqual(1L, Scalar("SELECT count(*) FROM information_schema.tables WHERE table_name = 'h5_drop'"))
+        Sql("DROP SCHEMA h5_del")
         Login()
         AnswerMessageBoxes(DialogResult.Yes)
         OnDialog(Of table_delete)(Sub(f) f.BeginInvoke(Sub()
@@ -104,8 +122,9 @@ Public Class TableDdlTests
     End Sub
 
     ' Adds column to table through Management's table_update: Add, Select, the column and what choose sets, Add, Execute.
-    Private Shared Sub AddColumn(table As String, column As String, choose As Action(Of table_update))
+    Private Shared Sub AddColumn(table As String, column As String, choose As Action(Of table_update), Optional schema As String = Nothing)
         Login()
+        If schema IsNot Nothing Then StartMain().cboSelectdb.SelectedItem = schema
         Settings.Login_Table_Cnn = table
         AnswerMessageBoxes()
         OnDialog(Of table_update)(Sub(f) f.BeginInvoke(Sub()
@@ -133,6 +152,13 @@ Public Class TableDdlTests
         Dim col = Table("SELECT data_type, character_maximum_length, is_nullable FROM information_schema.columns WHERE table_name = 'h5_upd' AND column_name = 'note'")
         Assert.AreEqual(1, col.Rows.Count, "column added")
         Assert.AreEqual("character varying|20|NO", col.Rows(0)(0) & "|" & col.Rows(0)(1) & "|" & col.Rows(0)(2))
+        ' With another schema chosen, its table of that name gets the column, not public's.
+        Sql("DROP SCHEMA IF EXISTS h5_sch CASCADE")
+        Sql("CREATE SCHEMA h5_sch")
+        Sql("CREATE TABLE h5_sch.h5_upd (x integer)")
+        AddColumn("h5_upd", "n2", Sub(f) f.cboDataType.SelectedItem = "integer", "h5_sch")
+        Assert.AreEqual("h5_sch", Scalar("SELECT string_agg(table_schema, ',') FROM information_schema.columns WHERE table_name = 'h5_upd' AND column_name = 'n2'"))
+        Sql("DROP SCHEMA h5_sch CASCADE")
     End Sub
 
     ' With "Primary Key" ticked (no data type then), Add builds the ADD COLUMN ... BIGSERIAL PRIMARY KEY.
